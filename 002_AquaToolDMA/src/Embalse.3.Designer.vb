@@ -1,0 +1,64 @@
+Partial Class Embalse
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbTempEpi As System.Windows.Forms.ComboBox
+    Friend WithEvents btnCurvaTempEpi As System.Windows.Forms.Button
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents cmbTempHipo As System.Windows.Forms.ComboBox
+    Friend WithEvents btnCurvaVMViento As System.Windows.Forms.Button
+    Friend WithEvents btnCurvaVMFoto As System.Windows.Forms.Button
+    Friend WithEvents btnCurvaVMRadiacion As System.Windows.Forms.Button
+    Friend WithEvents btnCurvaTempHipo As System.Windows.Forms.Button
+    Friend WithEvents MCOxigenoDisueltoBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MCTemperaturaEpiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MCTemperaturaHipoBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CoefIntercCalorTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TempBaseTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Contaminante As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Carga As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tbFlujo As System.Windows.Forms.TabPage
+    Friend WithEvents chkSimulaFlujo As System.Windows.Forms.CheckBox
+    Friend WithEvents dwFlujo As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MC_DGEmbalsesBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DispEpiHipoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FracEpiVIniTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IntTpoCalculoTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FracQentEpiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ValTermoclinaTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents cmbDispersion As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSalEpi As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbEntEpi As System.Windows.Forms.ComboBox
+    Friend WithEvents FracQsalEpiTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents btnVarTermo As System.Windows.Forms.Button
+    Friend WithEvents btnSalEpi As System.Windows.Forms.Button
+    Friend WithEvents btnEntEpi As System.Windows.Forms.Button
+    Friend WithEvents btnDispersion As System.Windows.Forms.Button
+    Friend WithEvents cmbVarTermo As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents chkHipolimnion As System.Windows.Forms.CheckBox
+    Friend WithEvents chkEpilimnion As System.Windows.Forms.CheckBox
+    Friend WithEvents chkParciales As System.Windows.Forms.CheckBox
+    Friend WithEvents GroupBox8 As System.Windows.Forms.GroupBox
+    Friend WithEvents dwCalcProb As System.Windows.Forms.DataGridView
+    Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
+    Friend WithEvents dwRiesgoEmbalse As System.Windows.Forms.DataGridView
+    Friend WithEvents RKEstadisticasBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents RK_EstadisticasTableAdapter As AQTData.AQTDataSetTableAdapters.RK_EstadisticasTableAdapter
+
+    Friend WithEvents txtM2VelViento As TextBox
+    Friend WithEvents btnM2VelViento As Button
+    Friend WithEvents cmbM2VelViento As ComboBox
+    Friend WithEvents txtM2Nubosidad As TextBox
+    Friend WithEvents btnM2Nubosidad As Button
+    Friend WithEvents cmbM2Nubosidad As ComboBox
+    Friend WithEvents txtM2HumRel As TextBox
+    Friend WithEvents btnM2HumRel As Button
+    Friend WithEvents cmbM2HumRel As ComboBox
+    Friend WithEvents txtM2TempAire As TextBox
+    Friend WithEvents btnM2TempAire As Button
+    Friend WithEvents cmbM2TempAire As ComboBox
+    Friend WithEvents txtM2RadSolar As TextBox
+End Class

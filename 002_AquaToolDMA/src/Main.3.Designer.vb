@@ -1,0 +1,50 @@
+Partial Class Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents EspañolToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InglesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuVerResultadosOptiGes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuVerEcoDeDatosOptiGes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuVerResumenDeResultadosOptiGes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HerramientasExternasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HerramientasSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HerramientasDataSet1 As AquaToolDMA.HerramientasDataSet
+    Friend WithEvents DockableSimGes As TD.SandDock.DockableWindow
+    Friend WithEvents PropertySimGes As System.Windows.Forms.PropertyGrid
+    Friend WithEvents DockableGesCal As TD.SandDock.DockableWindow
+    Friend WithEvents PropertyGesCal As System.Windows.Forms.PropertyGrid
+    Friend WithEvents DockableOptiGes As TD.SandDock.DockableWindow
+    Friend WithEvents PropertyOptiGes As System.Windows.Forms.PropertyGrid
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents VisorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TopologiaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GISToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModeloToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tdModelo As TD.SandDock.TabbedDocument
+    Friend WithEvents tdTopologia As TD.SandDock.TabbedDocument
+    Friend WithEvents tdGis As TD.SandDock.TabbedDocument
+    Friend WithEvents BarraProgreso As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents DatosParaCalculoDeEstadisticosToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Private WithEvents SandDockManager1 As TD.SandDock.SandDockManager
+    Friend WithEvents LicenciaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExportarResultadosABDToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GenerarGráficoDinámicoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BarraProgresoTopo As System.Windows.Forms.ToolStripProgressBar
+    Public WithEvents VerRelacionesSecundariasToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuImportarEsquemaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnResultados As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BT_Simges As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BT_Gescal As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BT_Optiges As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BT_Simrisk As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EvalHidToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CrearArchivoDatosToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EjecutarEvalHidToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportarProyectoEvalHidToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents TurcoToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BT_EvalHid As Windows.Forms.ToolStripButton
+    Friend WithEvents mnuVerResultadosEvalHid As Windows.Forms.ToolStripMenuItem
+End Class
