@@ -374,7 +374,7 @@ Partial Public Class AQTDataSet
     
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "16.0.0.0")>  _
-    Friend Sub InitVars()
+    Friend Overloads Sub InitVars()
         Me.InitVars(true)
     End Sub
     

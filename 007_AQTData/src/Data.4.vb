@@ -2,8 +2,6 @@ Option Strict Off
 
 Imports AQTDataSet
 Imports AqtEvalHidDataSet
-Imports AqtNETLib
-Imports ESRIClassLib
 
 
 Partial Public Class Data

@@ -2,16 +2,11 @@ Option Strict Off
 Option Explicit On
 
 Imports AQTData
-Namespace Global.GarveLin
-Partial Public Class DalvolorEvalHidDataSet
+Partial Public Class AqtEvalHidDataSet
     Inherits Global.System.Data.DataSet
     
     Partial Public Class EHDModelosDataTable
         Inherits Global.System.Data.TypedTableBase(Of EHDModelosRow)
-        
-        Private columnCodModelo As Global.System.Data.DataColumn
-        
-        Private columnNombre As Global.System.Data.DataColumn
         
         <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
         Public Event EHDModelosRowDeleted As EHDModelosRowChangeEventHandler
@@ -137,7 +132,7 @@ Partial Public Class DalvolorEvalHidDataSet
         Public Shared Function GetTypedTableSchema(ByVal xs As Global.System.Xml.Schema.XmlSchemaSet) As Global.System.Xml.Schema.XmlSchemaComplexType
             Dim type As Global.System.Xml.Schema.XmlSchemaComplexType = New Global.System.Xml.Schema.XmlSchemaComplexType()
             Dim sequence As Global.System.Xml.Schema.XmlSchemaSequence = New Global.System.Xml.Schema.XmlSchemaSequence()
-            Dim ds As DalvolorEvalHidDataSet = New DalvolorEvalHidDataSet()
+            Dim ds As AqtEvalHidDataSet = New AqtEvalHidDataSet()
             Dim any1 As Global.System.Xml.Schema.XmlSchemaAny = New Global.System.Xml.Schema.XmlSchemaAny()
             any1.Namespace = "http://www.w3.org/2001/XMLSchema"
             any1.MinOccurs = New Decimal(0)
@@ -416,4 +411,3 @@ Partial Public Class DalvolorEvalHidDataSet
     End Class
     
 End Class
-End Namespace
