@@ -144,7 +144,7 @@ Public Class Acuifero8
         Private _cS_rect As Single
         <System.ComponentModel.Category("Datos Generales")> _
         <DisplayNombre("Acuifero_CoeficienteAlmacenamiento")> _
-        <Descripcion("My.Resources.Acuifero_CoeficienteAlmacenamiento_Desc")> _
+        <Descripcion("Acuifero_CoeficienteAlmacenamiento_Desc")> _
         Public Property cS_rect() As Single
             Get
                 Return _cS_rect

@@ -25,6 +25,10 @@ Public Class Aportacion
         Mensual = 1
         Historico = 2
         Archivo = 3
+        'nombres con los que los usa la ventana de la aportación (AquaToolDMA)
+        PorInput = Mensual
+        PorInputHistorico = Historico
+        PorArchivo = Archivo
     End Enum
 
     Public Overrides Sub CargaDatos()

@@ -54,14 +54,14 @@ Public Class Elemento
 #Region "Propiedades de Cálculo"
 
     ''' <summary>Nombre de la referencia en Codigos.mdb de Optigest</summary>
-    Public Property NudoDestino As Integer = 0
+    Public Property NudoDestino As Integer = 0 Implements IElemento.NudoDestino
     ''' <summary>Nombre de la referencia en Codigos.mdb de Optigest</summary>
-    Public Property NudoOrigen As Integer = 0
+    Public Property NudoOrigen As Integer = 0 Implements IElemento.NudoOrigen
 
     ''' <summary>Cuando hay varias opciones para un mismo tipo de elemento en el metagrafo se puede diferencia en esta propiedad. NO está en la base de datos. 0 es para la primera otras opciones > 0</summary>
-    Public Property NumUser As Integer = 0
+    Public Property NumUser As Integer = 0 Implements IElemento.NumUser
 
-    Public Property EstaCargado As Boolean = False
+    Public Property EstaCargado As Boolean = False Implements IElemento.EstaCargado
 
     Public Property GesCal As Object Implements IElemento.GesCal
     Public Property OptiGes As Object Implements IElemento.OptiGes
@@ -71,10 +71,10 @@ Public Class Elemento
     ''' <summary>
     ''' The base version does nothing. Derived element types override it to load their own data.
     ''' </summary>
-    Public Overridable Sub CargaDatos()
+    Public Overridable Sub CargaDatos() Implements IElemento.CargaDatos
 
     End Sub
-    Public Overridable Sub GuardarDatos()
+    Public Overridable Sub GuardarDatos() Implements IElemento.GuardarDatos
 
     End Sub
 
@@ -109,7 +109,7 @@ Public Class Elemento
         ' The values are joined with ";" in month order, starting at month 10, and the Meses type
         ' converter parses that string. SetMensualMedioMeses expects the same layout.
         Return CType(ComponentModel.TypeDescriptor.GetConverter(GetType(Meses)).ConvertFromString(String.Join(";", (From vol In Parent.ListaAuxMensualMedio.Where(Function(o) o.CodElemento = Me.CodElemento And o.TipoDato = Tipo)
-                Order By ((vol.Mes + 2) Mod 12) Select vol.Valor.ToString).ToArray)), Meses)
+                Order By ((vol.Mes + 2) Mod 12) Select s = vol.Valor.ToString).ToArray)), Meses)
     End Function
 
     ''' <summary>

@@ -1,4 +1,4 @@
-Imports Aportacion
+Imports AquaTool.Elementos.Aportacion
 Imports AQTData.AQTDataSet
 
 ''' <summary>

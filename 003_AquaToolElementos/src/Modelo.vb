@@ -54,6 +54,13 @@ Public Class Modelo
         End Set
     End Property
 
+    ''' <summary>Otro nombre de Elementos, con el que lo leen la ventana principal y los visores.</summary>
+    Public ReadOnly Property ElementosDelModelo As Diccionario(Of Integer, IElemento)
+        Get
+            Return _ElementosDelModelo
+        End Get
+    End Property
+
     Public Property Visores As List(Of IVisor) Implements IModelo.Visores
     Public Property ListaNudosEmbalses As AQTDataSet.TAuxEscElemDataTable Implements IModelo.ListaNudosEmbalses
     Public Property ListaEmbalses As AQTDataSet.TAuxEscElemDataTable Implements IModelo.ListaEmbalses
@@ -61,7 +68,7 @@ Public Class Modelo
     Public Property ListaParametrosControl As AQTDataSet.TAuxParContDataTable Implements IModelo.ListaParametrosControl
 
     Private _ListaAcuiferos As AQTDataSet.TAuxEscElemDataTable
-    Public Property ListaAcuiferos As AQTDataSet.TAuxEscElemDataTable
+    Public Property ListaAcuiferos As AQTDataSet.TAuxEscElemDataTable Implements IModelo.ListaAcuiferos
         Get
             Return _ListaAcuiferos
         End Get
@@ -86,10 +93,10 @@ Public Class Modelo
     Public Shared Property ListaEHDModelosCca As List(Of EHDModelos)
     Public Shared Property ListaEHDModelosNieve As List(Of EHDModelos)
     Public Shared Property ListaEHDValores0 As List(Of AqtEvalHidDataSet.EHDValores0Row)
-    Public Property ListaColumnasEvalHidETP As List(Of String)
-    Public Property ListaColumnasEvalHidPrecipitacion As List(Of String)
-    Public Property ListaColumnasEvalHidTemperatura As List(Of String)
-    Public Sub ListarAcuiferos()
+    Public Property ListaColumnasEvalHidETP As List(Of String) Implements IModelo.ListaColumnasEvalHidETP
+    Public Property ListaColumnasEvalHidPrecipitacion As List(Of String) Implements IModelo.ListaColumnasEvalHidPrecipitacion
+    Public Property ListaColumnasEvalHidTemperatura As List(Of String) Implements IModelo.ListaColumnasEvalHidTemperatura
+    Public Sub ListarAcuiferos() Implements IModelo.ListarAcuiferos
 
         ' With an empty table this is ReDim Opciones(-1), which gives a zero-length array rather
         ' than an error.
@@ -100,14 +107,14 @@ Public Class Modelo
     End Sub
 
 
-    Public Sub ListarNudosEmbalses()
+    Public Sub ListarNudosEmbalses() Implements IModelo.ListarNudosEmbalses
 
         ReDim Opciones(ListaNudosEmbalses.Rows.Count - 1)
         For i As Integer = 0 To ListaNudosEmbalses.Rows.Count - 1
             Opciones(i) = ListaNudosEmbalses(i).NomElem
         Next
     End Sub
-    Public Sub ListarEmbalses()
+    Public Sub ListarEmbalses() Implements IModelo.ListarEmbalses
 
         ReDim Opciones(ListaEmbalses.Rows.Count - 1)
         For i As Integer = 0 To ListaEmbalses.Rows.Count - 1
@@ -115,14 +122,14 @@ Public Class Modelo
         Next
     End Sub
 
-    Public Sub ListarIndicadores()
+    Public Sub ListarIndicadores() Implements IModelo.ListarIndicadores
 
         ReDim Opciones(ListaIndicadores.Rows.Count - 1)
         For i As Integer = 0 To ListaIndicadores.Rows.Count - 1
             Opciones(i) = ListaIndicadores(i).gtNombre
         Next
     End Sub
-    Public Sub ListarRetornos()
+    Public Sub ListarRetornos() Implements IModelo.ListarRetornos
 
         ReDim Opciones(ListaRetornos.Rows.Count - 1)
         For i As Integer = 0 To ListaRetornos.Rows.Count - 1
@@ -130,7 +137,7 @@ Public Class Modelo
         Next
     End Sub
 
-    Public Sub ListarAccionesElementales(mAcuifero As Integer)
+    Public Sub ListarAccionesElementales(mAcuifero As Integer) Implements IModelo.ListarAccionesElementales
 
         ' When the table is Nothing, Opciones and ListaAccionesParaAcuifero keep the values from
         ' the previous call.
@@ -158,7 +165,7 @@ Public Class Modelo
         End If
     End Sub
 
-    Public Sub ListarParametrosControl(mAcuifero As Integer)
+    Public Sub ListarParametrosControl(mAcuifero As Integer) Implements IModelo.ListarParametrosControl
         ' Any exception is discarded. If it happens before the ReDim, Opciones still holds the
         ' previous listing.
         Try
@@ -293,7 +300,7 @@ Public Class Modelo
         End If
 
     End Sub
-    Public Property Titulo As String
+    Public Property Titulo As String Implements IModelo.Titulo
     Private disposedValue As Boolean ' Para detectar llamadas redundantes
 
     ' IDisposable
@@ -351,7 +358,7 @@ Public Class Modelo
         RaiseEvent Progreso(My.Resources.msgGuardandoModelo, -1, Me.Elementos.Count)
     End Sub
 
-    Public Sub CargarListas()
+    Public Sub CargarListas() Implements IModelo.CargarListas
         ' Every list is refilled from the database, so unsaved row changes in the previous tables
         ' are lost. The dated tables are filtered by the current praCodEscenario.
         ListaAcuiferos = AqtData.DameListaAcuiferos

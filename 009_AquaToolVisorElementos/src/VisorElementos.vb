@@ -8,13 +8,13 @@ Public Class VisorElementos
    Private Seleccionar As Boolean = False
    Public Event EditarElemento(Codigo As Integer, Titulo As String, TabSeleccionado As Integer) Implements Interfaces.IVisor.EditarElemento
    Public Event ElementoSeleccionado(sender As Interfaces.IVisor, codigo As Integer, Titulo As String, TabSeleccionad As Integer) Implements Interfaces.IVisor.ElementoSeleccionado
-   Public Event AdjuntarArchivo(codigo As Integer) Implements Interfaces.IVisor.AdjuntarArchivo
-   Public Event AdjuntarVer(NombreArchivo As String, FuenteArchivo As String) Implements Interfaces.IVisor.AdjuntarVer
+   Public Event AdjuntarArchivo(codigo As Integer, FileName As String) Implements Interfaces.IVisor.AdjuntarArchivo
+   Public Event AdjuntarVer(codigo As Integer) Implements Interfaces.IVisor.AdjuntarVer
    Public Event CerrandoForm() Implements Interfaces.IVisor.CerrandoForm
-   Public Event NuevoElemento() Implements Interfaces.IVisor.NuevoElemento
-   Public Event PeticionBorrado(Codigo As Integer) Implements Interfaces.IVisor.PeticionBorrado
-   Public Event Progreso(Porcentaje As Integer, Texto As String) Implements Interfaces.IVisor.Progreso
-   Public Event ElementoModificado(CodElemento As Integer) Implements Interfaces.IVisor.ElementoModificado
+   Public Event NuevoElemento(sender As Interfaces.IVisor, TipoElemento As AQTData.Data.TipoElemento, Codigo As Integer, Nombre As String, NudoOrigen As Integer, NudoDestino As Integer, NumUser As Integer) Implements Interfaces.IVisor.NuevoElemento
+   Public Event PeticionBorrado(sender As Interfaces.IVisor, Codigo As Integer, TipoElemento As Integer) Implements Interfaces.IVisor.PeticionBorrado
+   Public Event Progreso(Valor As Integer, Maximo As Integer) Implements Interfaces.IVisor.Progreso
+   Public Event ElementoModificado(sender As Interfaces.IVisor, CodElemento As Integer) Implements Interfaces.IVisor.ElementoModificado
 
 
    ''' <summary>
