@@ -14,11 +14,12 @@ Friend Module Proyecto
         Return archivo
     End Function
 
-    ''' <summary>Proyecto con su primer escenario creado y abierto.</summary>
+    ''' <summary>Proyecto con su primer escenario creado y abierto, y la carpeta del escenario.</summary>
     Friend Function Abrir() As Data
         Dim datos As New Data
         Dim esc As AQTDataSet.EscenarioRow = datos.PrimerEscenario(NuevoArchivo())
         datos.praCodEscenario = esc.CodEscenario
+        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), esc.PathEscenario))
         Return datos
     End Function
 

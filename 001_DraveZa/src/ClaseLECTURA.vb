@@ -15,6 +15,9 @@ Public Class ClaseLectura
         MULTIRISK = 5
         Gescal = 6
         EvalHid = 9
+        'nombres con los que llama Main (AquaToolDMA)
+        eSimges = SimGes
+        eGescal = Gescal
     End Enum
 
     Dim NomFile As String

@@ -317,11 +317,11 @@ Public Class Simrisk
             tSQL &= "WHERE CodTipoElem = 40 And TAuxEscElem.CodEscenario =" & mEscSimges.mCL.Escenario & " AND NudoDestino=" & nD
             tSQL &= " ORDER BY NumUser"
             dt = mEscSimges.mCL.dtConsultaBD(tSQL)
-            ' rfila and rFila are the same variable in VB. The outer loop still advances from its
-            ' own enumerator, and dt is reassigned for the same reason as in datosEmbalses.
-            For Each rfila In dt.Rows
-                tsSal = tsSal & cCom(rfila("NomElem").ToString) & vbCrLf
-                tsSal = tsSal & rfila("RKCoefRestr").ToString & vbCrLf
+            ' The intakes get their own loop variable: rfila is the outer loop's. The outer loop
+            ' still advances from its own enumerator, and dt is reassigned as in datosEmbalses.
+            For Each rToma As DataRow In dt.Rows
+                tsSal = tsSal & cCom(rToma("NomElem").ToString) & vbCrLf
+                tsSal = tsSal & rToma("RKCoefRestr").ToString & vbCrLf
             Next
         Next
         Return tsSal

@@ -42,6 +42,15 @@ Public Enum TipoResultadoRevision As Integer
     FaltaDatos = 2
     ErroresFatales = 3
     ErrorInterno = -1
+    'nombres con los que llama Main (AquaToolDMA)
+    correcto = SinErrores
+    informativo = Avisos
+    avisoImportante = FaltaDatos
+    avisoCritico = ErroresFatales
+    ''' <summary>
+    ''' Main lo nombra con los avisos; ningún validador de aquí lo devuelve.
+    ''' </summary>
+    validacionDuplicada = 4
 End Enum
 
 ''' <summary>
@@ -55,4 +64,6 @@ Public Enum eModelos As Integer
     MULTIRISK = 5
     Gescal = 6
     EvalHid = 9
+    'nombre con el que llama Main (AquaToolDMA)
+    aqtEvalHid = EvalHid
 End Enum

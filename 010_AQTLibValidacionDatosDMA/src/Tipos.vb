@@ -27,4 +27,10 @@ Public Enum eModelos
 
     Gescal = 6
 
+    'nombres con los que llama Main (AquaToolDMA)
+    eSimges = SimGes
+    eOptiges = OPTIGES
+    eSimRisk = SIMRISK
+    eGesCal = Gescal
+
 End Enum

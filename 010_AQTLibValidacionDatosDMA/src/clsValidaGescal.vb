@@ -38,12 +38,17 @@ Friend Class clsValidaGescal
     End Function
     Friend Function Escenario(ByVal adtElem As DataTable) As String
         Dim adrElem As DataRow
+        Dim lPeor As TipoResultadoRevision = TipoResultadoRevision.SinErrores
         ' The text returned for each element is discarded here; the messages survive only in
         ' msMsgErr.
         For Each adrElem In adtElem.Rows
             msElem = adrElem("NomElem")
-            Call Elemento(adrElem("CodElemento"), adrElem)
+            'sin datos del elemento Elemento solo devuelve el texto: se anota aquí
+            If Elemento(adrElem("CodElemento"), adrElem) = MSG(1) Then RevisaError(TipoResultadoRevision.ErroresFatales, 1)
+            'Elemento pone a cero pInfoErr: se guarda el peor de todos los elementos
+            If pInfoErr > lPeor Then lPeor = pInfoErr
         Next adrElem
+        pInfoErr = lPeor
 
         ' Inflow messages are labelled with this text instead of an element name, because msElem
         ' still holds the last element's name.

@@ -15,7 +15,7 @@ Friend Class clsValidaSimges
     ''' that element's header.
     ''' </summary>
     Private msMsgErr As String
-    Private msElem As String = ""
+    Friend msElem As String = ""
     Friend pModelo As eModelos = eModelos.SimGes
     Private mbEsSG As Boolean = True
     ''' <summary>
@@ -72,7 +72,8 @@ Friend Class clsValidaSimges
             For Each ldrElem As DataRow In adtElem.Rows
                 ' msElem supplies the name placed in each RevisaError entry.
                 msElem = ldrElem("NomElem")
-                Elemento(ldrElem("CodElemento"), ldrElem)
+                'sin datos del elemento Elemento solo devuelve el texto: se anota aquí
+                If Elemento(ldrElem("CodElemento"), ldrElem) = MSG(1) Then RevisaError(TipoResultadoRevision.ErroresFatales, 1)
             Next
         End If
         '

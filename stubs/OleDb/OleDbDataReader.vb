@@ -1,6 +1,7 @@
 ' Sustituto del proveedor OLE DB / Jet (System.Data.OleDb), que Mono no tiene: pasa a SQLite.
 Imports System.Data.Common
 Imports System.Globalization
+Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
 ''' <summary>
@@ -168,11 +169,26 @@ Public Class OleDbDataReader
         End Get
     End Property
 
+    ''' <summary>
+    ''' Jet llama Expr1000, Expr1001… a las columnas calculadas sin alias (Count(x)…); SQLite las
+    ''' llama con el texto de la expresión. El código rellena una misma tabla con varias consultas
+    ''' de ese tipo y lee la columna 0, así que se les da el nombre de Jet.
+    ''' </summary>
     Public Overrides Function GetName(ByVal ordinal As Integer) As String
+        Dim expresiones As Integer = 0
+        For i As Integer = 0 To ordinal
+            If Not Regex.IsMatch(_r.GetName(i), "^[\w ]+$") Then
+                If i = ordinal Then Return "Expr" & (1000 + expresiones)
+                expresiones += 1
+            End If
+        Next
         Return _r.GetName(ordinal)
     End Function
 
     Public Overrides Function GetOrdinal(ByVal name As String) As Integer
+        For i As Integer = 0 To FieldCount - 1
+            If String.Equals(GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
+        Next
         Return _r.GetOrdinal(name)
     End Function
 
