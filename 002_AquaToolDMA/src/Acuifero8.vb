@@ -240,7 +240,7 @@ Public Class Acuifero8
         End Set
     End Property
 
-    Private Sub dwGrid_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dwGrid_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dwEstadoInicial.CellEnter, dwCondIniciales.CellEnter
         If sender.Rows(e.RowIndex).Cells(e.ColumnIndex).ReadOnly And sender.Focused = True Then
             System.Windows.Forms.SendKeys.Send("{TAB}")
         End If

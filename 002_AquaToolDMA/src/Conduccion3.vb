@@ -68,22 +68,22 @@ Public Class Conduccion3
             ' The getter pushes the UI state into row 0 on every read: rbSimu1 gives seSimula 2,
             ' rbSimu2 gives 0, and anything else gives 1. FormHidraul is 1 for Manning and 2 for
             ' the power relation.
-            m_DatosGenerales.Rows(0).SimulaContDifusa = chkSimula.Checked
+            m_DatosGenerales(0).SimulaContDifusa = chkSimula.Checked
 
             If rbSimu1.Checked = True Then
-                m_DatosGenerales.Rows(0).seSimula = 2
+                m_DatosGenerales(0).seSimula = 2
             ElseIf rbSimu2.Checked = True Then
-                m_DatosGenerales.Rows(0).seSimula = 0
+                m_DatosGenerales(0).seSimula = 0
             Else
-                m_DatosGenerales.Rows(0).seSimula = 1
+                m_DatosGenerales(0).seSimula = 1
             End If
 
             If rbMetManning.Checked Then
                 'Método de manning
-                m_DatosGenerales.Rows(0).FormHidraul = 1
+                m_DatosGenerales(0).FormHidraul = 1
             Else
                 'Relación de potenciales
-                m_DatosGenerales.Rows(0).FormHidraul = 2
+                m_DatosGenerales(0).FormHidraul = 2
             End If
 
 
@@ -93,7 +93,7 @@ Public Class Conduccion3
             m_DatosGenerales = valor
             MC_DGConduccionesBindingSource.DataSource = m_DatosGenerales.Rows(0)
 
-            If m_DatosGenerales.Rows(0).SimulaContDifusa Then
+            If m_DatosGenerales(0).SimulaContDifusa Then
                 chkSimula.Checked = True
                 dwContDifusa.Visible = True
 
@@ -104,7 +104,7 @@ Public Class Conduccion3
 
             ' This is the inverse of the getter's mapping. A seSimula outside 0, 1 and 2 leaves
             ' all three buttons unchecked, and the getter will then store 1.
-            Select Case m_DatosGenerales.Rows(0).seSimula
+            Select Case m_DatosGenerales(0).seSimula
                 Case 2
                     rbSimu1.Checked = True
                     rbSimu2.Checked = False
@@ -120,11 +120,11 @@ Public Class Conduccion3
             End Select
 
             ' A null FormHidraul is shown as Manning and will be saved as 1 by the getter.
-            If m_DatosGenerales.Rows(0).IsFormHidraulNull Then
+            If m_DatosGenerales(0).IsFormHidraulNull Then
                 rbMetManning.Checked = True
                 rbRelPotenciales.Checked = False
             Else
-                Select Case m_DatosGenerales.Rows(0).FormHidraul
+                Select Case m_DatosGenerales(0).FormHidraul
                     Case 1
                         rbMetManning.Checked = True
                         rbRelPotenciales.Checked = False

@@ -75,11 +75,11 @@ Partial Public Class Main
                         OpcionesProyecto.DatosGeneralesGesCal.ArchAport = "gescal.apo"
                     End If
                     Me.Cursor = Cursors.WaitCursor
-                    CargarElementosPorTipo(eTipoElemento.Aportacion)
+                    CargarElementosPorTipo(Global.AQTData.Data.TipoElemento.Aportacion)
                     Me.Cursor = Cursors.Default
                     ' ToList takes a snapshot of the inflow elements before each one is modified
                     ' and marked dirty. IsDirty makes the element count as changed.
-                    For Each elemento As IElemento In (From o In Modelo.ElementosDelModelo.Values Where o.CodTipoElemento = eTipoElemento.Aportacion).ToList()
+                    For Each elemento As IElemento In (From o In Modelo.ElementosDelModelo.Values Where o.CodTipoElemento = Global.AQTData.Data.TipoElemento.Aportacion).ToList()
                         TryCast(elemento, AquaTool.Elementos.Aportacion).GesCal.Datos.FuenteDatosCalidad = OpcionesProyecto.Escenario.DatosAportacionesGesCal
                         elemento.IsDirty = True
                     Next
@@ -119,9 +119,9 @@ Partial Public Class Main
                     OpcionesProyecto.Escenario.ArchAport = "simges.apo"
                 End If
                 Me.Cursor = Cursors.WaitCursor
-                CargarElementosPorTipo(eTipoElemento.Aportacion)
+                CargarElementosPorTipo(Global.AQTData.Data.TipoElemento.Aportacion)
                 Me.Cursor = Cursors.Default
-                For Each elemento As IElemento In (From o In Modelo.ElementosDelModelo.Values Where o.CodTipoElemento = eTipoElemento.Aportacion).ToList()
+                For Each elemento As IElemento In (From o In Modelo.ElementosDelModelo.Values Where o.CodTipoElemento = Global.AQTData.Data.TipoElemento.Aportacion).ToList()
                     TryCast(elemento, AquaTool.Elementos.Aportacion).SimGes.FuenteDatos = OpcionesProyecto.Escenario.DatosAportacionesSimGes
                     elemento.IsDirty = True
                 Next
@@ -227,7 +227,7 @@ Partial Public Class Main
                     Modelo.ElementosDelModelo.Clear()
                     If AbrirEscenario(dirbase, mievento) Then
                         MostrarVentanas()
-                        RelSecundarias()
+                        RelSecundarias(-1)
                     End If
 
                 End If

@@ -377,7 +377,7 @@ Partial Public Class Main
             AqtData.SinCambios = False
             ParametrosEvalHid.Escenario = AqtData.DameEscenarioActual()
             If ParametrosEvalHid.ShowDialog = DialogResult.OK Then
-                ParametrosEvalHid.Escenario.TipoModelo = Modeloteorico.EvalHid
+                ParametrosEvalHid.Escenario.TipoModelo = eTipoModelo.EvalHid
                 AqtData.UpdateEscenario(ParametrosEvalHid.Escenario)
                 Dim Resultado = EscribeEvalHid(AqtData.praBaseDatos, AqtData.praCodEscenario)
                 If Not Resultado.Equals(String.Empty) Then

@@ -108,9 +108,9 @@ Partial Public Class Main
             CargarElementosPorTipo(25)
             Cursor = Cursors.Default
 
-            AsignacionParametros.Modelo = Modelo
-            AsignacionParametros.AqtData = AqtData
-            AsignacionParametros.ShowDialog()
+            Forms.EvalHid.AsignacionParametros.Modelo = Modelo
+            Forms.EvalHid.AsignacionParametros.AqtData = AqtData
+            Forms.EvalHid.AsignacionParametros.ShowDialog()
         End If
     End Sub
     Private Sub CargarElementosPorTipo(ByVal codTipo As Integer)

@@ -18,20 +18,14 @@ Partial Public Class Main
     ''' <summary>
     ''' Each form instance gets its own data object, and Modelo below holds this same instance.
     ''' </summary>
-    Private AqtData As New AQTData.Data
+    Public AqtData As New AQTData.Data
     ''' <summary>
     ''' Field initializers run in declaration order, so AqtData must stay declared above this line.
     ''' Otherwise Modelo would receive Nothing instead of the shared data instance.
     ''' </summary>
-    Private Modelo As New AquaTool.Elementos.Modelo(AqtData)
+    Public Modelo As New AquaTool.Elementos.Modelo(AqtData)
     Private clsPrint As New Print
     Private VerFichas As Boolean = True
-    ''' <summary>
-    ''' Indicamos que estamos cargando topología en segundo plano.
-    ''' Esta variable se establece-> CargarTopoligiaAsincrona()
-    ''' </summary>
-    ''' <remarks></remarks>
-    Private CargandoTopoAsync As Boolean = False
 
 #End Region
 

@@ -18,7 +18,7 @@ Partial Public Class Main
 
         Dim client As New System.Net.WebClient()
         Try
-            Dim stream As System.IO.Stream = client.OpenRead("http://updates.example/files/programas/aqt.ini")
+            Dim stream As System.IO.Stream = client.OpenRead(My.Settings.DireccionActualizaciones)
 
             Dim hash As New Hashtable
             Dim NewVersion As String
@@ -96,13 +96,13 @@ Partial Public Class Main
         Dim c As Cursor = Cursor
         Cursor = Cursors.WaitCursor
 
-        Escenario.Text = praCodEscenario & " - " & praNombreModelo
+        Escenario.Text = AqtData.praCodEscenario & " - " & AqtData.praNombreModelo
 
         ModelosToolStripMenuItem_DropDownOpening(New Object, New System.EventArgs)
 
-        bCargandoProyecto = True
+        AqtData.bCargandoProyecto = True
 
-        bCargandoProyecto = False
+        AqtData.bCargandoProyecto = False
         Cursor = c
 
     End Sub
@@ -163,7 +163,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub Nuevo(sender As Object, e As System.EventArgs) Handles NewToolStripMenuItem.Click, NewToolStripButton.Click
-        If praBaseDatos <> "" Then
+        If AqtData.praBaseDatos <> "" Then
             If NuevoProyectoEscenario.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If NuevoProyectoEscenario.rbProyecto.Checked Then
                     NuevoProyecto()
@@ -205,8 +205,8 @@ Partial Public Class Main
 
             File.Copy(My.Application.Info.DirectoryPath + "\bdaqt.0", Save1.FileName)
             ' Establezco los valores por defecto del primer Escenario
-            My.Forms.NuevoProyecto.Escenario = PrimerEscenario(Save1.FileName)
-            My.Forms.NuevoProyecto.VersionSimGes = DameVersionSimGes()
+            My.Forms.NuevoProyecto.Escenario = AqtData.PrimerEscenario(Save1.FileName)
+            My.Forms.NuevoProyecto.VersionSimGes = AqtData.DameVersionSimGes()
 
             m_FileName = Save1.FileName
 
@@ -245,7 +245,7 @@ Partial Public Class Main
 
     Private Sub Dis_EnableMenuItems()
         Dim bEnabled As Boolean
-        If praBaseDatos <> "" Then
+        If AqtData.praBaseDatos <> "" Then
             bEnabled = True
         Else
             bEnabled = False
@@ -284,13 +284,13 @@ Partial Public Class Main
     Public Sub ModelarGesCal(ByVal PrimeraVez As Boolean)
         On Error Resume Next
         ' Añado en todos los elementos la fila correspondiente a las condiones iniciales del escenario
-        NuevoEscenarioCalidad(praCodEscenario)
+        AqtData.NuevoEscenarioCalidad(AqtData.praCodEscenario)
 
-        OpcionesCalidad.DatosGenerales = DameDatosGeneralesCalidad()
-        OpcionesCalidad.Contaminantes = CalidadDameContaminantesEspecificos()
-        OpcionesCalidad.ArchivosSimulacion = DameCalidadArchivosSimulacion()
+        OpcionesCalidad.DatosGenerales = AqtData.DameDatosGeneralesCalidad()
+        OpcionesCalidad.Contaminantes = AqtData.CalidadDameContaminantesEspecificos()
+        OpcionesCalidad.ArchivosSimulacion = AqtData.DameCalidadArchivosSimulacion()
         'Toxicos
-        OpcionesCalidad.DatosGeneralesToxicos = CalidadDameDatosGeneralesToxicos()
+        OpcionesCalidad.DatosGeneralesToxicos = AqtData.CalidadDameDatosGeneralesToxicos()
 
         If PrimeraVez Then
             OpcionesCalidad.Cancel_Button.Visible = False
@@ -300,90 +300,90 @@ Partial Public Class Main
         If OpcionesCalidad.ShowDialog() = DialogResult.OK Then
             Me.Cursor = Cursors.WaitCursor
 
-            UpdateDatosGeneralesCalidad(OpcionesCalidad.DatosGenerales)
-            UpdateCalidadContaminantes(OpcionesCalidad.Contaminantes)
+            AqtData.UpdateDatosGeneralesCalidad(OpcionesCalidad.DatosGenerales)
+            AqtData.UpdateCalidadContaminantes(OpcionesCalidad.Contaminantes)
 
             Dim ElementoRow As AQTData.AQTDataSet.TAuxEscElemRow
             Dim Elementos As AQTData.AQTDataSet.TAuxEscElemDataTable
-            Elementos = DameListaElementos()
+            Elementos = AqtData.DameListaElementos()
 
             For Each ElementoRow In Elementos
                 Select Case ElementoRow.CodTipoElem
                     Case 11 ' Tramo, etc.
-                        NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
-                        NewMC_CondInicialRowsA(ElementoRow.CodElemento)
-                        NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
+                        AqtData.NewMC_CondInicialRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
                     Case 12
-                        NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
-                        NewMC_CondInicialRowsA(ElementoRow.CodElemento)
-                        NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
+                        AqtData.NewMC_CondInicialRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
                     Case 13
                     Case 21
-                        NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
-                        NewMC_CondInicialRowsA(ElementoRow.CodElemento)
-                        NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
+                        AqtData.NewMC_CondInicialRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
                     Case 31
                     Case 41, 49, 20, 42, 43, 45
-                        NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
-                        NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
                     Case 40
-                        NewMC_DepuracionRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_DepuracionRowsA(ElementoRow.CodElemento)
                     Case 50, 51, 52
-                        NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
-                        NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminantesArbitrariosRowsB(ElementoRow.CodElemento)
+                        AqtData.NewMC_ContaminacionDifusaRowsA(ElementoRow.CodElemento)
                     Case 53, 54, 55, 56, 57
                     Case 60
                     Case 90
-                        NewMC_DepuracionRowsA(ElementoRow.CodElemento)
+                        AqtData.NewMC_DepuracionRowsA(ElementoRow.CodElemento)
                     Case Else
                 End Select
             Next ElementoRow
 
             'Toxicos
-            UpdateDatosGeneralesToxicos(OpcionesCalidad.DatosGeneralesToxicos)
+            AqtData.UpdateDatosGeneralesToxicos(OpcionesCalidad.DatosGeneralesToxicos)
             Dim ElementoR As AQTData.AQTDataSet.TAuxEscElemRow
             Dim ElementosT As AQTData.AQTDataSet.TAuxEscElemDataTable
-            ElementosT = DameListaElementos()
+            ElementosT = AqtData.DameListaElementos()
 
             For Each ElementoR In ElementosT
                 Select Case ElementoR.CodTipoElem
                     Case 11 ' Tramo, etc.
-                        NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
                     Case 12
-                        NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
-                        NewMCTX_SolidosSuspRows(ElementoR.CodElemento)
-                        NewMCTX_ToxicosRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_SolidosSuspRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ToxicosRows(ElementoR.CodElemento)
                     Case 13
                     Case 20
-                        NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
                     Case 21
-                        NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
                     Case 31
                     Case 40, 42, 43, 44
-                        NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
                     Case 50, 51, 52
-                        NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
-                        NewMCTX_SolidosSuspRows(ElementoR.CodElemento)
-                        NewMCTX_ToxicosRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_SolidosSuspRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ToxicosRows(ElementoR.CodElemento)
                     Case 53, 54, 55, 56, 57
-                        NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
                     Case 60
                     Case 90
-                        NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
+                        AqtData.NewMCTX_ConcentracionesRows(ElementoR.CodElemento)
                     Case Else
                 End Select
             Next ElementoR
             'Fin Toxicos
         Else
             My.Forms.NuevoProyecto.Escenario.SimulaGescal = False
-            UpdateEscenario(My.Forms.NuevoProyecto.Escenario)
+            AqtData.UpdateEscenario(My.Forms.NuevoProyecto.Escenario)
         End If
         Me.Cursor = Cursors.Default
     End Sub
 
     Private Sub NuevoEscenario()
 
-        If Not SinCambios Then
+        If Not AqtData.SinCambios Then
             If (MsgBox(My.Resources.msgGuardarCambios, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes) Then
                 SaveToolStripMenuItem_Click(New Object, New System.EventArgs)
             End If
@@ -392,9 +392,9 @@ Partial Public Class Main
         Dim RowEscenario As AQTData.AQTDataSet.EscenarioRow
         Dim BD As String
         RowEscenario = NuevoProyectoEscenario.RowEscenario
-        BD = praBaseDatos
+        BD = AqtData.praBaseDatos
 
-        BorrarVariablesEstado()
+        AqtData.BorrarVariablesEstado()
         Modelo.ElementosDelModelo.Clear()
         Escenario.Text = ""
         BT_Optiges.Visible = False
@@ -403,16 +403,16 @@ Partial Public Class Main
         BT_Simrisk.Visible = False
         BT_EvalHid.Visible = False
 
-        praBaseDatos = BD
+        AqtData.praBaseDatos = BD
 
-        My.Forms.NuevoProyecto.Escenario = CrearDesdeEscenario(BD, RowEscenario)
-        My.Forms.NuevoProyecto.VersionSimGes = DameVersionSimGes()
+        My.Forms.NuevoProyecto.Escenario = AqtData.CrearDesdeEscenario(BD, RowEscenario)
+        My.Forms.NuevoProyecto.VersionSimGes = AqtData.DameVersionSimGes()
         m_FileName = BD
         My.Forms.NuevoProyecto.Editar = True
         If My.Forms.NuevoProyecto.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            UpdateEscenario(My.Forms.NuevoProyecto.Escenario)
-            ActualizaVersionSimGes(My.Forms.NuevoProyecto.VersionSimGes)
+            AqtData.UpdateEscenario(My.Forms.NuevoProyecto.Escenario)
+            AqtData.ActualizaVersionSimGes(My.Forms.NuevoProyecto.VersionSimGes)
 
             Dim DirModelo As String
             DirModelo = IO.Path.GetDirectoryName(BD)
@@ -423,7 +423,7 @@ Partial Public Class Main
             My.Computer.FileSystem.CopyDirectory(DirModelo & "\" & RowEscenario.PathEscenario, DirModelo & "\" & My.Forms.NuevoProyecto.Escenario.PathEscenario,
                                                   FileIO.UIOption.AllDialogs, FileIO.UICancelOption.DoNothing)
 
-            If AbrirEscenario(BD, DameEscenarioActual()) Then
+            If AbrirEscenario(BD, AqtData.DameEscenarioActual()) Then
                 MostrarVentanas()
             Else
                 chVisor.Repintar()
@@ -449,9 +449,9 @@ Partial Public Class Main
                 Modelo.Visores.Remove(chVisorSVG)
                 chVisorSVG = Nothing
                 chVisorSVG = New VisorSVG.VisorSVG
+                tdVisorSVG.Controls.Add(chVisorSVG)
+                tdVisorSVG.Controls(0).Dock = DockStyle.Fill
             End If
-            tdVisorSVG.Controls.Add(chVisorSVG)
-            tdVisorSVG.Controls(0).Dock = DockStyle.Fill
         End If
         chEsquema.Main = Me
         chEsquema.ListaElementos = Modelo.ElementosDelModelo
@@ -461,14 +461,14 @@ Partial Public Class Main
         '2.4.2 Visor Topologia
         chVisor.Main = Me
         chVisor.ListaElementos = Modelo.ElementosDelModelo
-        chVisor.AbrirArchivo(praTopologia)
+        chVisor.AbrirArchivo(AqtData.praTopologia)
         tdTopologia.Controls.Add(chVisor)
         tdTopologia.Controls(0).Dock = DockStyle.Fill
 
         chVisor.NombreElemento = ""
 
-        Modelo.Visores.Add(chVisor)
-        Modelo.Visores.Add(chEsquema)
+        If Not Modelo.Visores.Contains(chVisor) Then Modelo.Visores.Add(chVisor)
+        If Not Modelo.Visores.Contains(chEsquema) Then Modelo.Visores.Add(chEsquema)
 
         ActualizarPropertyGrid(-1)
 
@@ -482,10 +482,6 @@ Partial Public Class Main
 
     Private Sub OpenFile(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click, OpenToolStripButton.Click
 
-        If Not CerrarProyecto(MsgBoxStyle.YesNo) Then
-            Exit Sub
-        End If
-
         Dim OpenFileDialog1 As New System.Windows.Forms.OpenFileDialog
 
         If Not IO.Directory.Exists(My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\AquaTool\Modelos") Then
@@ -498,6 +494,8 @@ Partial Public Class Main
         OpenFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\AquaTool\Modelos"
         OpenFileDialog1.Filter = "AquaTool+ (*.bda)|*.bda"
         If OpenFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            ' El proyecto abierto se cierra sólo al elegir otro: cancelar lo deja como estaba.
+            If Not CerrarProyecto(MsgBoxStyle.YesNo) Then Exit Sub
 
             Dis_EnableMenuItems()
 
@@ -566,16 +564,16 @@ Partial Public Class Main
 
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click, SaveToolStripButton.Click
 
-        If praBaseDatos <> "" Then
+        If AqtData.praBaseDatos <> "" Then
             Modelo.Guardar()
-            File.Copy(praBaseDatos, praBaseDatos & ".bak", True)
+            File.Copy(AqtData.praBaseDatos, AqtData.praBaseDatos & ".bak", True)
             chVisor.GuardarArchivo()
             Try
-                File.Copy(praTopologia, praTopologia & ".bak", True)
+                File.Copy(AqtData.praTopologia, AqtData.praTopologia & ".bak", True)
             Catch ex As Exception
 
             End Try
-            SinCambios = True
+            AqtData.SinCambios = True
         End If
 
     End Sub
@@ -585,11 +583,11 @@ Partial Public Class Main
     End Sub
 
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click, PrintToolStripButton.Click
-        If praBaseDatos <> "" Then clsPrint.PrintForm()
+        If AqtData.praBaseDatos <> "" Then clsPrint.al()
     End Sub
 
     Private Sub PrintPreviewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintPreviewToolStripMenuItem.Click, PrintPreviewToolStripButton.Click
-        If praBaseDatos <> "" Then clsPrint.PrintPreview()
+        If AqtData.praBaseDatos <> "" Then clsPrint.PrintPreview()
     End Sub
 
     Private Sub PrintSetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintSetupToolStripMenuItem.Click
@@ -597,6 +595,6 @@ Partial Public Class Main
     End Sub
 
     Private Sub chVisor_AdjuntarArchivo(CodElemento As Integer, FileName As String) Handles chVisor.AdjuntarArchivo, chEsquema.AdjuntarArchivo
-        InsertAdjuntarArchivo(CodElemento, FileName)
+        AqtData.InsertAdjuntarArchivo(CodElemento, FileName)
     End Sub
 End Class

@@ -219,7 +219,7 @@ Partial Public Class Main
             ' Every aquifer code from 110 to 117 opens the same type dialog. The builder follows
             ' the user's choice in that dialog, not the code that was drawn. If the choice matches
             ' no case, no rows are created.
-            Case (110, 111, 112, 113, 114, 115, 116, 117)
+            Case 110, 111, 112, 113, 114, 115, 116, 117
                 AcuiferosTipos.EsOptiges = AqtData.praModelarOptiGes
                 AcuiferosTipos.ShowDialog()
                 AcuiferosTipos.EsOptiges = AqtData.praModelarOptiGes

@@ -8,10 +8,6 @@ Imports AquaTool.Elementos
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' While true, deletion requests from the viewers are refused.
-    ''' </summary>
-    Public Property CargandoAsync As Boolean
 
 
 #Region "Nuevo elemento dibujado en el esquema"
@@ -602,7 +598,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub EditarToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditarToolStripMenuItem.DropDownOpening
         If AqtData.praBaseDatos <> "" Then
-            If chVisor.Esquema.TipoElemento = AQTData.Data.TipoElemento.Nudo Then
+            If chVisor.Esquema.TipoElemento = Global.AQTData.Data.TipoElemento.Nudo Then
                 mnuNudoFinal.Enabled = True
             Else
                 mnuNudoFinal.Enabled = False

@@ -578,6 +578,15 @@ Public Class ImportarEsquema
         Next
         ModeloInicial.UpdateDataTable(ModeloInicial.MC_ctmt1Orden)
 
+        RaiseEvent Progreso("Actualizando tabla 'MC_curvasModulacion'...")
+
+        For i = 0 To ModeloImportar.MC_curvasModulacion.Rows.Count - 1
+            ModeloImportar.MC_curvasModulacion.Rows(i)("CodEscenario") = ModeloInicial.CodEscenario
+            ModeloImportar.MC_curvasModulacion.Rows(i)("id") = ModeloImportar.MC_curvasModulacion.Rows(i)("id") + MaxCurvasModulacion
+            ModeloInicial.MC_curvasModulacion.Rows.Add(ModeloImportar.MC_curvasModulacion.Rows(i).ItemArray)
+        Next
+        ModeloInicial.UpdateDataTable(ModeloInicial.MC_curvasModulacion)
+
         RaiseEvent Progreso("Actualizando tabla 'MC_Depuracion'...")
 
         For i = 0 To ModeloImportar.MC_Depuracion.Rows.Count - 1

@@ -23,7 +23,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub EscrituraEmbalseBd(ByVal sw As XmlWriter)
         'si hay embalses
-        If _modelo.ElementosDelModelo.Values.Any(Function(o) o.CodTipoElemento = ClseTipoElem.ETipoElemento.EMBALSE) Then
+        If _modelo.ElementosDelModelo.Values.Any(Function(o) o.CodTipoElemento = TipoElemento.Embalse) Then
             ' Set only when at least one reservoir exists.
             _verEmbalses = True
             ' Read once per layer, before the loop. ToDictionary throws if two rows share a
@@ -32,7 +32,7 @@ Partial Public Class Main
 
             StartCapa(sw, "Embalses")
 
-            For Each e As IElemento In _modelo.ElementosDelModelo.Values.Where(Function(o) o.CodTipoElemento = ClseTipoElem.ETipoElemento.EMBALSE)
+            For Each e As IElemento In _modelo.ElementosDelModelo.Values.Where(Function(o) o.CodTipoElemento = TipoElemento.Embalse)
                 Dim elemento As Integer = e.CodElemento
                 ' The counter is not reset here, so progress keeps counting across layers. Invoke
                 ' runs the update on the form's thread before the element is written.
@@ -41,7 +41,7 @@ Partial Public Class Main
                 ' First throws if no GIS_Elementos row has this element as OrigenId, so every
                 ' reservoir in the model needs a layout row before export.
                 Dim us As GIS_ElementosRow = (From b As GIS_ElementosRow In _gisElem
-                                              Where b.OrigenId = elemento).First
+                                              Where b.CodElemento = elemento).First
 
                 Dim x As Double = us.X
                 ' SVG y grows downward while the model's Y grows upward, so Y is negated here and
@@ -159,7 +159,7 @@ Partial Public Class Main
                         If embalseS.pNVertidos > 0 And embalseS.pNVertidos <> e.CodElemento Then
                             ' FirstOrDefault lets a secondary element without a layout row be
                             ' skipped instead of failing the export.
-                            Dim sal As GIS_ElementosRow = _gisElem.FirstOrDefault(Function(o) o.OrigenId = embalseS.pNVertidos)
+                            Dim sal As GIS_ElementosRow = _gisElem.FirstOrDefault(Function(o) o.CodElemento = embalseS.pNVertidos)
                             If sal IsNot Nothing Then
                                 ' Dashed arrow from the reservoir centre to the secondary element,
                                 ' with its Y negated like the symbol's.
@@ -181,7 +181,7 @@ Partial Public Class Main
                         ' The infiltration link has no self-reference check, only the
                         ' positive-code test.
                         If embalseS.pCodAcuifInfilt > 0 Then
-                            Dim acui As GIS_ElementosRow = _gisElem.FirstOrDefault(Function(o) o.OrigenId = embalseS.pCodAcuifInfilt)
+                            Dim acui As GIS_ElementosRow = _gisElem.FirstOrDefault(Function(o) o.CodElemento = embalseS.pCodAcuifInfilt)
                             If acui IsNot Nothing Then
                                 Dim dira As String = ("M " & CStr(x) & "," & CStr(y) & " " & acui.X.ToString(CultureInfo.InvariantCulture) & "," & -( _
                                                    CStr(acui.Y.ToString(CultureInfo.InvariantCulture))))
@@ -217,22 +217,22 @@ Partial Public Class Main
     ''' </summary>
     Private Sub EscrituraAportacionBd(ByVal sw As XmlWriter)
         'si hay enlaces que son aportaciones
-        If _modelo.ElementosDelModelo.Values.Any(Function(o) o.CodTipoElemento = ClseTipoElem.ETipoElemento.APORTACION) Then
+        If _modelo.ElementosDelModelo.Values.Any(Function(o) o.CodTipoElemento = TipoElemento.Aportacion) Then
             _verAportacion = True
             StartCapa(sw, "Aportaciones")
-            For Each e As IElemento In _modelo.ElementosDelModelo.Values.Where(Function(o) o.CodTipoElemento = ClseTipoElem.ETipoElemento.APORTACION)
+            For Each e As IElemento In _modelo.ElementosDelModelo.Values.Where(Function(o) o.CodTipoElemento = TipoElemento.Aportacion)
                 Dim elemento As Integer = e.CodElemento
                 _numElementos += 1
                 Invoke(_safedelegate, "", False, _numElementos, -1)
 
                 ' As with reservoirs, First requires a layout row for every inflow.
                 Dim us As GIS_ElementosRow = (From b As GIS_ElementosRow In _gisElem
-                                              Where b.OrigenId = elemento).First
+                                              Where b.CodElemento = elemento).First
                 ' Points are joined in Orden sequence, so the arrow's direction and marker-end
                 ' depend on that order.
                 Dim puntos As List(Of GIS_PuntosRow) =
                     (From p As GIS_PuntosRow In _gisPuntos
-                     Where p.OrigenId = elemento Order By p.Orden).ToList
+                     Where p.CodElemento = elemento Order By p.Orden).ToList
 
                 Dim x As Double = us.X
                 Dim y As Double = -us.Y

@@ -46,10 +46,10 @@ Partial Public Class Main
                 Invoke(_safedelegate, "", False, _numElementos, -1)
 
                 ' Obtenemos los datos gráficos.
-                Dim elemGis = _gisElem.Where(Function(o) o.NumRetorno = elem.CodElemento).First
+                Dim elemGis = _gisElem.Where(Function(o) o.CodElemento = elem.CodElemento).First
                 ' Every return needs a row in _gisElem with its code, because First throws when
                 ' nothing matches.
-                Dim puntos = _gisPuntos.Where(Function(o) o.NumRetorno = elem.CodElemento)
+                Dim puntos = _gisPuntos.Where(Function(o) o.CodElemento = elem.CodElemento)
 
                 ' The vertices are joined in Orden order, so that order decides the drawn route.
                 Dim puntosOrdenados = puntos.OrderBy(Function(o) o.Orden).ToList
@@ -227,7 +227,7 @@ Partial Public Class Main
                 Invoke(_safedelegate, "", False, _numElementos, -1)
 
                 ' Buscamos los datos gráficos.
-                Dim elemGis = _gisElem.Where(Function(o) o.NumAcuifero = elem.CodElemento).First
+                Dim elemGis = _gisElem.Where(Function(o) o.CodElemento = elem.CodElemento).First
                 Dim posX = elemGis.X
                 Dim posY = -elemGis.Y
 

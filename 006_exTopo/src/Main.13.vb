@@ -47,10 +47,10 @@ Partial Public Class Main
 
             ' First throws when the conduit has no Elemento15 GIS row. Every second-level conduit
             ' needs one.
-            Dim elemGis = _gisElem.First(Function(oo) oo.CodTipoElemento = Enumerated.TipoElementoGis.Elemento15 AndAlso _
+            Dim elemGis = _gisElem.First(Function(oo) _
                                                        oo.CodElemento = idelem)
             ' Orden sets the vertex order of the path. With no points the path data is just "M ".
-            Dim ptosGis = (From p In _gisPuntos Where p.CodTipoElemento = Enumerated.TipoElementoGis.Elemento15 AndAlso _
+            Dim ptosGis = (From p In _gisPuntos Where _
                            p.CodElemento = idelem Order By p.Orden).ToList()
 
 
@@ -142,7 +142,7 @@ Partial Public Class Main
                     If cc.pCodAcuifInfilt > 0 Then
                         Dim elemAcuif = _gisElem.FirstOrDefault( _
                                                                 Function(oo) _
-                                                                    (oo.CodTipoElemento = Enumerated.TipoElementoGis.Elemento11 AndAlso _
+                                                                    ( _
                                                                      oo.CodElemento = cc.pCodAcuifInfilt))
 
                         ' Unlike the conduit lookup, a missing aquifer GIS row silently skips the
@@ -204,9 +204,9 @@ Partial Public Class Main
 
 
             ' First throws when the conduit has no Elemento16 GIS row.
-            Dim elemGis = _gisElem.First(Function(oo) oo.CodTipoElemento = Enumerated.TipoElementoGis.Elemento16 AndAlso _
+            Dim elemGis = _gisElem.First(Function(oo) _
                                                        oo.CodElemento = idelem)
-            Dim ptosGis = (From p In _gisPuntos Where p.CodTipoElemento = Enumerated.TipoElementoGis.Elemento16 AndAlso _
+            Dim ptosGis = (From p In _gisPuntos Where _
                            p.CodElemento = idelem Order By p.Orden).ToList()
 
 
@@ -287,7 +287,7 @@ Partial Public Class Main
                     If cc.pCodAcuifInfilt > 0 Then
                         Dim elemAcuif = _gisElem.FirstOrDefault( _
                                                                 Function(oo) _
-                                                                    (oo.CodTipoElemento = Enumerated.TipoElementoGis.Elemento11 AndAlso _
+                                                                    ( _
                                                                      oo.CodElemento = cc.pCodAcuifInfilt))
 
                         If elemAcuif IsNot Nothing Then

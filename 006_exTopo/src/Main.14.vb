@@ -42,12 +42,12 @@ Partial Public Class Main
 
                 ' First throws if an intake has no GIS_Elementos row, which aborts the whole
                 ' export.
-                Dim rowElem = _gisElem.First(Function(o) o.CodElem = uElem.CodElemento)
+                Dim rowElem = _gisElem.First(Function(o) o.CodElemento = uElem.CodElemento)
 
 
                 ' Ordering by Orden sets the vertex order of the path, so it decides which end
                 ' gets the arrow marker. With no points, "d" is just "M ".
-                Dim rowsPtos As List(Of GIS_PuntosRow) = (From a In _gisPuntos Where a.CodElem = uElem.CodElemento Order By a.Orden).ToList()
+                Dim rowsPtos As List(Of GIS_PuntosRow) = (From a In _gisPuntos Where a.CodElemento = uElem.CodElemento Order By a.Orden).ToList()
 
 
                 'escribimos la linea
@@ -149,7 +149,7 @@ Partial Public Class Main
                     Dim elemertoma = dicTomasSec(uElem.CodElemento)
                     If elemertoma.pElemRetorno > 0 Then
 
-                        Dim elemretorno = _gisElem.FirstOrDefault(Function(o) o.CodElem = elemertoma.pElemRetorno)
+                        Dim elemretorno = _gisElem.FirstOrDefault(Function(o) o.CodElemento = elemertoma.pElemRetorno)
 
                         ' When the return element has no GIS row, the link is skipped and nothing
                         ' is reported.
@@ -208,10 +208,10 @@ Partial Public Class Main
 
                 _numElementos += 1 : Invoke(_safedelegate, "", False, _numElementos, -1)
 
-                Dim rowElem = _gisElem.First(Function(o) o.CodElem = uElem.CodElemento)
+                Dim rowElem = _gisElem.First(Function(o) o.CodElemento = uElem.CodElemento)
 
 
-                Dim rowsPtos As List(Of GIS_PuntosRow) = (From a In _gisPuntos Where a.CodElem = uElem.CodElemento Order By a.Orden).ToList()
+                Dim rowsPtos As List(Of GIS_PuntosRow) = (From a In _gisPuntos Where a.CodElemento = uElem.CodElemento Order By a.Orden).ToList()
 
                 'escribimos la linea
                 Dim x As Double = rowElem.X
@@ -312,9 +312,9 @@ Partial Public Class Main
                 _numElementos += 1 : Invoke(_safedelegate, "", False, _numElementos, -1)
 
                 ' This throws if the recharge has no GIS_Elementos row.
-                Dim rowElem = _gisElem.Where(Function(o) o.CodElem = uElem.CodElemento).First()
+                Dim rowElem = _gisElem.Where(Function(o) o.CodElemento = uElem.CodElemento).First()
 
-                Dim rowsPtos As List(Of GIS_PuntosRow) = (From a In _gisPuntos Where a.CodElem = uElem.CodElemento Order By a.Orden).ToList()
+                Dim rowsPtos As List(Of GIS_PuntosRow) = (From a In _gisPuntos Where a.CodElemento = uElem.CodElemento Order By a.Orden).ToList()
 
                 'escribimos la linea
                 Dim x As Double = rowElem.X

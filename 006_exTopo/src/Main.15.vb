@@ -295,13 +295,13 @@ Partial Public Class Main
     ''' <summary>
     ''' This pair uses sets 7 and 8.
     ''' </summary>
-    Private Sub RB_IPH1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RB_IPH1_CheckedChanged(sender As Object, e As EventArgs) Handles RB_IPH1.CheckedChanged
         V_7.Enabled = RB_IPH1.Checked
         D_7.Visible = RB_IPH1.Checked
         R_7.Enabled = RB_IPH1.Checked
     End Sub
 
-    Private Sub RB_IPH10_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub RB_IPH10_CheckedChanged(sender As Object, e As EventArgs) Handles RB_IPH10.CheckedChanged
         V_8.Enabled = RB_IPH10.Checked
         D_8.Visible = RB_IPH10.Checked
         R_8.Enabled = RB_IPH10.Checked

@@ -317,7 +317,7 @@ Partial Public Class Main
     Sub ImgFondoBd(ByVal sw As XmlWriter)
         ' Only a value holding XML markup describes an image. Any other value draws no background.
         If pathImagenFondo.Contains("<") Then
-            Dim glx As New LectorXML
+            Dim glx As New LectorComandos
             glx.Lee("<imagen>" & pathImagenFondo & "</imagen>")
 
             If glx.DameValor("Oculta", 0).Equals("False") Then

@@ -239,7 +239,7 @@ Partial Public Class Main
                         If demandaOculta.pAcuRecarga > 0 Then
                             ' FirstOrDefault lets an arrow whose target has no GIS row be skipped
                             ' quietly, unlike the First used for the demand itself.
-                            Dim gisReturn = _gisElem.FirstOrDefault(Function(o) o.CodElemento = demandaOculta.pRecarga)
+                            Dim gisReturn = _gisElem.FirstOrDefault(Function(o) o.CodElemento = demandaOculta.pAcuRecarga)
                             If gisReturn IsNot Nothing Then
                                 Dim x1 = CDbl(gisReturn.X.ToString(CultureInfo.InvariantCulture))
                                 Dim y1 = -CDbl(gisReturn.Y.ToString(CultureInfo.InvariantCulture))
@@ -261,7 +261,7 @@ Partial Public Class Main
                             End If
                         End If
                         If demandaOculta.pAcuBombeo > 0 Then
-                            Dim gisReturn = _gisElem.FirstOrDefault(Function(o) o.CodElemento = demandaOculta.pBombeo)
+                            Dim gisReturn = _gisElem.FirstOrDefault(Function(o) o.CodElemento = demandaOculta.pAcuBombeo)
                             If gisReturn IsNot Nothing Then
                                 Dim x1 = CDbl(gisReturn.X.ToString(CultureInfo.InvariantCulture))
                                 Dim y1 = -CDbl(gisReturn.Y.ToString(CultureInfo.InvariantCulture))

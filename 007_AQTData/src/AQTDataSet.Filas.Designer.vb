@@ -3027,6 +3027,19 @@ Partial Public Class AQTDataSet
             End Set
         End Property
         
+        Public Property CTEvaHMA() As Integer
+            Get
+                Try 
+                    Return CType(Me(Me.tableEmbalses.CTEvaHMAColumn),Integer)
+                Catch e As Global.System.InvalidCastException
+                    Throw New Global.System.Data.StrongTypingException("The value for column 'CTEvaHMA' in table 'Embalses' is DBNull.", e)
+                End Try
+            End Get
+            Set
+                Me(Me.tableEmbalses.CTEvaHMAColumn) = value
+            End Set
+        End Property
+        
         Public Property gtNPrioridad() As Integer
             Get
                 Try 

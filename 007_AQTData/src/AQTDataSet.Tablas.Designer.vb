@@ -4919,6 +4919,8 @@ Partial Public Class AQTDataSet
         
         Private columnCTApoHMA As Global.System.Data.DataColumn
         
+        Private columnCTEvaHMA As Global.System.Data.DataColumn
+        
         Private columngtNPrioridad As Global.System.Data.DataColumn
         
         Private columnpAccElemInfilt As Global.System.Data.DataColumn
@@ -4985,6 +4987,12 @@ Partial Public Class AQTDataSet
         Public ReadOnly Property CTApoHMAColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnCTApoHMA
+            End Get
+        End Property
+        
+        Public ReadOnly Property CTEvaHMAColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCTEvaHMA
             End Get
         End Property
         
@@ -5084,6 +5092,7 @@ Partial Public Class AQTDataSet
             Me.columnpInfCoefC = MyBase.Columns("pInfCoefC")
             Me.columnpNVertidos = MyBase.Columns("pNVertidos")
             Me.columnpQMaxSueltas = MyBase.Columns("pQMaxSueltas")
+            Me.columnCTEvaHMA = MyBase.Columns("CTEvaHMA")
         End Sub
         
         Private Sub InitClass()
@@ -5111,6 +5120,8 @@ Partial Public Class AQTDataSet
             MyBase.Columns.Add(Me.columnpNVertidos)
             Me.columnpQMaxSueltas = New Global.System.Data.DataColumn("pQMaxSueltas", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnpQMaxSueltas)
+            Me.columnCTEvaHMA = New Global.System.Data.DataColumn("CTEvaHMA", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCTEvaHMA)
             Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnCodElemento, Me.columnCodEscenario}, true))
             Me.columnCodElemento.AllowDBNull = false
             Me.columnCodEscenario.AllowDBNull = false

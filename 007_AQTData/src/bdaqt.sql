@@ -225,6 +225,7 @@ CREATE TABLE Embalses (
     pInfCoefC FLOAT4,
     pNVertidos INTEGER,
     pQMaxSueltas FLOAT4,
+    CTEvaHMA INTEGER DEFAULT 0,
     PRIMARY KEY (CodElemento, CodEscenario)
 );
 

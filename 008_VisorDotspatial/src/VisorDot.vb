@@ -29,14 +29,14 @@ Public Class VisorDot
 
     'Eventos
     Public Event AdjuntarArchivo(ByVal codElemento As Integer, ByVal rutaAdjunto As String) Implements IVisor.AdjuntarArchivo
-    Public Event AdjuntarVer(ByVal codElemento As Integer, ByVal rutaVer As String) Implements IVisor.AdjuntarVer
+    Public Event AdjuntarVer(ByVal codElemento As Integer) Implements IVisor.AdjuntarVer
     Public Event EditarElemento(ByVal codElemento As Integer, ByVal rutaObjetoGis As String, ByVal tipoF As Integer) Implements IVisor.EditarElemento
-    Public Event ElementoSeleccionado(ByVal codElemento As Integer) Implements IVisor.ElementoSeleccionado
+    Public Event ElementoSeleccionado(ByVal Sender As IVisor, ByVal codElemento As Integer, ByVal gfCodSig As String, ByVal Ventana As Integer) Implements IVisor.ElementoSeleccionado
     Public Event NuevoElemento(ByVal VisorNuevo As IVisor, ByVal tipoElemento As AqtData.Data.TipoElemento, ByVal CodElemento As Integer, ByVal nombre As String, ByVal codEsquema As Integer, ByVal cordY As Integer, ByVal cordX As Integer) Implements IVisor.NuevoElemento
-    Public Event PeticionBorrado(ByVal codElemento As Integer) Implements IVisor.PeticionBorrado
+    Public Event PeticionBorrado(ByVal Sender As IVisor, ByVal codElemento As Integer, ByVal tipoElemento As Integer) Implements IVisor.PeticionBorrado
     Public Event Progreso(ByVal item As Integer, ByVal itemsTotal As Integer) Implements IVisor.Progreso
-    Public Event CerrandoForm(ByVal Visor As IVisor) Implements IVisor.CerrandoForm
-    Public Event ElementoModificado(ByVal codElemento As Integer) Implements IVisor.ElementoModificado
+    Public Event CerrandoForm() Implements IVisor.CerrandoForm
+    Public Event ElementoModificado(ByVal Sender As IVisor, ByVal codElemento As Integer) Implements IVisor.ElementoModificado
 
     Public Sub New()
         InitializeComponent()
@@ -62,7 +62,7 @@ Public Class VisorDot
     ''' AqtData must be taken from the new main object before the map is reset and reloaded, because
     ''' both steps read it.
     ''' </summary>
-    Public Property Main As Object
+    Public Property Main As Object Implements IVisor.Main
         Set(ByVal Value)
             _main = Value
             AqtData = _main.AqtData
@@ -80,7 +80,7 @@ Public Class VisorDot
     ''' Rebuilds both dictionaries and opens every registered layer. It shows one message only if
     ''' some layer reported a problem.
     ''' </summary>
-    Public Sub AbrirArchivo(nombreArchivo As String)
+    Public Sub AbrirArchivo(nombreArchivo As String) Implements IVisor.AbrirArchivo
         _dictIdLayers = New Dictionary(Of Integer, DotSpatial.Controls.IMapLayer)
         _dictIdFuncion = New Dictionary(Of Integer, Integer)
 
@@ -116,9 +116,9 @@ Public Class VisorDot
     Public Sub SeleccionarCentrar(codElemento As Long) Implements IVisor.SeleccionarCentrar
     End Sub
 
-    Public Property CreacionMultiple As Boolean Implements IVisor.CreacionMultiple
+    Public Property CreacionMultiple As Boolean
 
-    Public Property InsertarGuardando As Boolean Implements IVisor.InsertarGuardando
+    Public Property InsertarGuardando As Boolean
 
     ''' <summary>
     ''' Returns an empty string on success or when the dialog is cancelled, and a message only when
@@ -553,6 +553,22 @@ Public Class VisorDot
         Else
             Map1.FunctionMode = DotSpatial.Controls.FunctionMode.None
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Muestra la tabla de atributos de la capa activa del mapa (la elegida en la leyenda).
+    ''' </summary>
+    Private Sub TSB_AtributteT_Click(sender As Object, e As EventArgs)
+        Dim capaFeature = TryCast(Map1.Layers.SelectedLayer, DotSpatial.Symbology.FeatureLayer)
+        If capaFeature Is Nothing Then
+            MsgBox("Seleccione en la leyenda la capa cuya tabla de atributos desea ver.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        Dim form = New TablaAtributos()
+        form.DataTable = capaFeature.DataSet.DataTable
+        form.Text = String.Format("Tabla de atributos: {0}", capaFeature.LegendText)
+        form.ShowDialog()
     End Sub
 
     ''' <summary>

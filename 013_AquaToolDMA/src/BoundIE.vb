@@ -182,11 +182,14 @@ Public Class BoundIE
 
     Friend Sub CargaElementos()
 
+        ' Sin motor de navegador (Mono) la página no se carga y Document es Nothing.
+        If Visor.WebBrowser1.Document Is Nothing Then Exit Sub
         Visor.WebBrowser1.Document.InvokeScript("cargaElementos")
 
     End Sub
     Friend Sub ReCargaElementos()
 
+        If Visor.WebBrowser1.Document Is Nothing Then Exit Sub
         ' The page is cleared before reloading, so markers are not duplicated, and the zoom is
         ' fitted after the load.
         Visor.WebBrowser1.Document.InvokeScript("limpiaElementos")
@@ -207,6 +210,7 @@ Public Class BoundIE
     End Sub
     Friend Sub LimpiaElementos()
 
+        If Visor.WebBrowser1.Document Is Nothing Then Exit Sub
         Visor.WebBrowser1.Document.InvokeScript("limpiaElementos")
 
     End Sub
@@ -226,6 +230,7 @@ Public Class BoundIE
 
 
     Friend Sub AjustarZoom()
+        If Visor.WebBrowser1.Document Is Nothing Then Exit Sub
         Visor.WebBrowser1.Document.InvokeScript("setAjustarZoom")
     End Sub
 

@@ -527,7 +527,7 @@ Public Class VisorMaps
         _AqtData.SinCambios = False
     End Sub
 
-    Public Sub LimpiaElementos() Implements IEditorSinc.LimpiaElementos
+    Public Sub LimpiaElementos()
         Bound.LimpiaElementos()
     End Sub
 

@@ -18,13 +18,13 @@ Public Class VisorSVG
 
     Public Event EditarElemento(ByVal CodElemento As Integer, ByVal Tooltip As String, ByVal PrimerDato As Integer) Implements IVisor.EditarElemento
 
-    Public Event NuevoElemento(Origen As IVisor, TipoElemento As Integer, CodElemento As Integer, NombreElemento As String, _
+    Public Event NuevoElemento(Origen As IVisor, TipoElemento As AQTData.Data.TipoElemento, CodElemento As Integer, NombreElemento As String, _
           ByVal NudoOrigen As Integer, ByVal NudoDestino As Integer, NumUser As Integer) Implements IVisor.NuevoElemento
     Public Event PeticionBorrado(Origen As IVisor, CodElemento As Integer, tipoElemento As Integer) Implements IVisor.PeticionBorrado
-    Public Event CerrandoForm(ByVal NombreFich As String) Implements IVisor.CerrandoForm
-    Public Event AdjuntarArchivo(nombre As String, origen As String) Implements IVisor.AdjuntarArchivo
-    Public Event AdjuntarVer(elem As AquaTool.Interfaces.IElemento) Implements IVisor.AdjuntarVer
-    Public Event Progreso(texto As String, inicio As Boolean) Implements IVisor.Progreso
+    Public Event CerrandoForm() Implements IVisor.CerrandoForm
+    Public Event AdjuntarArchivo(CodElemento As Integer, FileName As String) Implements IVisor.AdjuntarArchivo
+    Public Event AdjuntarVer(CodElemento As Integer) Implements IVisor.AdjuntarVer
+    Public Event Progreso(Valor As Integer, Maximo As Integer) Implements IVisor.Progreso
     Public Event ElementoSeleccionado(Origen As IVisor, CodElemento As Integer, Tooltip As String, PrimerDato As Integer) Implements IVisor.ElementoSeleccionado
     Public Event ElementoModificado(Origen As IVisor, codElemento As Integer) Implements AquaTool.Interfaces.IVisor.ElementoModificado
 

@@ -229,6 +229,18 @@ Namespace My
                 Me("VisorLeaf") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example/files/programas/aqt.ini")>  _
+        Public Property DireccionActualizaciones() As String
+            Get
+                Return CType(Me("DireccionActualizaciones"),String)
+            End Get
+            Set
+                Me("DireccionActualizaciones") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

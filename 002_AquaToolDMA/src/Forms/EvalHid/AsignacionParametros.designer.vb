@@ -31,7 +31,7 @@ Partial Class AsignacionParametros
         Me.cmbTipoModelo = New System.Windows.Forms.ComboBox()
         Me.lbSubcuencas = New System.Windows.Forms.ListBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.SubCuencaModelos1 = New AquaToolDMA.Forms.EvalHid.SubCuencaModelos()
+        Me.SubCuencaModelos1 = New AquaToolDMA.SubCuencaModelos()
         Me.SuspendLayout()
         '
         'btnAceptar

@@ -52,16 +52,16 @@ Public Class AsignacionParametros
                     ' A node code of -1 or lower disables the node filter, so every sub-basin of
                     ' the selected model type is listed.
                     If nudo.CodElemento > -1 Then
-                        lbSubcuencas.DataSource = lstSubcuencas.Where(Function(o) TryCast(o, SubCuenca).NudoDestino = nudo.CodElemento And TryCast(o, SubCuenca).SimGes.TipoModeloCca = tipoModelo.CodModelo).ToList()
+                        lbSubcuencas.DataSource = lstSubcuencas.Where(Function(o) TryCast(o, AquaTool.Elementos.SubCuenca).NudoDestino = nudo.CodElemento And TryCast(o, AquaTool.Elementos.SubCuenca).SimGes.TipoModeloCca = tipoModelo.CodModelo).ToList()
                     Else
-                        lbSubcuencas.DataSource = lstSubcuencas.Where(Function(o) TryCast(o, SubCuenca).SimGes.TipoModeloCca = tipoModelo.CodModelo).ToList()
+                        lbSubcuencas.DataSource = lstSubcuencas.Where(Function(o) TryCast(o, AquaTool.Elementos.SubCuenca).SimGes.TipoModeloCca = tipoModelo.CodModelo).ToList()
                     End If
                 Else
                     'Si es Nieve, tb
                     If nudo.CodElemento > -1 Then
-                        lbSubcuencas.DataSource = lstSubcuencas.Where(Function(o) TryCast(o, SubCuenca).NudoDestino = nudo.CodElemento And TryCast(o, SubCuenca).SimGes.TipoModeloNieve = tipoModelo.CodModelo).ToList()
+                        lbSubcuencas.DataSource = lstSubcuencas.Where(Function(o) TryCast(o, AquaTool.Elementos.SubCuenca).NudoDestino = nudo.CodElemento And TryCast(o, AquaTool.Elementos.SubCuenca).SimGes.TipoModeloNieve = tipoModelo.CodModelo).ToList()
                     Else
-                        lbSubcuencas.DataSource = lstSubcuencas.Where(Function(o) TryCast(o, SubCuenca).SimGes.TipoModeloNieve = tipoModelo.CodModelo).ToList()
+                        lbSubcuencas.DataSource = lstSubcuencas.Where(Function(o) TryCast(o, AquaTool.Elementos.SubCuenca).SimGes.TipoModeloNieve = tipoModelo.CodModelo).ToList()
                     End If
                 End If
                 ' Rebinding can leave an item selected, so the selection is cleared to make
@@ -79,10 +79,10 @@ Public Class AsignacionParametros
             ' Codes above 100 are parameters and codes below 100 are state variables. A code of
             ' exactly 100 goes into neither list.
             Dim listaParametros = (From p In _valoresDefecto Where p.CodParVar > 100
-                                  Select New SubCuenca.SimGesSubCuenca.Parametros With {.CodModelo = p.CodModelo, .CodPar = p.CodParVar, .Valor = p.Valor0, .Descripcion = p.Descripcion, .Nombre = p.Nombre, .Unidades = p.Unidades, .RowValoresDefecto = p}).ToList()
+                                  Select New AquaTool.Elementos.SubCuenca.SimGesSubCuenca.Parametros With {.CodModelo = p.CodModelo, .CodPar = p.CodParVar, .Valor = p.Valor0, .Descripcion = p.Descripcion, .Nombre = p.Nombre, .Unidades = p.Unidades, .RowValoresDefecto = p}).ToList()
 
             Dim listaVarEstado = (From p In _valoresDefecto Where p.CodParVar < 100
-                                Select New SubCuenca.SimGesSubCuenca.Parametros With {.CodModelo = p.CodModelo, .CodPar = p.CodParVar, .Valor = p.Valor0, .Descripcion = p.Descripcion, .Nombre = p.Nombre, .Unidades = p.Unidades, .RowValoresDefecto = p}).ToList()
+                                Select New AquaTool.Elementos.SubCuenca.SimGesSubCuenca.Parametros With {.CodModelo = p.CodModelo, .CodPar = p.CodParVar, .Valor = p.Valor0, .Descripcion = p.Descripcion, .Nombre = p.Nombre, .Unidades = p.Unidades, .RowValoresDefecto = p}).ToList()
 
             SubCuencaModelos1.ParametrosBindingSource.DataSource = listaParametros
             SubCuencaModelos1.VarEstadoBindingSource.DataSource = listaVarEstado
@@ -103,7 +103,7 @@ Public Class AsignacionParametros
         Me.Cursor = Cursors.WaitCursor
         'Actualizamos la tablaValores por defecto con la que haya en el control de subcuencas.
         _aqtData.UpdateValoresDefecto(_valoresDefecto)
-        For Each subCuencaSel As SubCuenca In lbSubcuencas.SelectedItems
+        For Each subCuencaSel As AquaTool.Elementos.SubCuenca In lbSubcuencas.SelectedItems
             ' The sub-basin is marked dirty even when none of its codes match a default.
             subCuencaSel.IsDirty = True
             ' Each default code is looked up in both the parameters and the state variables of the

@@ -839,6 +839,30 @@ Namespace My.Resources
             End Get
         End Property
         
+        Friend ReadOnly Property reproy1() As String
+            Get
+                Return ResourceManager.GetString("reproy1", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property reproy2() As String
+            Get
+                Return ResourceManager.GetString("reproy2", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property reproy3() As String
+            Get
+                Return ResourceManager.GetString("reproy3", resourceCulture)
+            End Get
+        End Property
+        
+        Friend ReadOnly Property reproy4() As String
+            Get
+                Return ResourceManager.GetString("reproy4", resourceCulture)
+            End Get
+        End Property
+        
         Friend ReadOnly Property srkErrorPunteo() As String
             Get
                 Return ResourceManager.GetString("srkErrorPunteo", resourceCulture)

@@ -1,0 +1,206 @@
+Imports System.Reflection
+Imports Xunit
+Imports AQTData
+Imports AquaToolDMA
+
+''' <summary>
+''' La ventana principal (002) con sus trabajos de proyecto: abrir un proyecto y mostrar sus
+''' visores, abrir otro en la misma sesión, guardar, pasar de un escenario a otro, la ventana de la
+''' licencia y el menú de herramientas externas. Los proyectos se hacen con la capa de datos, como
+''' los deja el programa; los manejadores de los menús se llaman como los llamaría el menú.
+''' </summary>
+Public Class MainPruebas
+    Implements IDisposable
+
+    Private ReadOnly _culturaUI As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentUICulture
+    Private ReadOnly _ventana As Main
+    Private ReadOnly _herramientas As String
+
+    Public Sub New()
+        ' Como MyApplication.OnInitialize al arrancar el programa: la cultura y el idioma guardado.
+        Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("es")
+        If CStr(Ajuste("Idioma")) = "" Then FijarAjuste("Idioma", "es")
+        _herramientas = CStr(Ajuste("HerramientasExternas"))
+        _ventana = New Main
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        FijarAjuste("HerramientasExternas", _herramientas)
+        _ventana.Dispose()
+        Threading.Thread.CurrentThread.CurrentUICulture = _culturaUI
+    End Sub
+
+#Region " Ayudas "
+
+    Private Shared ReadOnly Property Ajustes As Object
+        Get
+            Dim tipo As Type = GetType(Main).Assembly.GetType("AquaToolDMA.My.MySettings")
+            Return tipo.GetProperty("Default", BindingFlags.Public Or BindingFlags.Static).GetValue(Nothing)
+        End Get
+    End Property
+
+    Private Shared Function Ajuste(ByVal nombre As String) As Object
+        Return Ajustes.GetType.GetProperty(nombre).GetValue(Ajustes)
+    End Function
+
+    Private Shared Sub FijarAjuste(ByVal nombre As String, ByVal valor As Object)
+        Ajustes.GetType.GetProperty(nombre).SetValue(Ajustes, valor)
+    End Sub
+
+    ''' <summary>Un manejador o método privado de la ventana principal, como lo llama su menú.</summary>
+    Private Function Llamar(ByVal nombre As String, ParamArray argumentos() As Object) As Object
+        Dim metodo As MethodInfo = GetType(Main).GetMethod(nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
+        Try
+            Return metodo.Invoke(_ventana, argumentos)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Proyecto nuevo con su primer escenario y su carpeta: dos embalses, un nudo, una conducción
+    ''' del primer embalse al nudo y una demanda (o sólo un nudo si no es Completo).
+    ''' </summary>
+    Private Shared Function NuevoProyecto(Optional ByVal Completo As Boolean = True) As String
+        Dim datos As Data = Proyecto.Abrir()
+        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), datos.DameEscenarioActual.PathEscenario))
+        datos.NewEscElemRow(3, Data.TipoElemento.Nudo, "Nudo nº 1", 0, 0, 1)
+        If Completo Then
+            For Each cod In {1, 2}
+                datos.NewEscElemRow(cod, Data.TipoElemento.Embalse, "Embalse nº " & cod, 0, 0, cod)
+                datos.NewEmbalseRow(cod)
+            Next
+            datos.NewEscElemRow(4, Data.TipoElemento.Conduccion1, "Conducción tipo1 nº 1", 1, 3, 1)
+            datos.NewConduccionRow(4)
+            datos.NewEscElemRow(5, Data.TipoElemento.Demanda, "Demanda nº 1", 0, 0, 1)
+            datos.NewDemandaRow(5)
+        End If
+        Return datos.praBaseDatos
+    End Function
+
+    ''' <summary>Abre el proyecto y muestra sus ventanas, como Archivo › Abrir tras elegirlo.</summary>
+    Private Sub Abrir(ByVal archivo As String)
+        Assert.True(_ventana.AbrirProyecto(archivo, -1))
+        Llamar("MostrarVentanas")
+    End Sub
+
+    ''' <summary>Los elementos que lista el visor del esquema (sus nombres, por código).</summary>
+    Private Function ElementosDelVisor() As List(Of String)
+        Dim lista = CType(CType(_ventana.chVisor, Control).Controls.Find("lvElementos", True)(0), ListView)
+        Return (From it As ListViewItem In lista.Items Order By CInt(it.Text) Select it.SubItems(3).Text).ToList
+    End Function
+
+#End Region
+
+    <Fact>
+    Public Sub AbrirUnProyectoMuestraSusElementosEnLosVisores()
+        Dim archivo = NuevoProyecto()
+
+        Abrir(archivo)
+
+        Assert.Equal(archivo, _ventana.AqtData.praBaseDatos)
+        Assert.Equal(5, _ventana.Modelo.ElementosDelModelo.Count)
+        Assert.Equal({"Embalse nº 1", "Embalse nº 2", "Nudo nº 1", "Conducción tipo1 nº 1", "Demanda nº 1"}, ElementosDelVisor())
+        Assert.Equal({_ventana.chVisor, _ventana.chEsquema}, _ventana.Modelo.Visores)
+        Assert.True(_ventana.MainMenuStrip.Items("ModelosToolStripMenuItem").Enabled)
+        Assert.True(_ventana.AqtData.SinCambios)
+    End Sub
+
+    <Fact>
+    Public Sub AbrirOtroProyectoEnLaMismaSesionMuestraElNuevo()
+        Abrir(NuevoProyecto())
+        Assert.True(_ventana.CerrarProyecto(MsgBoxStyle.YesNo))
+        Dim segundo = NuevoProyecto(False)
+
+        ' La segunda vez que se muestran las ventanas (con el visor de mapas en la configuración).
+        Abrir(segundo)
+
+        Assert.Equal(segundo, _ventana.AqtData.praBaseDatos)
+        Assert.Equal({"Nudo nº 1"}, ElementosDelVisor())
+        ' Cada visor se registra una vez, por muchas veces que se abra un proyecto.
+        Assert.Equal(2, _ventana.Modelo.Visores.Count)
+    End Sub
+
+    <Fact>
+    Public Sub GuardarEscribeElEsquemaYLaCopiaDelProyecto()
+        Dim archivo = NuevoProyecto()
+        Abrir(archivo)
+        ' Un cambio de nombre en el esquema, como el que hace la ventana principal tras editar.
+        _ventana.chVisor.SeleccionarCentrar(1)
+        _ventana.chVisor.NombreElemento = "Embalse Alto"
+        _ventana.AqtData.SinCambios = False
+        IO.File.Delete(archivo & ".bak")
+
+        Llamar("SaveToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+
+        Assert.True(_ventana.AqtData.SinCambios)
+        Assert.True(IO.File.Exists(archivo & ".bak"))
+        Dim esquema = IO.Path.Combine(IO.Path.GetDirectoryName(archivo), _ventana.AqtData.praPathEscenario.TrimEnd("\"c), _ventana.AqtData.praTopologia)
+        Dim elementos = XElement.Load(esquema).Elements("Elemento").ToList
+        Assert.Equal(5, elementos.Count)
+        Assert.Equal("Embalse Alto", elementos.First(Function(e) CInt(e.@Codigo) = 1).@Nombre)
+    End Sub
+
+    <Fact>
+    Public Sub AbrirOtroEscenarioCargaSusElementosYVolverAlPrimeroTambien()
+        Dim archivo = NuevoProyecto()
+        Abrir(archivo)
+        Dim primero As AQTDataSet.EscenarioRow = _ventana.AqtData.DameEscenarioActual
+        ' Un escenario a partir del primero, como Archivo › Nuevo › Escenario, con un nudo más.
+        Dim segundo As AQTDataSet.EscenarioRow = _ventana.AqtData.CrearDesdeEscenario(archivo, primero)
+        _ventana.AqtData.praCodEscenario = segundo.CodEscenario
+        _ventana.AqtData.NewEscElemRow(6, Data.TipoElemento.Nudo, "Nudo nº 2", 0, 0, 2)
+        _ventana.AqtData.BorrarVariablesEstado()
+        _ventana.Modelo.ElementosDelModelo.Clear()
+
+        Assert.True(_ventana.AbrirEscenario(archivo, segundo))
+        Llamar("MostrarVentanas")
+        Assert.Equal(segundo.CodEscenario, _ventana.AqtData.praCodEscenario)
+        Assert.Equal(6, _ventana.Modelo.ElementosDelModelo.Count)
+        Assert.Contains("Nudo nº 2", ElementosDelVisor())
+
+        _ventana.AqtData.BorrarVariablesEstado()
+        _ventana.Modelo.ElementosDelModelo.Clear()
+        Assert.True(_ventana.AbrirEscenario(archivo, primero))
+        Llamar("MostrarVentanas")
+        Assert.Equal(primero.CodEscenario, _ventana.AqtData.praCodEscenario)
+        Assert.Equal(5, _ventana.Modelo.ElementosDelModelo.Count)
+        Assert.DoesNotContain("Nudo nº 2", ElementosDelVisor())
+    End Sub
+
+    <Fact>
+    Public Sub LaLicenciaRechazaUnosDatosQueNoTieneElArchivoDeLicencias()
+        Using ventana As New Licencia
+            ventana.Nombre = "Usuario de prueba"
+            ventana.Nif = "00000000T"
+            ventana.Email = "prueba@example.org"
+            ventana.Codigo = ""
+            Assert.False(ventana.DatosValidos())
+
+            ventana.Codigo = "123456"
+            Assert.False(ventana.DatosValidos())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ElMenuHerramientasSeRehaceConLasHerramientasQueGuardaSuEditor()
+        Dim guardadas As String = "<HerramientasDataSet xmlns=""http://tempuri.org/HerramientasExternas.xsd"">" &
+            "<Herramientas><Titulo>Importador datos</Titulo><Comando>aqtImportDatos.exe</Comando><Proyecto>true</Proyecto><Escenario>true</Escenario></Herramientas>" &
+            "<Herramientas><Comando>sin_titulo.exe</Comando></Herramientas>" &
+            "<Herramientas><Titulo>Gráficos</Titulo><Comando>/usr/bin/graficos</Comando><NumeroElemento>true</NumeroElemento></Herramientas>" &
+            "</HerramientasDataSet>"
+        Dim editor As New HerramientasExternas
+        editor.Cargar(guardadas)
+        ' Aceptar en el editor guarda la lista sin las filas que no tendrían entrada en el menú.
+        FijarAjuste("HerramientasExternas", editor.Guardar())
+        Dim menu = CType(_ventana.MainMenuStrip.Items("ToolsMenu"), ToolStripMenuItem)
+        Dim fijas As Integer = menu.DropDownItems.Count
+
+        Llamar("ToolsMenu_DropDownOpening", Nothing, EventArgs.Empty)
+        Llamar("ToolsMenu_DropDownOpening", Nothing, EventArgs.Empty)
+
+        Dim nuevas = menu.DropDownItems.Cast(Of ToolStripItem).Skip(fijas).Select(Function(i) i.Text).ToList
+        Assert.Equal({"Importador datos", "Gráficos"}, nuevas)
+    End Sub
+
+End Class
