@@ -1,0 +1,80 @@
+Imports Xunit
+Imports AQTData
+
+''' <summary>
+''' El programa exTopo (006): exporta el esquema de un escenario a SVG cuando se le da la línea de
+''' órdenes XML (ArchivoProy, Escenario, Oculto) con que se lanza.
+''' </summary>
+Public Class ExTopoPruebas
+
+    ''' <summary>
+    ''' Proyecto con un nudo, un embalse, una demanda, una conducción del embalse al nudo y una
+    ''' aportación al embalse, cada uno con su posición en GIS_Elementos (y sus vértices en
+    ''' GIS_Puntos los que son líneas), y la carpeta del escenario hecha.
+    ''' </summary>
+    Private Shared Function ProyectoDibujado() As Data
+        Dim datos As Data = Proyecto.Abrir()
+        datos.NewEscElemRow(1, Data.TipoElemento.Nudo, "Nudo Norte", 0, 0, 1)
+        datos.NewEscElemRow(2, Data.TipoElemento.Embalse, "Embalse Alto", 0, 0, 2)
+        datos.NewEmbalseRow(2)
+        datos.NewEscElemRow(3, Data.TipoElemento.Demanda, "Riego Vega", 0, 0, 3)
+        datos.NewDemandaRow(3)
+        datos.NewEscElemRow(4, Data.TipoElemento.Conduccion1, "Canal Bajo", 2, 1, 4)
+        datos.NewConduccionRow(4)
+        datos.NewEscElemRow(5, Data.TipoElemento.Aportacion, "Río Claro", 0, 2, 5)
+        datos.NewAportacionRow(5)
+        datos.NewGis_ElementosRow(1, 100, -100, 2, 2, -1, 0, 1, 1, True, -1, False, -1, -1, False)
+        datos.NewGis_ElementosRow(2, 50, -50, 2, 2, -1, 0, 1, 1, True, -1, False, -1, -1, False)
+        datos.NewGis_ElementosRow(3, 150, -60, 2, 2, -1, 0, 1, 1, True, -1, False, -1, -1, False)
+        datos.NewGis_ElementosRow(4, 75, -75, 2, 2, -1, 0, 1, 1, True, -1, False, -1, -1, False)
+        datos.NewGis_PuntosRow(4, 50, -50, 0, 1)
+        datos.NewGis_PuntosRow(4, 100, -100, 1, 1)
+        datos.NewGis_ElementosRow(5, 20, -20, 2, 2, -1, 0, 1, 1, True, -1, False, -1, -1, False)
+        datos.NewGis_PuntosRow(5, 20, -20, 0, 1)
+        datos.NewGis_PuntosRow(5, 50, -50, 1, 1)
+        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), "escenario001"))
+        Return datos
+    End Function
+
+    ''' <summary>
+    ''' Lanza exTopo como lo lanza la ventana principal, espera a que acabe y devuelve lo que ha
+    ''' escrito en la salida de errores.
+    ''' </summary>
+    Private Shared Function LanzaExTopo(ByVal argumentos As String) As String
+        Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "exTopo.exe")
+        Using proceso As Process = Process.Start(New ProcessStartInfo(exe, argumentos) With {.UseShellExecute = False, .RedirectStandardError = True})
+            Dim errores As Threading.Tasks.Task(Of String) = proceso.StandardError.ReadToEndAsync()
+            If Not proceso.WaitForExit(120000) Then
+                proceso.Kill()
+                Throw New TimeoutException("exTopo no ha terminado")
+            End If
+            Return "salida " & proceso.ExitCode & ": " & errores.Result
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub ExportaElEsquemaDelEscenarioASvg()
+        Dim datos As Data = ProyectoDibujado()
+
+        Dim salida As String = LanzaExTopo("<Comandos><ArchivoProy>" & datos.praBaseDatos & "</ArchivoProy><Escenario>" & datos.praCodEscenario &
+                    "</Escenario><Oculto>True</Oculto></Comandos>")
+
+        Dim svg As String = IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), "escenario001", "Esquema.svg")
+        Assert.True(IO.File.Exists(svg), "no se ha escrito " & svg & " (" & salida & ")")
+        Dim doc As XDocument = XDocument.Load(svg)
+        Dim ns As XNamespace = "http://www.w3.org/2000/svg"
+        Dim ids = doc.Descendants(ns + "g").Select(Function(g) CStr(g.Attribute("id"))).ToList()
+        For Each id As String In {"Nudos", "Embalses", "Demandas", "Conducciones1", "Aportaciones", "Nudo1", "Embalse2", "Demanda3", "Conduccion1_4", "Aportacion_5", "Leyenda", "Logo"}
+            Assert.Contains(id, ids)
+        Next
+        Dim textos = doc.Descendants(ns + "tspan").Select(Function(t) t.Value).ToList()
+        For Each nombre As String In {"Nudo Norte", "Embalse Alto", "Riego Vega", "Canal Bajo", "Río Claro"}
+            Assert.Contains(nombre, textos)
+        Next
+        ' La conducción va del embalse (50, 50) al nudo (100, 100): Y cambia de signo en el SVG.
+        Dim trazado As String = doc.Descendants(ns + "path").First(Function(p) CStr(p.Attribute("id")) = "path_4").Attribute("d").Value
+        Assert.Contains("50, 50", trazado)
+        Assert.Contains("100, 100", trazado)
+    End Sub
+
+End Class
