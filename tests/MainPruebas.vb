@@ -101,7 +101,7 @@ Public Class MainPruebas
         Assert.Equal(archivo, _ventana.AqtData.praBaseDatos)
         Assert.Equal(5, _ventana.Modelo.ElementosDelModelo.Count)
         Assert.Equal({"Embalse nº 1", "Embalse nº 2", "Nudo nº 1", "Conducción tipo1 nº 1", "Demanda nº 1"}, ElementosDelVisor())
-        Assert.Equal({_ventana.chVisor, _ventana.chEsquema}, _ventana.Modelo.Visores)
+        Assert.Equal({_ventana.chVisor, _ventana.chEsquema, _ventana.chVisorDotspatial, _ventana.chVisorSVG}, _ventana.Modelo.Visores)
         Assert.True(_ventana.MainMenuStrip.Items("ModelosToolStripMenuItem").Enabled)
         Assert.True(_ventana.AqtData.SinCambios)
     End Sub
@@ -118,7 +118,7 @@ Public Class MainPruebas
         Assert.Equal(segundo, _ventana.AqtData.praBaseDatos)
         Assert.Equal({"Nudo nº 1"}, ElementosDelVisor())
         ' Cada visor se registra una vez, por muchas veces que se abra un proyecto.
-        Assert.Equal(2, _ventana.Modelo.Visores.Count)
+        Assert.Equal(4, _ventana.Modelo.Visores.Count)
     End Sub
 
     <Fact>

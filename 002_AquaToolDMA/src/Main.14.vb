@@ -76,6 +76,7 @@ Partial Public Class Main
     End Sub
 
     Private Sub MapsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MapsToolStripMenuItem.Click
+        If chVisorMaps Is Nothing Then chVisorMaps = New VisorMaps
         tdVisorGoogle.Open()
         If tdVisorGoogle.Controls.Count = 0 Then
             tdVisorGoogle.Controls.Add(chVisorMaps)
@@ -84,7 +85,7 @@ Partial Public Class Main
         chVisorMaps.Main = Me
         chVisorMaps.ListaElementos = Me.Modelo.ElementosDelModelo
         Me.chVisorMaps.AbrirArchivo("")
-        Me.Modelo.Visores.Add(chVisorMaps)
+        If Not Me.Modelo.Visores.Contains(chVisorMaps) Then Me.Modelo.Visores.Add(chVisorMaps)
     End Sub
 
     Private Sub EstablecerTipoModelo()

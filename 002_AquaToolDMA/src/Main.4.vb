@@ -470,6 +470,22 @@ Partial Public Class Main
         If Not Modelo.Visores.Contains(chVisor) Then Modelo.Visores.Add(chVisor)
         If Not Modelo.Visores.Contains(chEsquema) Then Modelo.Visores.Add(chEsquema)
 
+        ' Visores que piden los ajustes: SIG (DotSpatial) y SVG.
+        If My.Settings.VisorGis Then
+            If chVisorDotspatial Is Nothing Then chVisorDotspatial = New VisorDotspatial.VisorDot
+            If tdGis.Controls.Count = 0 Then tdGis.Controls.Add(chVisorDotspatial) : tdGis.Controls(0).Dock = DockStyle.Fill
+            chVisorDotspatial.Main = Me
+            chVisorDotspatial.ListaElementos = Modelo.ElementosDelModelo
+            If Not Modelo.Visores.Contains(chVisorDotspatial) Then Modelo.Visores.Add(chVisorDotspatial)
+        End If
+        If My.Settings.VisorSVG Then
+            If chVisorSVG Is Nothing Then chVisorSVG = New VisorSVG.VisorSVG
+            If tdVisorSVG.Controls.Count = 0 Then tdVisorSVG.Controls.Add(chVisorSVG) : tdVisorSVG.Controls(0).Dock = DockStyle.Fill
+            chVisorSVG.Main = Me
+            chVisorSVG.ListaElementos = Modelo.ElementosDelModelo
+            If Not Modelo.Visores.Contains(chVisorSVG) Then Modelo.Visores.Add(chVisorSVG)
+        End If
+
         ActualizarPropertyGrid(-1)
 
         m_ChildFormNumber += 1
