@@ -145,7 +145,7 @@ Partial Class OpcionesCalidad
         '
         'ModTemperCheckBox
         '
-        Me.ModTemperCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.MC_DatosGeneralesBindingSource, "ModTemper", True))
+        Me.ModTemperCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.MC_DatosGeneralesBindingSource, "ModTemper", True))
         resources.ApplyResources(Me.ModTemperCheckBox, "ModTemperCheckBox")
         Me.ModTemperCheckBox.Name = "ModTemperCheckBox"
         '

@@ -8,6 +8,7 @@ Imports System.ComponentModel
 <ToolboxItem(False)>
 Public Class DockContainer
     Inherits ContainerControl
+    Implements ISupportInitialize
 
     Private _disposicion As SplitLayoutSystem
 
@@ -32,6 +33,12 @@ Public Class DockContainer
     Friend Sub Recolocar()
         If _disposicion Is Nothing Then Return
         Me.Visible = _disposicion.TieneAbiertas
+    End Sub
+
+    Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+    End Sub
+
+    Public Sub EndInit() Implements ISupportInitialize.EndInit
     End Sub
 
 End Class

@@ -20,6 +20,7 @@ End Enum
 <ToolboxItem(False)>
 Public Class DockControl
     Inherits UserControl
+    Implements ISupportInitialize
 
     Private _abierta As Boolean = True
     Friend Disposicion As ControlLayoutSystem
@@ -83,6 +84,12 @@ Public Class DockControl
     Protected Overrides Sub OnTextChanged(e As EventArgs)
         MyBase.OnTextChanged(e)
         If Pagina IsNot Nothing Then Pagina.Text = Me.Text
+    End Sub
+
+    Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+    End Sub
+
+    Public Sub EndInit() Implements ISupportInitialize.EndInit
     End Sub
 
 End Class

@@ -1,0 +1,340 @@
+Imports System.Reflection
+Imports Xunit
+Imports AQTData
+Imports AquaTool.Elementos
+
+''' <summary>
+''' Las ventanas de los elementos y de las opciones (002): se abren con sus recursos, y su Aceptar
+''' deja lo cambiado en el elemento, que Modelo.Guardar escribe en el proyecto. Cada ventana se
+''' prepara como la prepara la rutina Editar… de Main y se muestra sin modal (Show), para que la
+''' prueba pueda seguir; Aceptar se pulsa con PerformClick, con el foco ya en el botón.
+''' </summary>
+Public Class VentanasPruebas
+
+#Region " Ayudas "
+
+    ''' <summary>Proyecto con un nudo (1), otro (2) y los elementos que pida cada prueba.</summary>
+    Private Shared Function ProyectoConNudos() As Data
+        Dim datos As Data = Proyecto.Abrir()
+        datos.NewEscElemRow(1, Data.TipoElemento.Nudo, "Nudo 1", 0, 0, 1)
+        datos.NewEscElemRow(2, Data.TipoElemento.Nudo, "Nudo 2", 0, 0, 2)
+        Return datos
+    End Function
+
+    ''' <summary>Las filas que crea Main.NewConduccion1 para una conducción de tipo 1.</summary>
+    Private Shared Sub NuevaConduccion1(ByVal datos As Data, ByVal cod As Integer)
+        datos.NewEscElemRow(cod, Data.TipoElemento.Conduccion1, "Conducción " & cod, 1, 2, 1)
+        datos.NewConduccionRow(cod)
+        datos.NewConduccionCaudalMaximo(cod)
+        datos.NewConduccionCaudalMinimo(cod)
+        datos.NewConduccionMC_DGRow(cod)
+    End Sub
+
+    Private Shared Function Modelo(ByVal datos As Data) As Modelo
+        Dim m As New Modelo(datos)
+        m.CargaListaElementos(-1)
+        Return m
+    End Function
+
+    ''' <summary>Un control o componente de la ventana (los del diseñador son Friend).</summary>
+    Private Shared Function Ctl(ByVal ventana As Form, ByVal nombre As String) As Object
+        Dim t As Type = ventana.GetType()
+        While t IsNot Nothing
+            Dim f As FieldInfo = t.GetField("_" & nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
+            If f Is Nothing Then f = t.GetField(nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.DeclaredOnly)
+            If f IsNot Nothing Then Return f.GetValue(ventana)
+            t = t.BaseType
+        End While
+        Throw New MissingFieldException(ventana.GetType().Name, nombre)
+    End Function
+
+    ''' <summary>Escribe en un cuadro como el usuario: foco, texto y el foco sale (valida).</summary>
+    Private Shared Sub Escribir(ByVal ventana As Form, ByVal cuadro As Control, ByVal texto As String)
+        cuadro.Focus()
+        cuadro.Text = texto
+        ventana.ValidateChildren()
+    End Sub
+
+    Private Shared Sub Aceptar(ByVal ventana As Form, ByVal boton As Button)
+        boton.Focus()
+        ventana.ValidateChildren()
+        boton.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' La instancia por defecto de Main (Main.AqtData en las ventanas) con el proyecto de la prueba,
+    ''' como la deja Main al abrirlo.
+    ''' </summary>
+    Private Shared Sub VentanaPrincipalCon(ByVal datos As Data, ByVal m As Modelo)
+        Dim principal As New AquaToolDMA.Main
+        principal.AqtData = datos
+        principal.Modelo = m
+        Dim formularios As Object = GetType(AquaToolDMA.Main).Assembly.GetType("AquaToolDMA.My.MyProject") _
+            .GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        formularios.GetType().GetField("m_Main").SetValue(formularios, principal)
+    End Sub
+
+#End Region
+
+    ''' <summary>Cada ventana se crea con sus recursos incrustados y se muestra.</summary>
+    <Theory>
+    <InlineData("Nudo")> <InlineData("Acuifero1")> <InlineData("Acuifero4")> <InlineData("Acuifero7")>
+    <InlineData("Acuifero8")> <InlineData("Acuifero11")> <InlineData("AcuiferosTipos")> <InlineData("Aportacion")>
+    <InlineData("AportacionSeries")> <InlineData("SubCuenca")> <InlineData("BombeoAdicional")> <InlineData("CentralHidro")>
+    <InlineData("Conduccion1")> <InlineData("Conduccion2")> <InlineData("Conduccion3")> <InlineData("CurvasModulacion")>
+    <InlineData("CurvasModulacionAdd")> <InlineData("Demanda")> <InlineData("Embalse")> <InlineData("Recarga")>
+    <InlineData("Retorno")> <InlineData("Toma")> <InlineData("IndicAlarma")> <InlineData("ReglasOperacion")>
+    <InlineData("ReglasOperacionEditar")> <InlineData("BuscarElemento")> <InlineData("NuevoProyecto")>
+    <InlineData("NuevoProyectoEscenario")> <InlineData("OpcionesCalidad")> <InlineData("OpcionesProyecto")>
+    <InlineData("ParametrosEvalHid")> <InlineData("ParametrosOptiGes")> <InlineData("SeleccionarEscenario")>
+    <InlineData("SimRiskAportPrevias")> <InlineData("SimRiskDatosEstadisticos")> <InlineData("SimRiskVolInicialesAcuiferos")>
+    <InlineData("SimRiskVolInicialesEmbalses")> <InlineData("DatosRestriccionSimRisk")> <InlineData("ConfiguracionVisores")>
+    <InlineData("OpcionesSimRisk")> <InlineData("Forms.EvalHid.AsignacionParametros")>
+    Public Sub LaVentanaSeAbreConSusTextos(ByVal nombre As String)
+        Dim tipo As Type = GetType(AquaToolDMA.Nudo).Assembly.GetType("AquaToolDMA." & nombre, True)
+        Using ventana As Form = CType(Activator.CreateInstance(tipo), Form)
+            Assert.False(String.IsNullOrEmpty(ventana.Text))
+            Assert.True(ventana.ClientSize.Width > 100 AndAlso ventana.ClientSize.Height > 60)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NudoAceptarCambiaElNombreDelElemento()
+        Dim datos As Data = ProyectoConNudos()
+        Dim m As Modelo = Modelo(datos)
+        m.ElementosDelModelo(1).IsDirty = True
+        Using ventana As New AquaToolDMA.Nudo
+            ventana.fc = CType(m.ElementosDelModelo(1), Nudo)
+            ventana.Elemento = datos.DameEscElemRow(1)
+            ventana.Show()
+            Escribir(ventana, Ctl(ventana, "txtNombre"), "Nudo de cabecera")
+            Aceptar(ventana, Ctl(ventana, "btnAceptar"))
+            Assert.Equal(DialogResult.OK, ventana.DialogResult)
+            Assert.Equal("Nudo de cabecera", m.ElementosDelModelo(1).Nombre)
+            ' Como EditarNudo al aceptar: la fila del escenario, con el nombre de la ventana.
+            datos.UpdateEscElemRow(ventana.Elemento)
+        End Using
+        Assert.Equal("Nudo de cabecera", Modelo(datos).ElementosDelModelo(1).Nombre)
+    End Sub
+
+    <Fact>
+    Public Sub EmbalseAceptarGuardaElVolumenInicial()
+        Dim datos As Data = ProyectoConNudos()
+        datos.NewEscElemRow(3, Data.TipoElemento.Embalse, "Embalse 3", 0, 0, 1)
+        datos.NewEmbalseRow(3)
+        datos.NewEmbalseVolumenMaximo(3)
+        datos.NewEmbalseVolumenMinimo(3)
+        datos.NewEmbalseVolumenObjetivo(3)
+        datos.NewEmbalseGeometria(3)
+        datos.NewEmbalseTasaEvaporacion(3)
+        Dim m As Modelo = Modelo(datos)
+        m.ListaAcuiferos = datos.DameListaAcuiferos()
+        m.ElementosDelModelo(3).IsDirty = True
+        Using ventana As New AquaToolDMA.Embalse
+            ventana.EsOptiGes = False
+            ventana.EsSimGes = True
+            ventana.fb = m.ElementosDelModelo(3)
+            Ctl(ventana, "tdSimges").Open()
+            ventana.Show()
+            Escribir(ventana, Ctl(ventana, "txtaVInicial"), "12.5")
+            ' Sin DialogResult: mostrada sin modal, Mono vuelve a validar al cerrar, y los
+            ' desplegables de aportación y acción, vacíos en este proyecto, no dejan cerrar.
+            Aceptar(ventana, Ctl(ventana, "btnAceptar"))
+            Assert.Equal(12.5F, CType(ventana.fb, Embalse).SimGes.aVInicial)
+        End Using
+        m.Guardar()
+        Assert.Equal(12.5F, CType(Modelo(datos).ElementosDelModelo(3), Embalse).SimGes.aVInicial)
+    End Sub
+
+    ''' <summary>
+    ''' Conducción tipo 1 (SimGes): el tipo de coste, el volumen máximo anual limitado, la acción de
+    ''' la regla de operación y un caudal máximo mensual pasan por Aceptar al elemento y al proyecto.
+    ''' </summary>
+    <Fact>
+    Public Sub Conduccion1AceptarGuardaCosteVolumenReglaYCaudal()
+        Dim datos As Data = ProyectoConNudos()
+        NuevaConduccion1(datos, 3)
+        Dim m As Modelo = Modelo(datos)
+        m.ElementosDelModelo(3).IsDirty = True
+        Using ventana As New AquaToolDMA.Conduccion1
+            ventana.EsOptiGes = False
+            ventana.EsGesCal = False
+            ventana.Conduccion = CType(m.ElementosDelModelo(3), Conduccion)
+            ventana.ListaIndicadores = datos.DameListaIndicadores()
+            Ctl(ventana, "tdOptiges").Close()
+            Ctl(ventana, "tdCalidad").Close()
+            Ctl(ventana, "tdSimGes").Open()
+            ventana.Show()
+            Assert.True(Ctl(ventana, "rbCoste1").Checked)
+            Assert.False(Ctl(ventana, "txtgtCosteFlujo").Enabled)
+            Ctl(ventana, "rbCoste3").Checked = True
+            Assert.True(Ctl(ventana, "txtgtCosteFlujo").Enabled)
+            Escribir(ventana, Ctl(ventana, "txtgtCosteFlujo"), "7.5")
+            Ctl(ventana, "rbLimitado").Checked = True
+            Escribir(ventana, Ctl(ventana, "txtVMaxAnual"), "100")
+            Ctl(ventana, "rbCaudalMinimoMensual").Checked = True
+            Dim rejilla As DataGridView = Ctl(ventana, "dwCaudalMaximo")
+            rejilla.Rows(1).Cells(1).Value = 4.5F
+            Aceptar(ventana, Ctl(ventana, "btnAceptar"))
+            Assert.Equal(DialogResult.OK, ventana.DialogResult)
+            Assert.Equal("Conducción 3", ventana.Conduccion.Nombre)
+        End Using
+        m.Guardar()
+        Dim c As Conduccion = CType(Modelo(datos).ElementosDelModelo(3), Conduccion)
+        Assert.Equal(Conduccion.SimGesConduccion.eCosteFlujo.Coste_Elección, c.SimGes.gtIndCosteFlujo)
+        Assert.Equal(7.5F, c.SimGes.gtCosteFlujo)
+        Assert.Equal(100.0F, c.SimGes.gtVMaxAnual.Value)
+        Assert.Equal(Conduccion.SimGesConduccion.eAccionIndicador.Mínimo_Mensual, c.SimGes.gtAccIndA)
+        ' La fila 1 de la rejilla es noviembre: el año hidrológico empieza en octubre.
+        Assert.Equal(4.5F, c.SimGes.CaudalMaximo.Noviembre)
+    End Sub
+
+    ''' <summary>Volver a ilimitado deja el volumen máximo anual sin valor y el cuadro apagado.</summary>
+    <Fact>
+    Public Sub Conduccion1IlimitadoQuitaElVolumenMaximoAnual()
+        Dim datos As Data = ProyectoConNudos()
+        NuevaConduccion1(datos, 3)
+        Dim m As Modelo = Modelo(datos)
+        Dim c As Conduccion = CType(m.ElementosDelModelo(3), Conduccion)
+        c.SimGes.gtVMaxAnual = 50
+        Using ventana As New AquaToolDMA.Conduccion1
+            ventana.Conduccion = c
+            Ctl(ventana, "tdSimGes").Open()
+            ventana.Show()
+            Assert.True(Ctl(ventana, "rbLimitado").Checked)
+            Assert.True(Ctl(ventana, "txtVMaxAnual").Enabled)
+            Ctl(ventana, "rbIlimitado").Checked = True
+            Assert.False(Ctl(ventana, "txtVMaxAnual").Enabled)
+            Assert.False(c.SimGes.gtVMaxAnual.HasValue)
+            Aceptar(ventana, Ctl(ventana, "btnAceptar"))
+        End Using
+        Assert.False(c.SimGes.gtVMaxAnual.HasValue)
+    End Sub
+
+    ''' <summary>
+    ''' En OptiGes los caudales van a las rejillas de su pestaña, el coste por meses del tramo sólo se
+    ''' edita con coste de usuario, y los niveles escriben la etiqueta del nivel siguiente.
+    ''' </summary>
+    <Fact>
+    Public Sub Conduccion1EnOptiGesUsaSusRejillasYElCosteDelTramo()
+        Dim datos As Data = ProyectoConNudos()
+        NuevaConduccion1(datos, 3)
+        datos.NewConduccionCosteTramo(3)
+        Dim m As Modelo = Modelo(datos)
+        Dim c As Conduccion = CType(m.ElementosDelModelo(3), Conduccion)
+        Using ventana As New AquaToolDMA.Conduccion1
+            ventana.EsOptiGes = True
+            ventana.Conduccion = c
+            ventana.CosteTramo = datos.DameCosteTramoConduccion(3)
+            Ctl(ventana, "tdSimGes").Close()
+            Ctl(ventana, "tdOptiges").Open()
+            ventana.Show()
+            Assert.Equal("OptiGes", Ctl(ventana, "tdSimGes").Text)
+            Assert.Equal(12, Ctl(ventana, "dwOptCaudalMaximo").Rows.Count)
+            Assert.Null(Ctl(ventana, "dwCaudalMaximo").DataSource)
+            Assert.Equal(12, Ctl(ventana, "dwCosteTramo").Rows.Count)
+            Assert.False(Ctl(ventana, "dwCosteTramo").Enabled)
+            Ctl(ventana, "rbCosteUsuario").Checked = True
+            Assert.True(Ctl(ventana, "dwCosteTramo").Enabled)
+            Assert.Equal(Conduccion.SimGesConduccion.eCosteFlujo.Coste_Elección, c.SimGes.gtIndCosteFlujo)
+            Ctl(ventana, "txtOP_N1").Text = "40"
+            Assert.Contains("40", Ctl(ventana, "lblNivel2").Text)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Conduccion3.DatosGenerales pasa a la fila 0 el estado de los controles (seSimula y la fórmula
+    ''' hidráulica): la lectura que se enmendó (Rows(0) → Item(0)).
+    ''' </summary>
+    <Fact>
+    Public Sub Conduccion3DatosGeneralesEscribeLaFila()
+        Dim tabla As New AQTDataSet.MC_DGConduccionesDataTable
+        Dim fila As AQTDataSet.MC_DGConduccionesRow = tabla.NewMC_DGConduccionesRow()
+        For Each col As DataColumn In tabla.Columns
+            If col.DataType Is GetType(Boolean) Then fila(col) = False
+            If col.DataType Is GetType(Integer) OrElse col.DataType Is GetType(Single) OrElse col.DataType Is GetType(Double) OrElse col.DataType Is GetType(Short) Then fila(col) = 0
+        Next
+        fila.seSimula = 1
+        fila.FormHidraul = 1
+        fila.SimulaContDifusa = False
+        tabla.Rows.Add(fila)
+        Using ventana As New AquaToolDMA.Conduccion3
+            ventana.DatosGenerales = tabla
+            Assert.True(Ctl(ventana, "rbSimu3").Checked)
+            Assert.True(Ctl(ventana, "rbMetManning").Checked)
+            Ctl(ventana, "rbSimu1").Checked = True
+            Ctl(ventana, "rbRelPotenciales").Checked = True
+            Ctl(ventana, "chkSimula").Checked = True
+            Dim leida As AQTDataSet.MC_DGConduccionesDataTable = ventana.DatosGenerales
+            Assert.Equal(2, CInt(leida(0).seSimula))
+            Assert.Equal(2, CInt(leida(0).FormHidraul))
+            Assert.True(leida(0).SimulaContDifusa)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' La curva nueva se guarda en el proyecto y la ventana deja en su fila el id que le da la base
+    ''' de datos, que es el que lee CurvasModulacion para asignarla.
+    ''' </summary>
+    <Fact>
+    Public Sub CurvasModulacionAddGuardaLaCurvaConSuId()
+        Dim datos As Data = ProyectoConNudos()
+        datos.NuevoEscenarioCalidad(datos.praCodEscenario)
+        VentanaPrincipalCon(datos, Modelo(datos))
+        Dim antes As Integer = datos.DameCurvasEscenario().Rows.Count
+        Using ventana As New AquaToolDMA.CurvasModulacionAdd
+            ventana.Show()
+            Dim rejilla As DataGridView = Ctl(ventana, "dwCurva")
+            rejilla.Rows(0).Cells(0).Value = "Riego"
+            rejilla.Rows(0).Cells(4).Value = 0.5F
+            Aceptar(ventana, Ctl(ventana, "OK_Button"))
+            Assert.Equal(DialogResult.OK, ventana.DialogResult)
+            Dim id As Integer = CInt(CType(Ctl(ventana, "MCcurvasModulacionBindingSource").Current, DataRowView)("id"))
+            Dim curva As AQTDataSet.MC_curvasModulacionRow = datos.DameCurvasEscenario().Single(Function(c) c.id = id)
+            Assert.Equal("Riego", curva.NomCurva)
+            Assert.Equal(0.5F, CSng(curva.ene))
+            Assert.Equal(1.0F, CSng(curva.oct))
+        End Using
+        Assert.Equal(antes + 1, datos.DameCurvasEscenario().Rows.Count)
+    End Sub
+
+    ''' <summary>
+    ''' Parámetros de SimRisk sin ejecutar, como los abre Main: Aceptar deja en la fila del escenario
+    ''' el mes y el año de inicio; Main la guarda al volver.
+    ''' </summary>
+    <Fact>
+    Public Sub OpcionesSimRiskAceptarDejaElInicioEnLaFila()
+        Dim datos As Data = ProyectoConNudos()
+        VentanaPrincipalCon(datos, Modelo(datos))
+        Dim tabla As AQTDataSet.ArchivosSimulacionDataTable = datos.DameArchivosSimulacion()
+        Using ventana As New AquaToolDMA.OpcionesSimRisk
+            ventana.Ejecutar = False
+            ventana.ArchivosSimulacion = tabla
+            ventana.Show()
+            Escribir(ventana, Ctl(ventana, "txtMesInicio"), "10")
+            Escribir(ventana, Ctl(ventana, "txtAnioInicio"), "1995")
+            Aceptar(ventana, Ctl(ventana, "btnAceptar"))
+            Assert.Equal(DialogResult.OK, ventana.DialogResult)
+        End Using
+        Assert.True(datos.UpdateArchivosSimulacion(tabla))
+        Dim fila As AQTDataSet.ArchivosSimulacionRow = datos.DameArchivosSimulacion()(0)
+        Assert.Equal(10, fila.RKMesInicioSimulacion)
+        Assert.Equal(1995, fila.RKAnioInicioSimulacion)
+    End Sub
+
+    ''' <summary>Un escenario sin fila de archivos de simulación recibe una suya.</summary>
+    <Fact>
+    Public Sub OpcionesSimRiskDaFilaAlEscenarioQueNoLaTiene()
+        Dim datos As Data = ProyectoConNudos()
+        VentanaPrincipalCon(datos, Modelo(datos))
+        Dim tabla As New AQTDataSet.ArchivosSimulacionDataTable
+        Using ventana As New AquaToolDMA.OpcionesSimRisk
+            ventana.ArchivosSimulacion = tabla
+        End Using
+        Assert.Equal(1, tabla.Rows.Count)
+        Assert.Equal(datos.praCodEscenario, tabla(0).CodEscenario)
+        Assert.Equal("simrisk.fis", tabla(0).RKArchSimrisk)
+    End Sub
+
+End Class
