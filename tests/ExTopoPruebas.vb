@@ -77,4 +77,44 @@ Public Class ExTopoPruebas
         Assert.Contains("100, 100", trazado)
     End Sub
 
+    ''' <summary>
+    ''' Un archivo de topología (.tpa) escrito en ANSI, como los del editor del esquema, abierto con la
+    ''' ventana de exTopo (se lanza con su ruta) y exportado con su botón: los nombres con acentos llegan
+    ''' enteros al SVG, que se guarda junto al .tpa.
+    ''' </summary>
+    <Fact>
+    Public Sub ExportaUnArchivoDeTopologiaAnsiConSusNombres()
+        Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "aqt-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(carpeta)
+        Dim tpa As String = IO.Path.Combine(carpeta, "esquema.tpa")
+        Dim comunes As String = "<Tamanyo>1</Tamanyo><ColorIcono>-1</ColorIcono><ColorLinea>-1</ColorLinea><VerNombre>1</VerNombre><NombrePosX>2</NombrePosX><NombrePosY>2</NombrePosY><NombreTamanyo>1</NombreTamanyo><ConecSec1>0</ConecSec1>"
+        IO.File.WriteAllText(tpa, "<Esquema><Elementos>" &
+            "<Nudo><Elemento><posX>100</posX><posY>-100</posY><Nombre>Nudo Ñora</Nombre><NumUser>1</NumUser><gfCodSig>1</gfCodSig>" & comunes & "</Elemento></Nudo>" &
+            "<Conduccion1><Elemento><posX>75</posX><posY>-75</posY><Nombre>Río Tpa</Nombre><NumUser>2</NumUser><gfCodSig>2</gfCodSig>" & comunes &
+            "<Linea><Punto><X>50</X><Y>-50</Y></Punto><Punto><X>100</X><Y>-100</Y></Punto></Linea></Elemento></Conduccion1>" &
+            "</Elementos></Esquema>", Text.Encoding.GetEncoding(1252))
+        Dim cultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim ventana As New exTopo.Main
+        Try
+            GetType(exTopo.Main).GetField("_commands", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(ventana, tpa)
+            ventana.Show()
+            Dim resultado As Control = ventana.Controls.Find("LB_Results", True)(0)
+            CType(ventana.Controls.Find("BT_Exportar", True)(0), Button).PerformClick()
+            Dim limite As Date = Now.AddSeconds(60)
+            While resultado.Text <> "Proceso finalizado correctamente." AndAlso Now < limite
+                Application.DoEvents()
+                Threading.Thread.Sleep(10)
+            End While
+            Assert.Equal("Proceso finalizado correctamente.", resultado.Text)
+        Finally
+            ventana.Dispose()
+            Threading.Thread.CurrentThread.CurrentCulture = cultura
+        End Try
+
+        Dim doc As XDocument = XDocument.Load(IO.Path.Combine(carpeta, "Esquema.svg"))
+        Dim textos = doc.Descendants(XNamespace.Get("http://www.w3.org/2000/svg") + "tspan").Select(Function(t) t.Value).ToList()
+        Assert.Contains("Nudo Ñora", textos)
+        Assert.Contains("Río Tpa", textos)
+    End Sub
+
 End Class

@@ -345,9 +345,9 @@ Partial Public Class Main
 
                 Else
 
-                    ' The file is read with the system ANSI code page. Every comma becomes a dot,
+                    ' The file is read with the ANSI code page (1252). Every comma becomes a dot,
                     ' in text content as well as in numbers, so that decimal commas parse as dots.
-                    Dim archInfo As String = My.Computer.FileSystem.ReadAllText(_rutaTpa, Encoding.Default)
+                    Dim archInfo As String = My.Computer.FileSystem.ReadAllText(_rutaTpa, Encoding.GetEncoding(1252))
                     archInfo = archInfo.Replace(",", ".")
                     If _lectXml.Lee(archInfo) Then
 

@@ -100,6 +100,8 @@ Namespace DotSpatial.Controls
         End Function
 
         Friend Sub AlAgregarCapa(ByVal capa As IMapLayer)
+            ' La primera capa de entidades de un mapa vacío fija lo que se ve, para que se vea.
+            If TypeOf capa Is FeatureLayer AndAlso CapasDeEntidades(_capas, False).Count() = 1 Then ZoomToMaxExtent()
             RaiseEvent LayerAdded(Me, New LayerEventArgs(capa))
         End Sub
 
