@@ -337,4 +337,163 @@ Public Class VentanasPruebas
         Assert.Equal("simrisk.fis", tabla(0).RKArchSimrisk)
     End Sub
 
+    ''' <summary>
+    ''' Los elementos que crean las rutinas New… de Main.8/Main.9 para las pruebas de cada ventana:
+    ''' demanda 5, toma 6, conducción tipo 2 9, acuíferos 12 (111), 13 (112) y 15 (114), bombeo 17
+    ''' desde el 13, recarga 18 al 13 y central 19.
+    ''' </summary>
+    Private Shared Function ProyectoConElementos() As Data
+        Dim datos As Data = ProyectoConNudos()
+        datos.NewEscElemRow(5, Data.TipoElemento.Demanda, "Demanda 5", 0, 0, 1)
+        datos.NewDemandaRow(5) : datos.NewDemandaTotal(5)
+        datos.NewEscElemRow(6, Data.TipoElemento.TomaDemanda, "Toma 6", 1, 5, 1)
+        datos.NewTomaRow(6) : datos.NewTomaPuntaMensual(6)
+        datos.NewEscElemRow(9, Data.TipoElemento.Conduccion2, "Conducción 9", 1, 2, 1)
+        datos.NewConduccionRow(9) : datos.NewConduccionCaudalMaximo(9) : datos.NewConduccionCaudalMinimo(9)
+        For Each a As Integer() In {New Integer() {12, 111}, New Integer() {13, 112}, New Integer() {15, 114}}
+            Dim tipo As Data.TipoElemento = CType(a(1), Data.TipoElemento)
+            datos.NewEscElemRow(a(0), tipo, "Acuífero " & a(0), 0, 0, a(0))
+            datos.NewAcuiferoRow(a(0))
+            If a(1) = 114 Then datos.NewAcuiferoRecarga(a(0)) : datos.NewAcuiferoAlfaEvaporacion(a(0))
+            If a(1) = 111 Then datos.NewAcuiferoCaudalAforado(a(0))
+            datos.NewAcuiferoAccionesElementalesRow(a(0), tipo)
+            datos.NewAcuiferoParamentrosControlRow(a(0), tipo)
+        Next
+        datos.NewEscElemRow(17, Data.TipoElemento.BombeoAdicional, "Bombeo 17", 13, 1, 1)
+        datos.NewBombeoRow(17, 13)
+        datos.NewEscElemRow(18, Data.TipoElemento.RecargaArtificial, "Recarga 18", 1, 13, 1)
+        datos.NewRecargaRow(18, 13)
+        datos.NewEscElemRow(19, Data.TipoElemento.CentralHidro, "Central 19", 1, 2, 1)
+        datos.NewCentralHidroRow(19) : datos.NewCentralCaudalObjetivo(19)
+        Return datos
+    End Function
+
+    ''' <summary>
+    ''' Prepara la ventana con la rutina dada (como su Editar…), la muestra, escribe el texto en el
+    ''' cuadro, pulsa Aceptar, guarda el modelo y devuelve el elemento leído de nuevo del proyecto.
+    ''' </summary>
+    Private Shared Function EditarYGuardar(ByVal ventana As Form, ByVal cod As Integer, ByVal cuadro As String, ByVal texto As String,
+                                           ByVal preparar As Action(Of Data, Modelo)) As Object
+        Dim datos As Data = ProyectoConElementos()
+        Dim m As Modelo = Modelo(datos)
+        m.ListaAcuiferos = datos.DameListaAcuiferos()
+        VentanaPrincipalCon(datos, m)
+        m.ElementosDelModelo(cod).IsDirty = True
+        Using ventana
+            preparar(datos, m)
+            ventana.Show()
+            Escribir(ventana, Ctl(ventana, cuadro), texto)
+            ' Sin DialogResult: mostrada sin modal, Mono lo deja en None al cerrar.
+            Aceptar(ventana, Ctl(ventana, "btnAceptar"))
+        End Using
+        m.Guardar()
+        Return Modelo(datos).ElementosDelModelo(cod)
+    End Function
+
+    <Fact>
+    Public Sub DemandaAceptarGuardaElDeficitAnual()
+        Dim v As New AquaToolDMA.Demanda
+        Dim d As Object = EditarYGuardar(v, 5, "txtaGC1A", "5",
+            Sub(datos, m)
+                v.fa = m.ElementosDelModelo(5)
+                v.ListaIndicadores = datos.DameListaIndicadoresDemanda()
+                Ctl(v, "tdSimGes").Open()
+            End Sub)
+        Assert.Equal(5.0F, CSng(d.SimGes.aGC1A))
+    End Sub
+
+    <Fact>
+    Public Sub TomaAceptarGuardaLaDotacionAnual()
+        Dim v As New AquaToolDMA.Toma
+        Dim t As Object = EditarYGuardar(v, 6, "txtDotacion", "20",
+            Sub(datos, m)
+                v.ff = m.ElementosDelModelo(6)
+                Ctl(v, "tdSimGes").Open()
+                v.ListaIndicadores = datos.DameListaIndicadores()
+                v.ListRetornos = datos.DameListaRetornos()
+            End Sub)
+        Assert.Equal(20.0F, CSng(t.SimGes.gtDotAnual))
+    End Sub
+
+    <Fact>
+    Public Sub Conduccion2AceptarGuardaElCoeficienteDeInfiltracion()
+        Dim v As New AquaToolDMA.Conduccion2
+        Dim c As Object = EditarYGuardar(v, 9, "txtCoefA", "0.3",
+            Sub(datos, m)
+                v.Conduccion = m.ElementosDelModelo(9)
+                v.AccionesElementales = datos.DameListaAccElem()
+                Ctl(v, "tdCalidad").Close()
+                Ctl(v, "tdSimGes").Open()
+            End Sub)
+        Assert.Equal(0.3F, CSng(c.SimGes.pInfCoefA))
+    End Sub
+
+    <Fact>
+    Public Sub BombeoAdicionalAceptarGuardaElCaudalMaximo()
+        Dim v As New AquaToolDMA.BombeoAdicional
+        Dim b As Object = EditarYGuardar(v, 17, "txtQMax", "2.5",
+            Sub(datos, m) v.Bombeo = m.ElementosDelModelo(17))
+        Assert.Equal(2.5F, CSng(b.SimGes.gtQMaxBombeo))
+    End Sub
+
+    <Fact>
+    Public Sub RecargaAceptarGuardaElCaudalMaximo()
+        Dim v As New AquaToolDMA.Recarga
+        Dim r As Object = EditarYGuardar(v, 18, "txtCaudal", "1.5",
+            Sub(datos, m) v.fd = m.ElementosDelModelo(18))
+        Assert.Equal(1.5F, CSng(r.SimGes.QMaxRecarga))
+    End Sub
+
+    <Fact>
+    Public Sub CentralHidroAceptarGuardaElSaltoBruto()
+        Dim v As New AquaToolDMA.CentralHidro
+        Dim c As Object = EditarYGuardar(v, 19, "txtSaltoBruto", "45",
+            Sub(datos, m)
+                Ctl(v, "tdSimRisk").Close()
+                v.ez = m.ElementosDelModelo(19)
+                v.ListaEmbalses = datos.DameListaEmbalses()
+                v.ListaIndicadores = datos.DameListaIndicadores()
+            End Sub)
+        Assert.Equal(45.0F, CSng(c.SimGes.PSBCBC))
+    End Sub
+
+    <Fact>
+    Public Sub Acuifero1AceptarGuardaElVolumenInicial()
+        Dim v As New AquaToolDMA.Acuifero1
+        Dim a As Object = EditarYGuardar(v, 13, "txtaVInicial", "6",
+            Sub(datos, m)
+                v.Acuifero = m.ElementosDelModelo(13)
+                Ctl(v, "tdCalidad").Close()
+                Ctl(v, "tdSimges").Open()
+            End Sub)
+        Assert.Equal(6.0F, CSng(a.SimGes.aVInicial))
+    End Sub
+
+    ''' <summary>El manantial (Acuifero3) comparte la ventana del depósito: su alfa se guarda.</summary>
+    <Fact>
+    Public Sub Acuifero4ManantialAceptarGuardaElAlfa()
+        Dim v As New AquaToolDMA.Acuifero4
+        Dim a As Object = EditarYGuardar(v, 12, "txtpAlfa", "0.25",
+            Sub(datos, m)
+                v.Tipo = Data.TipoElemento.Acuifero3
+                v.Acuifero = m.ElementosDelModelo(12)
+                Ctl(v, "tdCalidad").Close()
+                Ctl(v, "tdSimges").Open()
+                v.Escenario = datos.DameEscElemRow(12)
+            End Sub)
+        Assert.Equal(0.25F, CSng(a.SimGes.pAlfa))
+    End Sub
+
+    <Fact>
+    Public Sub Acuifero11AceptarGuardaElAlfaDelRio()
+        Dim v As New AquaToolDMA.Acuifero11
+        Dim a As Object = EditarYGuardar(v, 15, "txtAlfaRio", "0.4",
+            Sub(datos, m)
+                v.Acuifero = m.ElementosDelModelo(15)
+                Ctl(v, "tdCalidad").Close()
+                Ctl(v, "tdSimGes").Open()
+            End Sub)
+        Assert.Equal(0.4F, CSng(a.SimGes.AlfaRio))
+    End Sub
+
 End Class

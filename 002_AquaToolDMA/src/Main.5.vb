@@ -488,6 +488,8 @@ Partial Public Class Main
                 AqtData.UpdateAcuiferoAutovalores(Acuifero7.Autovalores)
                 AqtData.UpdateAcuiferoEstadoInicial(Acuifero7.EstadoInicial)
                 AqtData.UpdateAcuiferoMatrizDePaso(Acuifero7.MatrizPaso)
+                ' El elemento vuelve a leer la fila escrita: si no, Modelo.Guardar la pisaría con sus datos de antes.
+                Modelo.ElementosDelModelo(CodElemento).CargaDatos()
 
                 If AqtData.praModelarGesCal Then
                     Try
@@ -544,6 +546,8 @@ Partial Public Class Main
                     AqtData.UpdateAcuiferoAccionesElementales(Acuifero8.AccionesElementales)
                     AqtData.UpdateAcuiferoAEPozos(Acuifero8.AcuifAEPozos)
                     AqtData.UpdateAcuiferoEstadoInicial(Acuifero8.EstadoInicial)
+                    ' El elemento vuelve a leer la fila escrita: si no, Modelo.Guardar la pisaría con sus datos de antes.
+                    Modelo.ElementosDelModelo(CodElemento).CargaDatos()
                     If AqtData.praModelarGesCal Then
                         Try
                             AqtData.UpdateCalidadCondIniciales(Acuifero8.MCCondIniciales)
