@@ -149,7 +149,7 @@ Public Class Simrisk
         Dim tsql As String = "select NGrupo,CoefRestr from RK_Isop where CodEscenario=" & mEscSimges.mCL.Escenario & " ORDER BY NGrupo"
         Dim dt As DataTable = mEscSimges.mCL.dtConsultaBD(tsql)
         ' Seeding writes rows into RK_Isop in the database; this is not only an output step.
-        If dt.Rows.Count < 2 Then rellenaRK_Isop() : dt = mEscSimges.mCL.dtConsultaBD(tsql)
+        If dt.Rows.Count < 2 Then rellenaRK_Isop(dt) : dt = mEscSimges.mCL.dtConsultaBD(tsql)
         ' With fewer than two rows even after seeding, only a status message is recorded, and an
         ' empty line is written in place of the block.
         If dt.Rows.Count < 2 Then msInfoEstado += My.Resources.SRK_isoprioritarios & vbCrLf : mbInboEstado = True : Return ""
@@ -393,12 +393,17 @@ Public Class Simrisk
         End If
     End Function
 
-    Private Function rellenaRK_Isop() As String
+    Private Function rellenaRK_Isop(ByVal aExistentes As DataTable) As String
         Dim dt As DataTable = mEscSimges.mCL.dtConsultaBD("Select distinct CodEscenario, gtNPrioridad as NGrupo from TomaDemanda where CodEscenario=" & mEscSimges.mCL.Escenario & " order by gtNPrioridad")
         dt.Columns.Add("CoefRestr", GetType(Single), 0.0)
         ' A NGrupo of -1000 makes this row sort first under ORDER BY NGrupo whenever every
         ' priority exceeds -1000.
         dt.Rows.Add({mEscSimges.mCL.Escenario, -1000, 0.0})
+        ' Los grupos que ya están (la fila central que deja "Datos de restricciones generales") no
+        ' se insertan otra vez: la tabla no admite dos filas del mismo grupo.
+        For Each r As DataRow In aExistentes.Rows
+            For Each d As DataRow In dt.Select("NGrupo=" & r("NGrupo").ToString) : dt.Rows.Remove(d) : Next
+        Next
         Return mEscSimges.mCL.escribeDataTable("RK_Isop", dt)
     End Function
 

@@ -62,7 +62,7 @@ Partial Public Class Main
 
     Private Sub mnuVerSimGes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuVerEcoDeDatos.Click, mnuVerDatosAportaciones.Click, mnuVerResumenDeResultados.Click, mnuVerResultadosAnuales.Click, mnuVerIncidenciasDeLaSimulación.Click
 
-        Dim strFicheroVer As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario
+        Dim strFicheroVer As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario.TrimEnd("\"c) & IO.Path.DirectorySeparatorChar
         Try
             Dim rw As AQTData.AQTDataSet.ArchivosSimulacionRow
             ' An empty simulation-files table makes Rows(0) throw, and the message is shown by the
@@ -74,9 +74,9 @@ Partial Public Class Main
             ' scenario folder as the path.
             Select Case sender.name
                 Case "mnuVerEcoDeDatos" : strFicheroVer &= rw.ArchEco
-                ' The inflow file path is used whole instead of being appended to the scenario
-                ' folder.
-                Case "mnuVerDatosAportaciones" : strFicheroVer = AqtData.praArchAport
+                ' The inflow file path is used whole when it is absolute; a bare name is taken in
+                ' the scenario folder.
+                Case "mnuVerDatosAportaciones" : strFicheroVer = IO.Path.Combine(strFicheroVer, AqtData.praArchAport)
                 Case "mnuVerResumenDeResultados" : strFicheroVer &= rw.ArchRes
                 Case "mnuVerResultadosAnuales" : strFicheroVer &= rw.ArchAnu
                 Case "mnuVerIncidenciasDeLaSimulación" : strFicheroVer &= "simges.err"
@@ -91,7 +91,7 @@ Partial Public Class Main
 
     Private Sub mnuVerResultadosGesCal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuVerCalidadDeAportaciones.Click, mnuVerResultadosParcialesDeConducciones.Click, mnuVerResultadosParcialesDeEmbalses.Click, mnuVerDatosParaCalibraciónDeConducciones.Click, mnuVerDatosParaCalibraciónDeEmbalses.Click, mnuVerIncidenciasDelModelo.Click
 
-        Dim strFicheroVer As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario
+        Dim strFicheroVer As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario.TrimEnd("\"c) & IO.Path.DirectorySeparatorChar
 
         Try
             Dim rw As AQTData.AQTDataSet.MC_ArchivosSimulacionRow
@@ -100,9 +100,9 @@ Partial Public Class Main
             rw = AqtData.DameCalidadArchivosSimulacion().Rows(0)
 
             Select Case sender.name
-                Case "mnuVerCalidadDeAportaciones" : strFicheroVer = AqtData.praArchAportGescal
+                Case "mnuVerCalidadDeAportaciones" : strFicheroVer = IO.Path.Combine(strFicheroVer, AqtData.praArchAportGescal)
                 ' This gives the same path as appending to the folder prefix built above.
-                Case "mnuVerResultadosParcialesDeConducciones" : strFicheroVer = AqtData.praPathBaseDatos & AqtData.praPathEscenario & rw.ArchCondParc
+                Case "mnuVerResultadosParcialesDeConducciones" : strFicheroVer &= rw.ArchCondParc
                 Case "mnuVerResultadosParcialesDeEmbalses" : strFicheroVer &= rw.ArchEmbParc
                 Case "mnuVerDatosParaCalibraciónDeConducciones" : strFicheroVer &= rw.ArchCondCalibr
                 Case "mnuVerDatosParaCalibraciónDeEmbalses" : strFicheroVer &= rw.ArchEmbCalibr

@@ -86,6 +86,7 @@ Partial Public Class Main
                 End If
                 Try
                     AqtData.UpdateDatosGeneralesCalidad(CType(OpcionesProyecto.DatosGeneralesGesCal.Table, AQTData.AQTDataSet.MC_DatosGeneralesDataTable))
+                    AqtData.praArchAportGescal = OpcionesProyecto.DatosGeneralesGesCal.ArchAport
                 Catch ae As Exception
 
                 End Try
@@ -504,7 +505,7 @@ Partial Public Class Main
 
         ' File names are appended directly, so the scenario path must end with a directory
         ' separator.
-        strNombreArchivo = AqtData.praPathBaseDatos & AqtData.praPathEscenario
+        strNombreArchivo = AqtData.praPathBaseDatos & AqtData.praPathEscenario.TrimEnd("\"c) & IO.Path.DirectorySeparatorChar
 
         Try
             ' Late-bound access to Name. The case strings must match the menu items' Name values

@@ -17,7 +17,7 @@ Partial Public Class Main
     ''' file name to attach.
     ''' </summary>
     Private Sub ArchivoPrecipitacionesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArchivoPrecipitacionesToolStripMenuItem.Click, ArchivoETPToolStripMenuItem.Click, ArchivoTemperaturaToolStripMenuItem.Click
-        Dim path As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario
+        Dim path As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario.TrimEnd("\"c) & IO.Path.DirectorySeparatorChar
         Dim tabArchivos As AQTData.AqtEvalHidDataSet.ArchivosDataTable = AqtData.DameListaEHDArchivos
 
         Try
@@ -143,7 +143,7 @@ Partial Public Class Main
         Dim archivoEvalHid As String
 
         CDL.CambiarIdioma(My.Settings.Idioma)
-        archivoEvalHid = Path.Combine(AqtData.praPathBaseDatos, AqtData.praPathEscenario, "evalhid.info")
+        archivoEvalHid = Path.Combine(AqtData.praPathBaseDatos, AqtData.praPathEscenario, "EvalHid.info")
         If File.Exists(archivoEvalHid) Then
             CDL.RutaArchivResult(GestorDeDatos.ControlDatosLib.eFuenteDeDatos.Aquatool) = archivoEvalHid
             ' The scenario path ends in a separator, so it is trimmed before being handed over as

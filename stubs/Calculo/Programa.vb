@@ -8,6 +8,7 @@
 Imports System.Globalization
 Imports System.IO
 Imports System.Text
+Imports System.Xml.Linq
 
 Public Module Programa
 
@@ -26,12 +27,18 @@ Public Module Programa
                     Console.WriteLine("eGraf: " & String.Join(" ", args))
                     Return 0
                 Case Else
-                    ' notepad: muestra en la consola el archivo que se le da.
+                    ' notepad: muestra en la consola el archivo que se le da, en UTF-8 si lo es (los
+                    ' informes de los validadores) y si no en Latin-1 (los archivos de los modelos).
                     If args.Length = 0 Then Return 0
                     Dim lsArch As String = String.Join(" ", args).Trim(""""c)
                     If Not File.Exists(lsArch) Then Console.Error.WriteLine("No existe " & lsArch) : Return 1
                     Console.WriteLine("== " & lsArch)
-                    Console.Write(File.ReadAllText(lsArch, Latin1))
+                    Dim laBytes() As Byte = File.ReadAllBytes(lsArch)
+                    Try
+                        Console.Write(New UTF8Encoding(False, True).GetString(laBytes))
+                    Catch ex As DecoderFallbackException
+                        Console.Write(Latin1.GetString(laBytes))
+                    End Try
                     Return 0
             End Select
         Catch ex As Exception
@@ -43,8 +50,9 @@ Public Module Programa
 #Region "SIMGES"
 
     ''' <summary>
-    ''' Lee simges.dat (cabecera, bloque [DEMANDAS] y &lt;CODELEMENTOS&gt;) y escribe simges.info
-    ''' (suministro mensual de cada demanda), el eco de datos, el resumen, los anuales y simges.err.
+    ''' Lee simges.dat (cabecera, bloques [APORTACIONES] y [DEMANDAS] y &lt;CODELEMENTOS&gt;) y escribe
+    ''' simges.info (suministro mensual de cada demanda), el archivo de resultados en XML (años y
+    ''' aportaciones), el eco de datos, el resumen, los anuales y simges.err.
     ''' </summary>
     Private Function Simges(ByVal asCarpeta As String) As Integer
         Dim lsDat As String = Path.Combine(asCarpeta, "simges.dat")
@@ -104,6 +112,20 @@ Public Module Programa
         For Each d In loDemandas
             lsRes.AppendLine(d.Item3 & vbTab & "demanda anual " & Num(d.Item4.Sum) & vbTab & "suministro anual " & Num(d.Item4.Sum) & vbTab & "garantía 1")
         Next
+        ' Archivo de resultados que leen GESCAL y su validador (el segundo de la línea 7): años de la
+        ' simulación y nombres de las aportaciones intermedias del bloque [APORTACIONES].
+        Dim laAport() As String = {}
+        Dim liAport As Integer = Array.IndexOf(laLin, "[APORTACIONES]")
+        If liAport >= 0 Then
+            laAport = laLin.Skip(liAport + 2).TakeWhile(Function(l) Not l.StartsWith("[")).Where(Function(l) l.StartsWith("""")).ToArray
+        End If
+        Dim laEntradas() As String = Comillas(laLin(6))
+        If laEntradas.Length > 1 AndAlso laEntradas(1).Trim <> "" Then
+            Dim xml As New XElement("SIMGES", New XElement("NANY", liNumAgnios), New XElement("NANI", liAgnio1),
+                                    New XElement("NAPINT", laAport.Length), New XElement("NOMAPI", String.Join(" ", laAport)))
+            xml.Save(Path.Combine(asCarpeta, laEntradas(1).Trim))
+        End If
+        Escribe(asCarpeta, laSalidas, 0, sb.ToString)                  ' datos físicos, que lee GESCAL
         Escribe(asCarpeta, laSalidas, 1, String.Join(vbCrLf, laLin))   ' eco de datos
         Escribe(asCarpeta, laSalidas, 4, lsRes.ToString)               ' anuales
         Escribe(asCarpeta, laSalidas, 5, lsRes.ToString)               ' resumen
@@ -115,20 +137,32 @@ Public Module Programa
 
 #Region "GESCAL, OPTIGES, EVALHID"
 
-    ''' <summary>Lee GesArch.cal y el archivo de datos físicos; escribe los de resultados que nombra y gescal.info.</summary>
+    ''' <summary>
+    ''' Lee GesArch.cal (una línea por posición: 1 datos físicos de SIMGES, 2 resultados de SIMGES,
+    ''' 5 datos de calidad, 6 aportaciones, 7 coeficientes; 9 a 12 resultados; 14 a 17 calibración;
+    ''' 19 errores) y comprueba que están sus archivos de entrada; escribe los de resultados que
+    ''' nombra, el de errores y gescal.info.
+    ''' </summary>
     Private Function Gescal(ByVal asCarpeta As String) As Integer
         Dim lsArch As String = Path.Combine(asCarpeta, "GesArch.cal")
         If Not File.Exists(lsArch) Then Console.Error.WriteLine("No existe GesArch.cal") : Return 1
-        Dim laNombres() As String = File.ReadAllLines(lsArch, Latin1).Where(Function(l) l.StartsWith("""")).Select(Function(l) l.Trim(""""c)).ToArray
-        Dim lsFis As String = Path.Combine(asCarpeta, laNombres(0))
-        If Not File.Exists(lsFis) Then Console.Error.WriteLine("No existe " & laNombres(0)) : Return 1
-        Dim liLineas As Integer = File.ReadAllLines(lsFis, Latin1).Length
-        Dim lsTexto As String = "GESCAL" & vbTab & laNombres(0) & vbTab & liLineas & " líneas de datos físicos" & vbCrLf
-        ' Tras los archivos de entrada (físicos, resultados, Tabla.txt, calidad, aportaciones,
-        ' coeficientes) vienen los de resultados.
-        For i As Integer = 6 To laNombres.Length - 1
-            File.WriteAllText(Path.Combine(asCarpeta, laNombres(i)), lsTexto, Latin1)
+        Dim laNombres() As String = File.ReadAllLines(lsArch, Latin1).Select(Function(l) l.Trim.Trim(""""c)).ToArray
+        If laNombres.Length < 20 Then Console.Error.WriteLine("GesArch.cal no es un archivo de GESCAL") : Return 1
+        Dim lsErr As String = Path.Combine(asCarpeta, laNombres(19))
+        Dim lsFaltan As String = String.Join(vbCrLf, {1, 2, 5, 6, 7}.Where(Function(i) laNombres(i) <> "" AndAlso Not File.Exists(Path.Combine(asCarpeta, laNombres(i)))).Select(Function(i) "No existe " & laNombres(i)))
+        If lsFaltan <> "" Then File.WriteAllText(lsErr, lsFaltan & vbCrLf, Latin1) : Return 1
+        Dim liLineas As Integer = File.ReadAllLines(Path.Combine(asCarpeta, laNombres(1)), Latin1).Length
+        Dim liCalidad As Integer = File.ReadAllLines(Path.Combine(asCarpeta, laNombres(5)), Latin1).Length
+        Dim lsTexto As String = "GESCAL" & vbTab & laNombres(1) & vbTab & liLineas & " líneas de datos físicos" & vbTab &
+                                laNombres(5) & vbTab & liCalidad & " líneas de datos de calidad" & vbCrLf
+        For Each i As Integer In {9, 10, 11, 12}
+            If laNombres(i) <> "" Then File.WriteAllText(Path.Combine(asCarpeta, laNombres(i)), lsTexto, Latin1)
         Next
+        ' Calibración de conducciones y embalses, si su indicador es 1.
+        For Each i As Integer In {15, 17}
+            If laNombres(i - 1) = "1" AndAlso laNombres(i) <> "" Then File.WriteAllText(Path.Combine(asCarpeta, laNombres(i)), lsTexto, Latin1)
+        Next
+        File.WriteAllText(lsErr, "Sin incidencias" & vbCrLf, Latin1)
         File.WriteAllText(Path.Combine(asCarpeta, "gescal.info"), lsTexto, Latin1)
         Return 0
     End Function
@@ -145,25 +179,64 @@ Public Module Programa
         Return 0
     End Function
 
-    ''' <summary>Lee Apo_Archivos.inp y las series que nombra; escribe evalhid.info con la suma de cada una.</summary>
+    ''' <summary>
+    ''' Lee Apo_Archivos.inp (cada archivo tras su etiqueta), el archivo de datos del modelo (las
+    ''' subcuencas: código, columna de precipitación y aportación a la que desaguan) y la serie de
+    ''' precipitación; escribe el archivo de resultados acumulados (EvalHid.info) en la forma que
+    ''' leen las herramientas de EvalHid: NUMEROSERIES, CONFIGTABLA (dos columnas de fecha, mes y
+    ''' año), CODELEMENTOS (tipo 20 y aportación de destino de cada serie) y SERIES. No calcula
+    ''' ningún modelo: la serie de cada subcuenca es su columna de precipitación.
+    ''' </summary>
     Private Function EvalHid(ByVal asCarpeta As String) As Integer
         Dim lsArch As String = Path.Combine(asCarpeta, "Apo_Archivos.inp")
         If Not File.Exists(lsArch) Then Console.Error.WriteLine("No existe Apo_Archivos.inp") : Return 1
-        Dim sb As New StringBuilder("EVALHID" & vbCrLf)
-        For Each lsLin As String In File.ReadAllLines(lsArch, Latin1)
-            Dim lsNom As String = lsLin.Trim.Trim(""""c)
-            Dim lsRuta As String = Path.Combine(asCarpeta, lsNom)
-            If lsNom = "" OrElse Not File.Exists(lsRuta) Then Continue For
-            Dim ldSuma As Double = 0
-            For Each lsDato In File.ReadAllLines(lsRuta, Latin1)
-                For Each v In Campos(lsDato)
-                    Dim d As Double
-                    If Double.TryParse(v, NumberStyles.Float, CultureInfo.InvariantCulture, d) Then ldSuma += d
-                Next
-            Next
-            sb.AppendLine(lsNom & vbTab & Num(ldSuma))
+        Dim laArch() As String = File.ReadAllLines(lsArch, Encoding.UTF8).Select(Function(l) l.Trim.Trim(""""c)).ToArray
+        Dim Archivo = Function(asEtiqueta As String) As String
+                          Dim i As Integer = Array.IndexOf(laArch, "<" & asEtiqueta & ">")
+                          Return If(i >= 0 AndAlso i + 1 < laArch.Length, Path.Combine(asCarpeta, laArch(i + 1)), "")
+                      End Function
+        Dim lsModelo As String = Archivo("ARCHIVO_DATOS_MODELO"), lsPrecip As String = Archivo("ARCHIVO_PRECIPITACION")
+        Dim lsSalida As String = Archivo("ARCHIVO_RES_ACUMULADOS")
+        For Each lsNec In {lsModelo, lsPrecip}
+            If lsNec = "" OrElse Not File.Exists(lsNec) Then Console.Error.WriteLine("No existe " & lsNec) : Return 1
         Next
-        File.WriteAllText(Path.Combine(asCarpeta, "evalhid.info"), sb.ToString, Latin1)
+        If lsSalida = "" Then Console.Error.WriteLine("Apo_Archivos.inp no nombra el archivo de resultados") : Return 1
+
+        ' Subcuencas del archivo del modelo: (columna de precipitación, aportación de destino).
+        Dim lsTextoModelo As String = File.ReadAllText(lsModelo, Encoding.UTF8)
+        Dim Valor = Function(asBloque As String, asEtiqueta As String) As String
+                        Dim m = RegularExpressions.Regex.Match(asBloque, "<" & asEtiqueta & ">(.*?)</" & asEtiqueta & ">")
+                        Return If(m.Success, m.Groups(1).Value.Trim, "0")
+                    End Function
+        Dim laCuencas = RegularExpressions.Regex.Matches(lsTextoModelo, "<CUENCA>(.*?)</CUENCA>", RegularExpressions.RegexOptions.Singleline).
+            Cast(Of RegularExpressions.Match).Select(Function(m) Tuple.Create(CInt(Valor(m.Value, "COL_PRECIP")), Valor(m.Value, "COD_DESAGUE_SUP"))).ToArray
+
+        ' Serie de precipitación: NUMEROSERIES, CONFIGTABLA y las filas tras SERIES (fecha y valores).
+        Dim laPrecip() As String = File.ReadAllLines(lsPrecip, Latin1).Select(Function(l) l.Trim).ToArray
+        Dim liSeries As Integer = CInt(laPrecip(Array.IndexOf(laPrecip, "<NUMEROSERIES>") + 1))
+        Dim liColumnas As Integer = CInt(laPrecip(Array.IndexOf(laPrecip, "<CONFIGTABLA>") + 1))
+        Dim liFecha As Integer = liColumnas - liSeries
+        Dim laFilas = laPrecip.Skip(Array.IndexOf(laPrecip, "<SERIES>") + 1).Where(Function(l) l <> "" AndAlso Not l.StartsWith("<")).Select(Function(l) Campos(l)).ToArray
+
+        Dim sb As New StringBuilder
+        sb.Append("<NUMEROSERIES>" & vbCrLf & laCuencas.Length & vbCrLf & "</NUMEROSERIES>" & vbCrLf)
+        sb.Append("<CONFIGTABLA>" & vbCrLf & (laCuencas.Length + 2) & vbCrLf & "</CONFIGTABLA>" & vbCrLf)
+        sb.Append("<CODELEMENTOS>" & vbCrLf)
+        sb.Append("0" & vbTab & "0" & String.Concat(laCuencas.Select(Function(c) vbTab & "20")) & vbCrLf)
+        sb.Append("0" & vbTab & "0" & String.Concat(laCuencas.Select(Function(c) vbTab & c.Item2)) & vbCrLf)
+        sb.Append("0" & vbTab & "0" & String.Concat(laCuencas.Select(Function(c) vbTab & "0")) & vbCrLf)
+        sb.Append("</CODELEMENTOS>" & vbCrLf & "<SERIES>" & vbCrLf)
+        For Each f In laFilas
+            ' Mes y año: las dos últimas columnas de fecha (día, mes, año o mes, año).
+            Dim lsMes As String = If(liFecha >= 2, f(liFecha - 2), "1"), lsAgnio As String = f(liFecha - 1)
+            sb.Append(lsMes & vbTab & lsAgnio)
+            For Each c In laCuencas
+                sb.Append(vbTab & If(c.Item1 >= 1 AndAlso liFecha + c.Item1 - 1 < f.Length, f(liFecha + c.Item1 - 1), "0"))
+            Next
+            sb.Append(vbCrLf)
+        Next
+        sb.Append("</SERIES>" & vbCrLf)
+        File.WriteAllText(lsSalida, sb.ToString, Latin1)
         Return 0
     End Function
 

@@ -49,8 +49,9 @@ Public Class ControlDatosLib
 
     ''' <summary>
     ''' Lee el archivo de resultados (RutaArchivResult(0)): con Simges, simges.info (una tabla
-    ''' CodElemento, NumUser, Nombre, Agnio, Mes, Demanda, Suministro); si no, evalhid.info (Serie,
-    ''' Valor). Lanza FileNotFoundException si no existe.
+    ''' CodElemento, NumUser, Nombre, Agnio, Mes, Demanda, Suministro); si no, EvalHid.info (una
+    ''' tabla CodElemento, Agnio, Mes, Valor: la serie de cada aportación). Lanza
+    ''' FileNotFoundException si no existe.
     ''' </summary>
     Private Function LeerResultados(ByVal Simges As Boolean) As DataTable
         Dim lsArch As String = RutaArchivResult(0)
@@ -74,10 +75,18 @@ Public Class ControlDatosLib
                 End If
             Next
         Else
-            dt.Columns.Add("Serie", GetType(String)) : dt.Columns.Add("Valor", GetType(Double))
-            For Each lsLin As String In laLin.Skip(1)
+            ' EvalHid.info: CODELEMENTOS (tipos, aportación de destino y acuífero de cada columna,
+            ' tras las dos de fecha) y SERIES (mes, año y un valor por columna).
+            dt.Columns.Add("CodElemento", GetType(Integer)) : dt.Columns.Add("Agnio", GetType(Integer))
+            dt.Columns.Add("Mes", GetType(Integer)) : dt.Columns.Add("Valor", GetType(Double))
+            Dim liCod As Integer = Array.IndexOf(laLin, "<CODELEMENTOS>"), liSer As Integer = Array.IndexOf(laLin, "<SERIES>")
+            If liCod < 0 OrElse liSer < 0 Then Throw New InvalidDataException(lsArch & " no es un archivo de resultados de EvalHid")
+            Dim laDestino() As String = laLin(liCod + 2).Split(vbTab(0))
+            For Each lsLin As String In laLin.Skip(liSer + 1).TakeWhile(Function(l) Not l.StartsWith("<"))
                 Dim la() As String = lsLin.Split(vbTab(0))
-                If la.Length = 2 Then dt.Rows.Add(la(0), Double.Parse(la(1), CultureInfo.InvariantCulture))
+                For i As Integer = 2 To Math.Min(la.Length, laDestino.Length) - 1
+                    dt.Rows.Add(CInt(laDestino(i)), CInt(la(1)), CInt(la(0)), Double.Parse(la(i), CultureInfo.InvariantCulture))
+                Next
             Next
         End If
         Return dt
