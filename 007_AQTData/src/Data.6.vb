@@ -416,7 +416,7 @@ Partial Public Class Data
     ''' </summary>
     Private Function ColumnasArchivoEvalHid(ByVal Archivo As String) As List(Of String)
         If String.IsNullOrEmpty(Archivo) Then Return New List(Of String)
-        Dim ruta As String = praPathBaseDatos & m_praPathEscenario & Archivo
+        Dim ruta As String = IO.Path.Combine(praPathBaseDatos, m_praPathEscenario, Archivo)
         If Not IO.File.Exists(ruta) Then Return New List(Of String)
         Dim columnas() As String = LeerColumnasAportacion(ruta)
         If columnas Is Nothing Then Return New List(Of String)
