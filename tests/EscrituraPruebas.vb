@@ -63,7 +63,7 @@ Public Class EscrituraPruebas
         Return datos
     End Function
 
-    Private Shared Function CarpetaEscenario(datos As Data) As String
+    Friend Shared Function CarpetaEscenario(datos As Data) As String
         Return IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), datos.DameEscenarioActual().PathEscenario)
     End Function
 

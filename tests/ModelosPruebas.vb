@@ -11,14 +11,10 @@ Imports AQTLibValidacionDatosDMA
 ''' </summary>
 Public Class ModelosPruebas
 
-    Private Shared Function Carpeta(ByVal datos As Data) As String
-        Return IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), datos.DameEscenarioActual().PathEscenario)
-    End Function
-
     ''' <summary>Como mnuValidar*_Click: el validador del escenario, en la carpeta del escenario.</summary>
     Private Shared Function Validar(ByVal datos As Data, ByVal modelo As eModelos, ByRef mensaje As String) As TipoResultadoRevision
         Dim anterior As String = IO.Directory.GetCurrentDirectory()
-        IO.Directory.SetCurrentDirectory(Carpeta(datos))
+        IO.Directory.SetCurrentDirectory(EscrituraPruebas.CarpetaEscenario(datos))
         Try
             mensaje = ""
             Return New clsValidador(datos.praBaseDatos, datos.praCodEscenario).Escenario(mensaje, modelo)
@@ -35,7 +31,7 @@ Public Class ModelosPruebas
     Private Shared Function Arrancar(ByVal nombre As String, ByVal datos As Data) As Integer
         Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, nombre & ".exe")
         If nombre <> "simges" Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "simges.exe"), exe, True)
-        Using proceso As Process = Process.Start(New ProcessStartInfo(exe) With {.UseShellExecute = False, .WorkingDirectory = Carpeta(datos)})
+        Using proceso As Process = Process.Start(New ProcessStartInfo(exe) With {.UseShellExecute = False, .WorkingDirectory = EscrituraPruebas.CarpetaEscenario(datos)})
             If Not proceso.WaitForExit(60000) Then proceso.Kill() : Throw New TimeoutException(nombre & " no ha terminado")
             Return proceso.ExitCode
         End Using
@@ -44,7 +40,7 @@ Public Class ModelosPruebas
     ''' <summary>Como mnuEjecutarSimges_Click: escribe los datos en la carpeta del escenario y arranca simges.exe.</summary>
     Private Shared Sub EjecutarSimges(ByVal datos As Data)
         Dim anterior As String = IO.Directory.GetCurrentDirectory()
-        IO.Directory.SetCurrentDirectory(Carpeta(datos))
+        IO.Directory.SetCurrentDirectory(EscrituraPruebas.CarpetaEscenario(datos))
         Try
             Assert.Equal("", New DraveZa.simges().EscribeSimges(datos.praBaseDatos, datos.praCodEscenario))
         Finally
@@ -68,12 +64,12 @@ Public Class ModelosPruebas
         Dim mensaje As String = Nothing
         Assert.Equal(TipoResultadoRevision.SinErrores, Validar(datos, eModelos.eSimges, mensaje))
         EjecutarSimges(datos)
-        Dim salida = XDocument.Load(IO.Path.Combine(Carpeta(datos), "salanupp.tmp")).Root
+        Dim salida = XDocument.Load(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "salanupp.tmp")).Root
         Assert.Equal("2", salida.Element("NAPINT").Value)
         Assert.Equal("1980", salida.Element("NANI").Value)
         Assert.Equal("""Aportación 1"" ""Aportación 2""", salida.Element("NOMAPI").Value)
         ' Los visores del menú Ver abren el resumen y las incidencias (ArchivosSimulacion).
-        Assert.Contains("Riego Vega", IO.File.ReadAllText(IO.Path.Combine(Carpeta(datos), "simges.res"), Text.Encoding.GetEncoding(28591)))
+        Assert.Contains("Riego Vega", IO.File.ReadAllText(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "simges.res"), Text.Encoding.GetEncoding(28591)))
     End Sub
 
     <Fact>
@@ -89,8 +85,8 @@ Public Class ModelosPruebas
         Assert.Equal("", New DraveZa.EscrituraGescal().EscribeGescal(datos.praBaseDatos, datos.praCodEscenario))
         Assert.Equal(0, Arrancar("gescal", datos))
         Dim archivos As AQTDataSet.MC_ArchivosSimulacionRow = datos.DameCalidadArchivosSimulacion()(0)
-        Assert.StartsWith("Sin incidencias", IO.File.ReadAllText(IO.Path.Combine(Carpeta(datos), archivos.ArchErr)))
-        Assert.Contains("simges.fis", IO.File.ReadAllText(IO.Path.Combine(Carpeta(datos), archivos.ArchCondParc)))
+        Assert.StartsWith("Sin incidencias", IO.File.ReadAllText(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), archivos.ArchErr)))
+        Assert.Contains("simges.fis", IO.File.ReadAllText(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), archivos.ArchCondParc)))
     End Sub
 
     <Fact>
@@ -107,16 +103,16 @@ Public Class ModelosPruebas
         Dim mensaje As String = Nothing
         Assert.DoesNotContain("Aportación", If(Validar(datos, eModelos.eOptiges, mensaje) = TipoResultadoRevision.SinErrores, "", mensaje))
         Dim anterior As String = IO.Directory.GetCurrentDirectory()
-        IO.Directory.SetCurrentDirectory(Carpeta(datos))
+        IO.Directory.SetCurrentDirectory(EscrituraPruebas.CarpetaEscenario(datos))
         Try
             Assert.Equal("", New DraveZa.optiges().EscribeOptiges(datos.praBaseDatos, datos.praCodEscenario))
         Finally
             IO.Directory.SetCurrentDirectory(anterior)
         End Try
-        Assert.True(IO.File.Exists(IO.Path.Combine(Carpeta(datos), "apo22.opt")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "apo22.opt")))
         Assert.Equal(0, Arrancar("optiges", datos))
-        Assert.Equal(IO.File.ReadAllLines(IO.Path.Combine(Carpeta(datos), "DATGEN.OPT")), IO.File.ReadAllLines(IO.Path.Combine(Carpeta(datos), "ecodatos.opt")))
-        Assert.StartsWith("OPTIGES", IO.File.ReadAllText(IO.Path.Combine(Carpeta(datos), "resumen.opt")))
+        Assert.Equal(IO.File.ReadAllLines(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "DATGEN.OPT")), IO.File.ReadAllLines(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "ecodatos.opt")))
+        Assert.StartsWith("OPTIGES", IO.File.ReadAllText(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "resumen.opt")))
     End Sub
 
     <Fact>
@@ -127,10 +123,10 @@ Public Class ModelosPruebas
         datos.UpdateEscenario(esc)
         Dim mensaje As String = Nothing
         Assert.NotEqual(TipoResultadoRevision.SinErrores, Validar(datos, eModelos.eOptiges, mensaje))
-        Dim informe As String = IO.File.ReadAllText(IO.Path.Combine(Carpeta(datos), "aqt1.err"))
+        Dim informe As String = IO.File.ReadAllText(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "aqt1.err"))
         Assert.Contains("Aportación 1", informe)
         Assert.Contains("Aportación 2", informe)
-        Assert.Equal({"aqt1.err"}, IO.Directory.GetFiles(Carpeta(datos)).Select(Function(f) IO.Path.GetFileName(f)))
+        Assert.Equal({"aqt1.err"}, IO.Directory.GetFiles(EscrituraPruebas.CarpetaEscenario(datos)).Select(Function(f) IO.Path.GetFileName(f)))
     End Sub
 
     <Fact>
@@ -145,7 +141,7 @@ Public Class ModelosPruebas
             resultado = srk.EscribeSimrisk(datos.praBaseDatos, datos.praCodEscenario)
         End Using
         Assert.DoesNotContain("UNIQUE", resultado)
-        Dim lineas() As String = IO.File.ReadAllLines(IO.Path.Combine(Carpeta(datos), "simrisk.dat"), Text.Encoding.GetEncoding(28591))
+        Dim lineas() As String = IO.File.ReadAllLines(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "simrisk.dat"), Text.Encoding.GetEncoding(28591))
         Assert.Contains("0.8", lineas.Select(Function(l) l.Trim))
     End Sub
 
@@ -155,7 +151,7 @@ Public Class ModelosPruebas
         EjecutarSimges(datos)
         ' Como ExportarResultadosABDToolStripMenuItem1_Click.
         Dim control As New GestorDeDatos.ControlDatosLib
-        control.RutaArchivResult(GestorDeDatos.ControlDatosLib.tipoArchivoResultado.Simges) = IO.Path.Combine(Carpeta(datos), "simges.info")
+        control.RutaArchivResult(GestorDeDatos.ControlDatosLib.tipoArchivoResultado.Simges) = IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "simges.info")
         control.rutaBDAQT = datos.praBaseDatos
         control.CodEscenario = datos.praCodEscenario
         control.ExportarResultsToBD(True)
@@ -191,7 +187,7 @@ Public Class ModelosPruebas
             For m As Integer = 0 To 23
                 sb.Append(((m + 9) Mod 12 + 1) & vbTab & (1980 + (m + 9) \ 12) & vbTab & (40 + m) & vbCrLf)
             Next
-            IO.File.WriteAllText(IO.Path.Combine(Carpeta(datos), nombre), sb.ToString)
+            IO.File.WriteAllText(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), nombre), sb.ToString)
         Next
         Return datos
     End Function

@@ -62,7 +62,7 @@ Partial Public Class Main
 
     Private Sub mnuVerSimGes_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuVerEcoDeDatos.Click, mnuVerDatosAportaciones.Click, mnuVerResumenDeResultados.Click, mnuVerResultadosAnuales.Click, mnuVerIncidenciasDeLaSimulación.Click
 
-        Dim strFicheroVer As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario.TrimEnd("\"c) & IO.Path.DirectorySeparatorChar
+        Dim strFicheroVer As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario
         Try
             Dim rw As AQTData.AQTDataSet.ArchivosSimulacionRow
             ' An empty simulation-files table makes Rows(0) throw, and the message is shown by the
@@ -91,7 +91,7 @@ Partial Public Class Main
 
     Private Sub mnuVerResultadosGesCal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuVerCalidadDeAportaciones.Click, mnuVerResultadosParcialesDeConducciones.Click, mnuVerResultadosParcialesDeEmbalses.Click, mnuVerDatosParaCalibraciónDeConducciones.Click, mnuVerDatosParaCalibraciónDeEmbalses.Click, mnuVerIncidenciasDelModelo.Click
 
-        Dim strFicheroVer As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario.TrimEnd("\"c) & IO.Path.DirectorySeparatorChar
+        Dim strFicheroVer As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario
 
         Try
             Dim rw As AQTData.AQTDataSet.MC_ArchivosSimulacionRow

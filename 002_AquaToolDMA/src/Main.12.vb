@@ -505,7 +505,7 @@ Partial Public Class Main
 
         ' File names are appended directly, so the scenario path must end with a directory
         ' separator.
-        strNombreArchivo = AqtData.praPathBaseDatos & AqtData.praPathEscenario.TrimEnd("\"c) & IO.Path.DirectorySeparatorChar
+        strNombreArchivo = AqtData.praPathBaseDatos & AqtData.praPathEscenario
 
         Try
             ' Late-bound access to Name. The case strings must match the menu items' Name values

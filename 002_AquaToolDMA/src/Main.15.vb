@@ -17,7 +17,7 @@ Partial Public Class Main
     ''' file name to attach.
     ''' </summary>
     Private Sub ArchivoPrecipitacionesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArchivoPrecipitacionesToolStripMenuItem.Click, ArchivoETPToolStripMenuItem.Click, ArchivoTemperaturaToolStripMenuItem.Click
-        Dim path As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario.TrimEnd("\"c) & IO.Path.DirectorySeparatorChar
+        Dim path As String = AqtData.praPathBaseDatos & AqtData.praPathEscenario
         Dim tabArchivos As AQTData.AqtEvalHidDataSet.ArchivosDataTable = AqtData.DameListaEHDArchivos
 
         Try

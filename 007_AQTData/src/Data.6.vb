@@ -46,13 +46,16 @@ Partial Public Class Data
     End Property
 
     ''' <summary>
-    ''' Carpeta del escenario relativa a la del proyecto (por ejemplo "escenario001\").
+    ''' Carpeta del escenario relativa a la del proyecto (por ejemplo "escenario001\"), terminada
+    ''' en separador: los que la leen le unen detrás el nombre del archivo. La del primer escenario
+    ''' se guarda sin él.
     ''' </summary>
     Public Property praPathEscenario() As String
         Get
             Return m_praPathEscenario
         End Get
         Set(ByVal value As String)
+            If Not String.IsNullOrEmpty(value) AndAlso Not value.EndsWith("\") AndAlso Not value.EndsWith(IO.Path.DirectorySeparatorChar) Then value &= IO.Path.DirectorySeparatorChar
             m_praPathEscenario = value
         End Set
     End Property
