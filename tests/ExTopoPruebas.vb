@@ -40,7 +40,7 @@ Public Class ExTopoPruebas
     ''' Lanza exTopo como lo lanza la ventana principal, espera a que acabe y devuelve lo que ha
     ''' escrito en la salida de errores.
     ''' </summary>
-    Private Shared Function LanzaExTopo(ByVal argumentos As String) As String
+    Friend Shared Function LanzaExTopo(ByVal argumentos As String) As String
         Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "exTopo.exe")
         Using proceso As Process = Process.Start(New ProcessStartInfo(exe, argumentos) With {.UseShellExecute = False, .RedirectStandardError = True})
             Dim errores As Threading.Tasks.Task(Of String) = proceso.StandardError.ReadToEndAsync()

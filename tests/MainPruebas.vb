@@ -141,6 +141,64 @@ Public Class MainPruebas
         Assert.Equal("Embalse Alto", elementos.First(Function(e) CInt(e.@Codigo) = 1).@Nombre)
     End Sub
 
+    ''' <summary>
+    ''' Un esquema hecho en un proyecto vacío con el editor del esquema, como el usuario: Añadir
+    ''' elemento…, el tipo y lo que une en su ventana y Aceptar en la del elemento (un temporizador
+    ''' las atiende), para un nudo, un embalse, una demanda, una conducción del embalse al nudo, una
+    ''' toma del nudo a la demanda y una aportación al embalse. Guardado, exTopo lo exporta a SVG con
+    ''' el nombre de cada uno (el embalse es el nº 2: se numera con los nudos).
+    ''' </summary>
+    <Fact>
+    Public Sub UnEsquemaHechoConElEditorSeExportaASvg()
+        Dim datos As Data = Proyecto.Abrir()
+        ' Las ventanas de los elementos leen la ventana principal por su instancia por defecto, que
+        ' en el programa es la que arranca.
+        Dim formularios As Object = GetType(Main).Assembly.GetType("AquaToolDMA.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        formularios.GetType().GetField("m_Main").SetValue(formularios, _ventana)
+        Abrir(datos.praBaseDatos)
+        Dim barra = CType(CType(_ventana.chVisor, Control).Controls.Find("ToolStrip1", True)(0), ToolStrip)
+        Dim pendiente As Integer() = Nothing
+        Dim otras As New List(Of String)
+        Using reloj As New Timer With {.Interval = 100}
+            AddHandler reloj.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           Dim aceptar = f.Controls.Find("btnAceptar", True)
+                                           If f.GetType.Name = "DialogoNuevoElemento" Then
+                                               ' Tipo, origen y destino, por el código de cada opción.
+                                               For i As Integer = 0 To 2
+                                                   Dim cmb = CType(f.Controls.Find({"cmbTipo", "cmbOrigen", "cmbDestino"}(i), True)(0), ComboBox)
+                                                   cmb.SelectedItem = cmb.Items.Cast(Of Object).First(Function(o) CInt(o.GetType.GetField("Codigo").GetValue(o)) = pendiente(i))
+                                               Next
+                                               CType(aceptar(0), Button).PerformClick()
+                                           ElseIf f.Modal AndAlso aceptar.Length > 0 Then
+                                               CType(aceptar(0), Button).PerformClick()
+                                           ElseIf f.Modal Then
+                                               otras.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                               f.Close()
+                                           End If
+                                       Next
+                                   End Sub
+            reloj.Start()
+            For Each nuevo As Integer() In {({10, 0, 0}), ({12, 0, 0}), ({30, 0, 0}), ({50, 2, 1}), ({40, 1, 3}), ({20, 0, 2})}
+                pendiente = nuevo
+                barra.Items("btnNuevo").PerformClick()
+            Next
+            reloj.Stop()
+        End Using
+        Assert.Empty(otras)
+        Llamar("SaveToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+
+        Dim salida As String = ExTopoPruebas.LanzaExTopo("<Comandos><ArchivoProy>" & datos.praBaseDatos & "</ArchivoProy><Escenario>" & datos.praCodEscenario &
+                    "</Escenario><Oculto>True</Oculto></Comandos>")
+
+        Dim svg As String = IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), "escenario001", "Esquema.svg")
+        Assert.True(IO.File.Exists(svg), "no se ha escrito " & svg & " (" & salida & ")")
+        Dim textos = XDocument.Load(svg).Descendants(XNamespace.Get("http://www.w3.org/2000/svg") + "tspan").Select(Function(t) t.Value).ToList()
+        For Each nombre As String In {"Nudo nº 1", "Embalse nº 2", "Demanda nº 1", "Conducción tipo1 nº 1", "Toma nº 1", "Aportación nº 1"}
+            Assert.Contains(nombre, textos)
+        Next
+    End Sub
+
     <Fact>
     Public Sub AbrirOtroEscenarioCargaSusElementosYVolverAlPrimeroTambien()
         Dim archivo = NuevoProyecto()

@@ -160,6 +160,8 @@ Public Class Visor
 
     Public Sub BorrarElemento(ByVal CodElemento As Integer) Implements IEditorSinc.BorrarElemento
         If CodElemento = _CodSeleccionado Then _CodSeleccionado = -1
+        ' Con el elemento se va su posición (también si la ventana principal rechaza uno nuevo).
+        If data IsNot Nothing AndAlso data.praBaseDatos <> "" Then data.BorrarGIS_ElementosByCodElem(CodElemento) : data.BorrarGIS_PuntosByCodElem(CodElemento)
         If _Figuras.Remove(CodElemento) Then Mostrar()
     End Sub
 
@@ -202,20 +204,22 @@ Public Class Visor
 
     ''' <summary>
     ''' Añade al esquema un elemento del tipo elegido, con el código siguiente al mayor del escenario
-    ''' y el número siguiente al mayor de su tipo, y lo avisa (NuevoElemento). Si la ventana principal
-    ''' lo rechaza o se cancela su edición, ella misma lo quita con BorrarElemento.
+    ''' y el número siguiente al mayor de su serie (SerieNumeros), guarda su posición y lo avisa
+    ''' (NuevoElemento). Si la ventana principal lo rechaza o se cancela su edición, ella misma lo
+    ''' quita con BorrarElemento.
     ''' </summary>
     Friend Function AnadirElemento(ByVal Tipo As Integer, ByVal NudoOrigen As Integer, ByVal NudoDestino As Integer) As Integer
         Dim f As New Figura
         f.CodElemento = CodigoNuevo()
         f.Tipo = Tipo
         f.NumUser = 1
-        Dim mismos = (From o In _Figuras.Values Where o.Tipo = Tipo).ToList
+        Dim mismos = (From o In _Figuras.Values Where SerieNumeros(o.Tipo) = SerieNumeros(Tipo)).ToList
         If mismos.Count > 0 Then f.NumUser = mismos.Max(Function(o) o.NumUser) + 1
         f.Nombre = NombreNuevo(Tipo, f.NumUser)
         f.NudoOrigen = NudoOrigen
         f.NudoDestino = NudoDestino
         _Figuras(f.CodElemento) = f
+        EscribirPosicion(f)
         Mostrar()
         SeleccionarCentrar(f.CodElemento)
         ' La ventana principal crea sus datos y abre su ventana; el nombre que se le dé allí llega
@@ -384,6 +388,45 @@ Public Class Visor
         End Select
         Return prefijo & " nº " & NumUser
     End Function
+
+    ''' <summary>
+    ''' Serie en que se numera un tipo: SIMGES escribe los nudos, nudos finales y embalses en un solo
+    ''' bloque, y la revisión de SIMGES busca números repetidos entre ellos y entre todos los
+    ''' acuíferos; cada otro tipo tiene la suya.
+    ''' </summary>
+    Private Shared Function SerieNumeros(ByVal Tipo As Integer) As Integer
+        If Tipo >= 10 AndAlso Tipo <= 12 Then Return 10
+        If Tipo >= 110 AndAlso Tipo <= 117 Then Return 110
+        Return Tipo
+    End Function
+
+    ''' <summary>
+    ''' Guarda la posición de un elemento nuevo en GIS_Elementos (la leen exTopo, el visor SIG e
+    ''' Importar esquema): en una rejilla de 10 columnas por su código o, si une dos elementos, en
+    ''' medio de ellos. Si llega a un destino, también su línea en GIS_Puntos, desde su origen (o
+    ''' desde él mismo si no lo tiene) hasta el destino; la de una central pasa por ella (trazado 1
+    ''' hasta ella, trazado 2 desde ella).
+    ''' </summary>
+    Private Sub EscribirPosicion(ByVal f As Figura)
+        Dim x As Double = 100 * ((f.CodElemento - 1) Mod 10)
+        Dim y As Double = -100 * ((f.CodElemento - 1) \ 10)
+        Dim origen As AQTData.AQTDataSet.GIS_ElementosRow = data.DameGis_Elemento(f.NudoOrigen).FirstOrDefault
+        Dim destino As AQTData.AQTDataSet.GIS_ElementosRow = data.DameGis_Elemento(f.NudoDestino).FirstOrDefault
+        If origen IsNot Nothing AndAlso destino IsNot Nothing Then
+            x = (origen.X + destino.X) / 2
+            y = (origen.Y + destino.Y) / 2
+        End If
+        data.NewGis_ElementosRow(f.CodElemento, x, y, 5, 4, -1, 0, 1, 1, True, -1, False, -1, -1, False)
+        If destino Is Nothing Then Exit Sub
+        Dim trazado As Integer = 1
+        data.NewGis_PuntosRow(f.CodElemento, If(origen Is Nothing, x, origen.X), If(origen Is Nothing, y, origen.Y), 0, 1)
+        If f.Tipo = 80 Then
+            data.NewGis_PuntosRow(f.CodElemento, x, y, 1, 1)
+            data.NewGis_PuntosRow(f.CodElemento, x, y, 0, 2)
+            trazado = 2
+        End If
+        data.NewGis_PuntosRow(f.CodElemento, destino.X, destino.Y, 1, trazado)
+    End Sub
 
     ''' <summary>Uno más que el mayor código de elemento del escenario (en el esquema o en los datos).</summary>
     Private Function CodigoNuevo() As Integer
