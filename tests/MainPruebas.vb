@@ -203,4 +203,61 @@ Public Class MainPruebas
         Assert.Equal({"Importador datos", "Gráficos"}, nuevas)
     End Sub
 
+    ''' <summary>Escribe en un cuadro de la ventana como el usuario: foco, texto y pasa al siguiente.</summary>
+    Private Shared Sub Escribir(ByVal ventana As Form, ByVal cuadro As String, ByVal texto As String)
+        Dim c As Control = ventana.Controls.Find(cuadro, True)(0)
+        c.Focus()
+        c.Text = texto
+        ventana.SelectNextControl(c, True, True, True, True)
+    End Sub
+
+    ''' <summary>
+    ''' Dos embalses editados uno tras otro desde el esquema: cada uno guarda su nombre y su
+    ''' volumen inicial, también después de Guardar; la edición del segundo no pasa al primero.
+    ''' </summary>
+    <Fact>
+    Public Sub EditarDosEmbalsesDejaACadaUnoSusValores()
+        Dim archivo = NuevoProyecto()
+        Abrir(archivo)
+        For Each cod In {1, 2}
+            ContestandoVentanas(Sub(f)
+                                    Escribir(f, "txtNombre", "Embalse " & "AB"(cod - 1))
+                                    Escribir(f, "txtaVInicial", CStr(40 * cod))
+                                    CType(f.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+                                End Sub,
+                                Sub() Llamar("ch_EditarElemento", cod, "", 0))
+        Next
+        Llamar("SaveToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+
+        Dim guardado As New AquaTool.Elementos.Modelo(_ventana.AqtData)
+        guardado.CargaListaElementos(-1)
+        For Each cod In {1, 2}
+            Dim embalse = CType(guardado.ElementosDelModelo(cod), AquaTool.Elementos.Embalse)
+            Assert.Equal("Embalse " & "AB"(cod - 1), embalse.Nombre)
+            Assert.Equal(40.0F * cod, embalse.SimGes.aVInicial)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Añadir un acuífero en el esquema pregunta su tipo una vez, y el elegido (unicelular) es el
+    ''' que se crea.
+    ''' </summary>
+    <Fact>
+    Public Sub AnadirUnAcuiferoPreguntaSuTipoUnaVez()
+        Abrir(NuevoProyecto(False))
+        Dim preguntas As Integer = 0
+        ContestandoVentanas(Sub(f)
+                                If TypeOf f Is AcuiferosTipos Then
+                                    preguntas += 1
+                                    CType(f.Controls.Find("rUnicelular", True)(0), RadioButton).Checked = True
+                                    CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
+                                Else
+                                    CType(f.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+                                End If
+                            End Sub,
+                            Sub() Llamar("ch_NuevoElemento", _ventana.chVisor, CType(110, Data.TipoElemento), 4, "Acuífero nº 1", 0, 0, 1))
+        Assert.Equal(1, preguntas)
+        Assert.Equal(112, CInt(_ventana.Modelo.ElementosDelModelo(4).CodTipoElemento))
+    End Sub
+
 End Class

@@ -23,4 +23,25 @@ Friend Module Proyecto
         Return datos
     End Function
 
+    ''' <summary>
+    ''' Hace el trabajo mientras un temporizador contesta, como el usuario, las ventanas modales que
+    ''' abre: la acción recibe cada ventana modal visible y la cierra con su botón.
+    ''' </summary>
+    Friend Sub ContestandoVentanas(ByVal contestar As Action(Of Form), ByVal trabajo As Action)
+        Dim ocupado As Boolean = False
+        Using reloj As New Timer With {.Interval = 200}
+            AddHandler reloj.Tick, Sub()
+                                       If ocupado Then Exit Sub
+                                       ocupado = True
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                           If f.Modal AndAlso f.Visible Then contestar(f)
+                                       Next
+                                       ocupado = False
+                                   End Sub
+            reloj.Start()
+            trabajo()
+            reloj.Stop()
+        End Using
+    End Sub
+
 End Module

@@ -496,4 +496,117 @@ Public Class VentanasPruebas
         Assert.Equal(0.4F, CSng(a.SimGes.AlfaRio))
     End Sub
 
+    ''' <summary>
+    ''' La regla dada a ReglasOperacionEditar pone sus claves en las filas nuevas de sus dos tablas
+    ''' (Agregar nuevo de cada rejilla): el elemento de cálculo y el punto de la curva se guardan
+    ''' con la regla.
+    ''' </summary>
+    <Fact>
+    Public Sub ReglaOperacionLasFilasNuevasLlevanLaRegla()
+        Dim datos As Data = ProyectoConNudos()
+        datos.NewEscElemRow(3, Data.TipoElemento.Embalse, "Embalse 3", 0, 0, 3)
+        datos.NewEmbalseRow(3)
+        ' La regla nueva, como la hace Main.MostrarIndicadores.
+        Dim indic As AQTDataSet.IndicAlarmaDataTable = datos.DameIndicadoresAlarma()
+        Dim regla As AQTDataSet.IndicAlarmaRow = indic.NewIndicAlarmaRow
+        regla.CodElemento = 1 : regla.CodEscenario = datos.praCodEscenario : regla.gtNombre = "Regla 1"
+        regla.tipoCurva = 1 : regla.tipoElemento = 12 : regla.tipoAccion = 1 : regla.mesesAportacion = 12
+        indic.AddIndicAlarmaRow(regla)
+        datos.UpdateIndicadoresAlarma(indic)
+        Using ventana As New AquaToolDMA.ReglasOperacionEditar
+            ventana.ListaElementos = datos.DameListaEmbalsesAportaciones
+            ventana.ElementosCalculo = datos.DameIndicIAEmbalses
+            ventana.Curvas = datos.DameIndicIACoef()
+            ventana.Indicador = regla
+            Dim elemento As DataRowView = Ctl(ventana, "TAuxIAEmbalsesBindingSource").AddNew()
+            elemento("gtCodEmbalse") = 3
+            elemento.EndEdit()
+            Dim punto As DataRowView = Ctl(ventana, "TAuxIAVolCoefBindingSource").AddNew()
+            punto("gtMes") = 1 : punto("orden") = 1 : punto("gtVolumen") = 10.0F : punto("gtCoeficiente") = 0.5F
+            punto.EndEdit()
+            Assert.True(datos.UpdateIndicadoresElementos(ventana.ElementosCalculo))
+            Assert.True(datos.UpdateIndicadoresCurvas(ventana.Curvas))
+        End Using
+        Dim guardado As AQTDataSet.TAuxIAEmbalsesRow = datos.DameIndicIAEmbalses().Single()
+        Assert.Equal(1, guardado.CodElemento)
+        Assert.Equal(3, guardado.gtCodEmbalse)
+        Assert.Equal(1, datos.DameIndicIACoef().Single().CodElemento)
+    End Sub
+
+    ''' <summary>
+    ''' Conducción tipo 1, «Nuevo…»: cancelar el editor deja la conducción sin regla («Ninguno»);
+    ''' aceptarlo deja la regla nueva elegida, y se guarda con la conducción.
+    ''' </summary>
+    <Fact>
+    Public Sub Conduccion1NuevoDejaElegidaLaReglaNueva()
+        Dim datos As Data = ProyectoConNudos()
+        NuevaConduccion1(datos, 3)
+        Dim m As Modelo = Modelo(datos)
+        VentanaPrincipalCon(datos, m)
+        m.ElementosDelModelo(3).IsDirty = True
+        Using ventana As New AquaToolDMA.Conduccion1
+            ventana.Conduccion = CType(m.ElementosDelModelo(3), Conduccion)
+            ventana.ListaIndicadores = datos.DameListaIndicadores()
+            Ctl(ventana, "tdSimGes").Open()
+            ventana.Show()
+            For Each boton As String In {"btnCancelar", "btnAceptar"}
+                ContestandoVentanas(Sub(f) CType(f.Controls.Find(boton, True)(0), Button).PerformClick(),
+                                    Sub() Ctl(ventana, "btnNuevo").PerformClick())
+                Dim esperado As Integer = If(boton = "btnCancelar", -1, 1)
+                Assert.Equal(esperado, ventana.Conduccion.SimGes.gtIndAlarma)
+                Assert.Equal(esperado, CInt(Ctl(ventana, "cmbIndicadores").SelectedValue))
+            Next
+        End Using
+        m.Guardar()
+        Assert.Equal(1, CType(Modelo(datos).ElementosDelModelo(3), Conduccion).SimGes.gtIndAlarma)
+    End Sub
+
+    ''' <summary>La primera búsqueda ya filtra por el nombre y el tipo pedidos.</summary>
+    <Fact>
+    Public Sub BuscarElementoFiltraDesdeLaPrimeraBusqueda()
+        Dim datos As Data = ProyectoConNudos()
+        NuevaConduccion1(datos, 3)
+        Using ventana As New AquaToolDMA.BuscarElemento
+            ventana.TiposElem = datos.DameListaTiposElementos
+            ventana.Elementos = datos.DameListaElementos
+            ventana.Show()
+            Ctl(ventana, "cmbTipoElemento").SelectedValue = CInt(Data.TipoElemento.Nudo)
+            Ctl(ventana, "txtBuscar").Text = "2"
+            Ctl(ventana, "btnBuscar").PerformClick()
+            Dim hallados As BindingSource = Ctl(ventana, "TAuxEscElemBindingSource")
+            Assert.Equal({"Nudo 2"}, hallados.Cast(Of DataRowView).Select(Function(r) CStr(r("NomElem"))))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Aportación por archivo: el archivo de aportaciones del proyecto (un nombre sin carpeta) se lee
+    ''' en la carpeta del escenario, sus columnas se listan y la elegida pasa a la fila del archivo.
+    ''' </summary>
+    <Fact>
+    Public Sub AportacionListaLasColumnasDelArchivoDelEscenario()
+        Dim datos As Data = ProyectoConNudos()
+        datos.NewEscElemRow(3, Data.TipoElemento.Aportacion, "Aportación 3", 0, 1, 3)
+        datos.NewAportacionRow(3)
+        datos.NewAportacionArchivoRow(3)
+        ' Como al abrir el proyecto: la carpeta del escenario y el archivo de aportaciones (simges.apo).
+        datos.UpdateEscenario(datos.DameEscenarioActual)
+        Assert.Equal("simges.apo", datos.praArchAport)
+        IO.File.WriteAllText(IO.Path.Combine(datos.praPathBaseDatos & datos.praPathEscenario, datos.praArchAport),
+                             "Aportaciones" & vbLf & "prueba" & vbLf & "--" & vbLf & "2" & vbLf &
+                             """Anio""" & vbTab & """Mes""" & vbTab & """Rio Alto""" & vbTab & """Rio Bajo""" & vbLf)
+        Dim m As Modelo = Modelo(datos)
+        VentanaPrincipalCon(datos, m)
+        Using ventana As New AquaToolDMA.Aportacion
+            ventana.ey = m.ElementosDelModelo(3)
+            Ctl(ventana, "tdSimGes").Open()
+            ventana.Show()
+            Ctl(ventana, "rbSimArchivo").Checked = True
+            Dim columnas As ComboBox = Ctl(ventana, "cmbColumnas")
+            Assert.Equal({"Rio Alto", "Rio Bajo"}, columnas.Items.Cast(Of String))
+            columnas.SelectedIndex = 1
+            Assert.Equal(2, ventana.ElementoArchivo.Columna)
+            Assert.Equal("Rio Bajo", ventana.ElementoArchivo.Titulo)
+        End Using
+    End Sub
+
 End Class

@@ -547,7 +547,8 @@ Public Class Aportacion
                     ' assigned before ElementoArchivo so that its range check sees the loaded
                     ' items.
                     If Main.AqtData.praArchAport <> "" Then
-                        Columnas = Main.AqtData.LeerColumnasAportacion(Main.AqtData.praArchAport)
+                        ' Un nombre sin carpeta es de la carpeta del escenario; una ruta absoluta queda como está.
+                        Columnas = Main.AqtData.LeerColumnasAportacion(IO.Path.Combine(Main.AqtData.praPathBaseDatos & Main.AqtData.praPathEscenario, Main.AqtData.praArchAport))
                         ElementoArchivo = Main.AqtData.DameAportacionArchivoRow(_Aportacion.CodElemento)
                     End If
                     Me.btnEditar.Visible = False

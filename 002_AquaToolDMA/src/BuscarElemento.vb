@@ -50,6 +50,8 @@ Public Class BuscarElemento
     End Function
 
     Private Sub btnBuscar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBuscar.Click
+        ' La vista va a la fuente antes del filtro: asignarla después lo borra (Mono).
+        TAuxEscElemBindingSource.DataSource = m_Elem.DefaultView
         If txtBuscar.Text <> "" Then
             m_Elem.DefaultView.RowFilter = "NomElem like '*" & EscaparFiltroLike(txtBuscar.Text) & "*'"
             If cmbTipoElemento.SelectedValue IsNot Nothing Then
@@ -63,7 +65,6 @@ Public Class BuscarElemento
                 m_Elem.DefaultView.RowFilter = ""
             End If
         End If
-        TAuxEscElemBindingSource.DataSource = m_Elem.DefaultView
         CodElementoDataGridViewTextBoxColumn.Visible = False
         CodEscenario.Visible = False
     End Sub

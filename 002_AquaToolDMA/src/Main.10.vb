@@ -126,6 +126,8 @@ Partial Public Class Main
 
     Public Function MostrarIndicadores(Optional ByVal Nuevo As Boolean = False) As Integer
         If Nuevo Then 'crear 1 regla nueva y si la definimos, guardar.
+            ' Sin regla nueva (Cancelar) se devuelve -1, el "Ninguno" de las listas de indicadores.
+            MostrarIndicadores = -1
             Dim indic As AQTData.AQTDataSet.IndicAlarmaDataTable
             indic = AqtData.DameIndicadoresAlarma()
             Dim rw As AQTData.AQTDataSet.IndicAlarmaRow
@@ -162,6 +164,7 @@ Partial Public Class Main
                 AqtData.UpdateIndicadoresAlarma(indic)
                 AqtData.UpdateIndicadoresElementos(ReglasOperacionEditar.ElementosCalculo)
                 AqtData.UpdateIndicadoresCurvas(ReglasOperacionEditar.Curvas)
+                MostrarIndicadores = rw.CodElemento
             End If
             ' Once the default form instance is disposed, the next use of ReglasOperacionEditar
             ' gets a new instance with no leftover state.

@@ -224,9 +224,10 @@ Partial Public Class Main
 
                 UpdateEscElem_y_Topologia(Nudo.Elemento)
 
-
+                Nudo.Dispose()
                 Return True
             Else
+                Nudo.Dispose()
                 Return False
             End If
         Catch msg As Exception

@@ -106,8 +106,10 @@ Partial Public Class Main
                 ActualizarPropertyGrid(CodElemento)
                 'Actualizar Topologia
                 UpdateEscElem_y_Topologia_ByModel(CodElemento, BombeoAdicional.Bombeo.Nombre)
+                BombeoAdicional.Dispose()
                 Return True
             Else
+                BombeoAdicional.Dispose()
                 Return False
             End If
         Catch ex As Exception
@@ -431,9 +433,10 @@ Partial Public Class Main
 
                 End Try
 
-
+                Conduccion2.Dispose()
                 Return True
             Else
+                Conduccion2.Dispose()
                 Return False
             End If
         Catch ex As Exception

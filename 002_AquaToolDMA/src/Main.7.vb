@@ -269,8 +269,10 @@ Partial Public Class Main
                     RelSecundarias(CodElemento)
                 Catch ex As Exception
                 End Try
+                Embalse.Dispose()
                 Return True
             Else
+                Embalse.Dispose()
                 Return False
             End If
         Catch ex As Exception
@@ -369,8 +371,10 @@ Partial Public Class Main
             If Retorno.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ActualizarPropertyGrid(CodElemento)
                 UpdateEscElem_y_Topologia(Retorno.Escenario)
+                Retorno.Dispose()
                 Return True
             Else
+                Retorno.Dispose()
                 Return False
             End If
         Catch ex As Exception

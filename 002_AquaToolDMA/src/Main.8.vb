@@ -222,8 +222,6 @@ Partial Public Class Main
             Case 110, 111, 112, 113, 114, 115, 116, 117
                 AcuiferosTipos.EsOptiges = AqtData.praModelarOptiGes
                 AcuiferosTipos.ShowDialog()
-                AcuiferosTipos.EsOptiges = AqtData.praModelarOptiGes
-                AcuiferosTipos.ShowDialog()
                 Dim tipoSeleccionado = AcuiferosTipos.TipoAcuifero
                 Select Case tipoSeleccionado
                     ' ElementalBasico and Deposito share one builder, which adds the recharge or

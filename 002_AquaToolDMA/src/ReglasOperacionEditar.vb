@@ -58,6 +58,11 @@ Public Class ReglasOperacionEditar
         End Get
         Set(ByVal value As AQTData.AQTDataSet.IndicAlarmaRow)
             m_Indicador = value
+            ' Las filas nuevas de las rejillas toman las claves de la regla en la tabla: Mono no lanza DefaultValuesNeeded.
+            m_ElementosCalculo.CodElementoColumn.DefaultValue = value.CodElemento
+            m_ElementosCalculo.CodEscenarioColumn.DefaultValue = value.CodEscenario
+            m_Curvas.CodElementoColumn.DefaultValue = value.CodElemento
+            m_Curvas.CodEscenarioColumn.DefaultValue = value.CodEscenario
             MostrarDatos()
         End Set
     End Property
