@@ -90,6 +90,36 @@ Public Class MainPruebas
         Return (From it As ListViewItem In lista.Items Order By CInt(it.Text) Select it.SubItems(3).Text).ToList
     End Function
 
+    ''' <summary>
+    ''' Hace lo dado (un menú, un botón) mientras un temporizador contesta, como el usuario, las ventanas
+    ''' modales que abre: el diálogo de archivo con el nombre dado, las demás con Contestar; los mensajes
+    ''' se cierran y se devuelve su texto.
+    ''' </summary>
+    Private Function Contestando(ByVal Hacer As Action, ByVal archivo As String, ByVal Contestar As Action(Of Form)) As List(Of String)
+        Dim mensajes As New List(Of String)
+        Using reloj As New Timer With {.Interval = 200}
+            AddHandler reloj.Tick, Sub()
+                                       For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(v) v.Modal).ToList()
+                                           If f.GetType.Name = "DialogForm" Then
+                                               ' El diálogo de archivo de Mono: su nombre y su botón Guardar/Abrir.
+                                               Dim dialogo = f.GetType.GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+                                               CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo), ComboBox).Text = archivo
+                                               CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo), Button).PerformClick()
+                                           ElseIf f.GetType.Name = "MessageBoxForm" Then
+                                               mensajes.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                               f.Close()
+                                           Else
+                                               Contestar(f)
+                                           End If
+                                       Next
+                                   End Sub
+            reloj.Start()
+            Hacer()
+            reloj.Stop()
+        End Using
+        Return mensajes
+    End Function
+
 #End Region
 
     <Fact>
@@ -166,6 +196,50 @@ Public Class MainPruebas
         Assert.Equal(primero.CodEscenario, _ventana.AqtData.praCodEscenario)
         Assert.Equal(5, _ventana.Modelo.ElementosDelModelo.Count)
         Assert.DoesNotContain("Nudo nº 2", ElementosDelVisor())
+    End Sub
+
+    <Fact>
+    Public Sub GuardarComoCopiaElProyectoConSusEscenariosYAbreLaCopia()
+        Dim archivo = NuevoProyecto()
+        Abrir(archivo)
+        ' Un segundo escenario con su carpeta, como Archivo › Nuevo › Escenario.
+        Dim segundo As AQTDataSet.EscenarioRow = _ventana.AqtData.CrearDesdeEscenario(archivo, _ventana.AqtData.DameEscenarioActual)
+        IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetDirectoryName(archivo), segundo.PathEscenario))
+        Dim carpeta As String = IO.Path.Combine(IO.Path.GetTempPath(), "aqt-" & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(carpeta)
+        Dim copia As String = IO.Path.Combine(carpeta, "copia.bda")
+        ' La ventana es la instancia por defecto de Main, como al arrancar: SeleccionarEscenario lee Main.AqtData.
+        Dim formularios As Object = GetType(Main).Assembly.GetType("AquaToolDMA.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        formularios.GetType().GetField("m_Main").SetValue(formularios, _ventana)
+
+        ' La carpeta del proyecto abierto ya tiene uno: se rechaza, como en Nuevo.
+        Assert.Single(Contestando(Sub() Llamar("SaveAsToolStripMenuItem_Click", Nothing, EventArgs.Empty), IO.Path.Combine(IO.Path.GetDirectoryName(archivo), "otro.bda"), Nothing))
+        Assert.Equal(archivo, _ventana.AqtData.praBaseDatos)
+        ' Se abre la copia eligiendo el primer escenario, como al abrir un proyecto con varios.
+        Assert.Empty(Contestando(Sub() Llamar("SaveAsToolStripMenuItem_Click", Nothing, EventArgs.Empty), IO.Path.Combine(carpeta, "copia"),
+                                       Sub(f)
+                                           Dim rejilla = CType(f.Controls.Find("dgEscenario", True)(0), DataGridView)
+                                           rejilla.CurrentCell = rejilla.Rows(0).Cells(0)
+                                           CType(f.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+                                       End Sub))
+        formularios.GetType().GetField("m_Main").SetValue(formularios, Nothing)
+
+        Assert.Equal(copia, _ventana.AqtData.praBaseDatos)
+        Assert.Equal("AquaTool+ " & copia, _ventana.Text)
+        Assert.NotEqual(segundo.CodEscenario, _ventana.AqtData.praCodEscenario)
+        Assert.Equal(5, _ventana.Modelo.ElementosDelModelo.Count)
+        For Each esc As AQTDataSet.EscenarioRow In _ventana.AqtData.dtEscenarios.GetData()
+            Assert.True(IO.Directory.Exists(IO.Path.Combine(carpeta, esc.PathEscenario.TrimEnd("\"c))), esc.PathEscenario)
+        Next
+        ' Guardar escribe ya en la copia; el original queda como estaba.
+        Dim original() As Byte = IO.File.ReadAllBytes(archivo)
+        _ventana.chVisor.SeleccionarCentrar(1)
+        _ventana.chVisor.NombreElemento = "Embalse Alto"
+        Llamar("SaveToolStripMenuItem_Click", Nothing, EventArgs.Empty)
+        Dim nombre = Function(bda As String) XElement.Load(IO.Path.Combine(IO.Path.GetDirectoryName(bda), _ventana.AqtData.praPathEscenario.TrimEnd("\"c), _ventana.AqtData.praTopologia)).Elements("Elemento").First(Function(e) CInt(e.@Codigo) = 1).@Nombre
+        Assert.Equal("Embalse Alto", nombre(copia))
+        Assert.Equal("Embalse nº 1", nombre(archivo))
+        Assert.Equal(original, IO.File.ReadAllBytes(archivo))
     End Sub
 
     <Fact>

@@ -537,14 +537,30 @@ Partial Public Class Main
 
     Private Sub SaveAsToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAsToolStripMenuItem.Click
         Dim SaveFileDialog1 As New SaveFileDialog
-        SaveFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
-        SaveFileDialog1.Filter = "Text Files (*.txt)|*.txt|All Files (*.*)|*.*"
+        SaveFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\AquaTool\Modelos"
+        SaveFileDialog1.Filter = "AquaTool+ (*.bda)|*.bda"
+        SaveFileDialog1.OverwritePrompt = False
 
         If SaveFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
             Dim FileName As String
             FileName = SaveFileDialog1.FileName
+            If IO.Path.GetExtension(FileName) <> ".bda" Then FileName = FileName & ".bda"
+            ' Como en Nuevo: la carpeta no puede tener ya un proyecto (tampoco el abierto).
+            If IO.Directory.GetFiles(IO.Path.GetDirectoryName(FileName), "*.bda").Length > 0 Then
+                MsgBox(My.Resources.msgYaExisteUnModelo, MsgBoxStyle.Critical, "AquaTool+")
+                Exit Sub
+            End If
+
+            ' Se guarda el proyecto, se copia con las carpetas de sus escenarios y se abre la copia.
+            SaveToolStripMenuItem_Click(sender, e)
+            File.Copy(AqtData.praBaseDatos, FileName)
+            For Each Esc As AQTData.AQTDataSet.EscenarioRow In AqtData.dtEscenarios.GetData()
+                My.Computer.FileSystem.CopyDirectory(AqtData.praPathBaseDatos & Esc.PathEscenario, IO.Path.GetDirectoryName(FileName) & "\" & Esc.PathEscenario)
+            Next
+            If Not CerrarProyecto(MsgBoxStyle.YesNo) Then Exit Sub
             m_FileName = FileName
+            If AbrirProyecto(m_FileName, -1) Then MostrarVentanas()
 
         End If
 
