@@ -243,6 +243,24 @@ Public Class MainPruebas
     End Sub
 
     <Fact>
+    Public Sub OpcionesDelProyectoConArchivoDeAportacionesVacioGuardaElNombrePorDefecto()
+        Abrir(NuevoProyecto(False))
+        ' La ventana con su identificador, como al arrancar el programa: el progreso de la carga se le invoca.
+        Assert.NotEqual(IntPtr.Zero, _ventana.Handle)
+
+        Contestando(Sub() Llamar("OpcionesDelProyectoToolStripMenuItem_Click", Nothing, EventArgs.Empty), "",
+                          Sub(f)
+                              CType(f.Controls.Find("rbSimGesArchivo", True)(0), RadioButton).Checked = True
+                              f.Controls.Find("txtArchAportaciones", True)(0).Text = ""
+                              CType(f.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
+                          End Sub)
+
+        Dim escenario As AQTDataSet.EscenarioRow = _ventana.AqtData.DameEscenarioActual
+        Assert.Equal(3, escenario.DatosAportacionesSimGes)
+        Assert.Equal("simges.apo", escenario.ArchAport)
+    End Sub
+
+    <Fact>
     Public Sub LaLicenciaRechazaUnosDatosQueNoTieneElArchivoDeLicencias()
         Using ventana As New Licencia
             ventana.Nombre = "Usuario de prueba"

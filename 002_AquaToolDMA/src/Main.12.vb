@@ -117,7 +117,7 @@ Partial Public Class Main
                 End Select
 
                 If OpcionesProyecto.Escenario.ArchAport.Equals("") Then
-                    OpcionesProyecto.Escenario.ArchAport = "simges.apo"
+                    OpcionesProyecto.txtArchAportaciones.Text = "simges.apo"
                 End If
                 Me.Cursor = Cursors.WaitCursor
                 CargarElementosPorTipo(Global.AQTData.Data.TipoElemento.Aportacion)
