@@ -261,6 +261,26 @@ Public Class MainPruebas
     End Sub
 
     <Fact>
+    Public Sub ElEditorDeHerramientasAnadeConExaminarLaPrimeraYLaMuestraAlVolverAAbrirlo()
+        FijarAjuste("HerramientasExternas", "")
+        Using editor As New HerramientasExternas
+            editor.Show()
+            ' Examinar orden… con la lista vacía: el diálogo de archivo da la orden y el título de la nueva.
+            Assert.Empty(Contestando(Sub() CType(editor.Controls("btnExaminar"), Button).PerformClick(), "/bin/ls", Nothing))
+            CType(editor.Controls("OK_Button"), Button).PerformClick()
+        End Using
+
+        ' Como tras reiniciar el programa: la rejilla muestra la guardada.
+        Using editor As New HerramientasExternas
+            editor.Show()
+            Dim rejilla = CType(editor.Controls("dgvHerramientas"), DataGridView)
+            Assert.Equal(2, rejilla.Rows.Count)
+            Assert.Equal("ls", rejilla.Rows(0).Cells("colTitulo").Value)
+            Assert.Equal("/bin/ls", rejilla.Rows(0).Cells("colComando").Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LaLicenciaRechazaUnosDatosQueNoTieneElArchivoDeLicencias()
         Using ventana As New Licencia
             ventana.Nombre = "Usuario de prueba"

@@ -6,7 +6,9 @@
 ''' </summary>
 Public Class HerramientasExternas
 
-    Private Sub HerramientasExternas_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Public Sub New()
+        InitializeComponent()
+        ' Antes de que se enlace la rejilla: la de Mono no muestra las filas que llegan después.
         Cargar(My.Settings.HerramientasExternas)
     End Sub
 
@@ -37,7 +39,12 @@ Public Class HerramientasExternas
     End Function
 
     Private Sub btnExaminar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExaminar.Click
-        If HerramientasBindingSource.Current Is Nothing Then HerramientasBindingSource.AddNew()
+        If HerramientasBindingSource.Current Is Nothing Then
+            ' Sin herramientas la rejilla está en su fila nueva y AddNew la rompe (Mono): se quita mientras se añade.
+            dgvHerramientas.AllowUserToAddRows = False
+            HerramientasDataSet1.Herramientas.Rows.Add()
+            dgvHerramientas.AllowUserToAddRows = True
+        End If
         Using dlg As New OpenFileDialog
             dlg.Filter = "*.exe|*.exe|*.*|*.*"
             If dlg.ShowDialog(Me) = DialogResult.OK Then
