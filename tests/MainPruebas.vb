@@ -97,26 +97,19 @@ Public Class MainPruebas
     ''' </summary>
     Private Function Contestando(ByVal Hacer As Action, ByVal archivo As String, ByVal Contestar As Action(Of Form)) As List(Of String)
         Dim mensajes As New List(Of String)
-        Using reloj As New Timer With {.Interval = 200}
-            AddHandler reloj.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(v) v.Modal).ToList()
-                                           If f.GetType.Name = "DialogForm" Then
-                                               ' El diálogo de archivo de Mono: su nombre y su botón Guardar/Abrir.
-                                               Dim dialogo = f.GetType.GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
-                                               CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo), ComboBox).Text = archivo
-                                               CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo), Button).PerformClick()
-                                           ElseIf f.GetType.Name = "MessageBoxForm" Then
-                                               mensajes.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
-                                               f.Close()
-                                           Else
-                                               Contestar(f)
-                                           End If
-                                       Next
-                                   End Sub
-            reloj.Start()
-            Hacer()
-            reloj.Stop()
-        End Using
+        ContestandoVentanas(Sub(f)
+                                If f.GetType.Name = "DialogForm" Then
+                                    ' El diálogo de archivo de Mono: su nombre y su botón Guardar/Abrir.
+                                    Dim dialogo = f.GetType.GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+                                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo), ComboBox).Text = archivo
+                                    CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo), Button).PerformClick()
+                                ElseIf f.GetType.Name = "MessageBoxForm" Then
+                                    mensajes.Add(CStr(f.GetType.GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)))
+                                    f.Close()
+                                Else
+                                    Contestar(f)
+                                End If
+                            End Sub, Hacer)
         Return mensajes
     End Function
 
@@ -189,32 +182,28 @@ Public Class MainPruebas
         Dim barra = CType(CType(_ventana.chVisor, Control).Controls.Find("ToolStrip1", True)(0), ToolStrip)
         Dim pendiente As Integer() = Nothing
         Dim otras As New List(Of String)
-        Using reloj As New Timer With {.Interval = 100}
-            AddHandler reloj.Tick, Sub()
-                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                           Dim aceptar = f.Controls.Find("btnAceptar", True)
-                                           If f.GetType.Name = "DialogoNuevoElemento" Then
-                                               ' Tipo, origen y destino, por el código de cada opción.
-                                               For i As Integer = 0 To 2
-                                                   Dim cmb = CType(f.Controls.Find({"cmbTipo", "cmbOrigen", "cmbDestino"}(i), True)(0), ComboBox)
-                                                   cmb.SelectedItem = cmb.Items.Cast(Of Object).First(Function(o) CInt(o.GetType.GetField("Codigo").GetValue(o)) = pendiente(i))
-                                               Next
-                                               CType(aceptar(0), Button).PerformClick()
-                                           ElseIf f.Modal AndAlso aceptar.Length > 0 Then
-                                               CType(aceptar(0), Button).PerformClick()
-                                           ElseIf f.Modal Then
-                                               otras.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
-                                               f.Close()
-                                           End If
-                                       Next
-                                   End Sub
-            reloj.Start()
-            For Each nuevo As Integer() In {({10, 0, 0}), ({12, 0, 0}), ({30, 0, 0}), ({50, 2, 1}), ({40, 1, 3}), ({20, 0, 2})}
-                pendiente = nuevo
-                barra.Items("btnNuevo").PerformClick()
-            Next
-            reloj.Stop()
-        End Using
+        ContestandoVentanas(Sub(f)
+                                Dim aceptar = f.Controls.Find("btnAceptar", True)
+                                If f.GetType.Name = "DialogoNuevoElemento" Then
+                                    ' Tipo, origen y destino, por el código de cada opción.
+                                    For i As Integer = 0 To 2
+                                        Dim cmb = CType(f.Controls.Find({"cmbTipo", "cmbOrigen", "cmbDestino"}(i), True)(0), ComboBox)
+                                        cmb.SelectedItem = cmb.Items.Cast(Of Object).First(Function(o) CInt(o.GetType.GetField("Codigo").GetValue(o)) = pendiente(i))
+                                    Next
+                                    CType(aceptar(0), Button).PerformClick()
+                                ElseIf aceptar.Length > 0 Then
+                                    CType(aceptar(0), Button).PerformClick()
+                                Else
+                                    otras.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                    f.Close()
+                                End If
+                            End Sub,
+                            Sub()
+                                For Each nuevo As Integer() In {({10, 0, 0}), ({12, 0, 0}), ({30, 0, 0}), ({50, 2, 1}), ({40, 1, 3}), ({20, 0, 2})}
+                                    pendiente = nuevo
+                                    barra.Items("btnNuevo").PerformClick()
+                                Next
+                            End Sub)
         Assert.Empty(otras)
         Llamar("SaveToolStripMenuItem_Click", Nothing, EventArgs.Empty)
 
