@@ -65,4 +65,16 @@ Public Class DataPruebas
         Assert.NotEqual(tipos, datos.dtaTiposElem.GetData().Select(Function(t) t.Nombre).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub ColumnasEvalHidUnaPorSerie()
+        Dim datos As Data = Proyecto.Abrir()
+        ' Como Main.AbrirProyecto: la carpeta del escenario abierto.
+        datos.praPathEscenario = datos.DameEscenarioActual().PathEscenario
+        Dim carpeta As String = EscrituraPruebas.CarpetaEscenario(datos)
+        IO.File.WriteAllText(IO.Path.Combine(carpeta, "Precipitacion.txt"), "<NUMEROSERIES>" & vbCrLf & "3" & vbCrLf & "<CONFIGTABLA>" & vbCrLf & "5" & vbCrLf & "<SERIES>" & vbCrLf & "10" & vbTab & "1980" & vbTab & "1" & vbTab & "2" & vbTab & "3" & vbCrLf)
+        datos.EstablecerArchivosEvalHid(datos.DameListaEHDArchivos)
+        Assert.Equal(3, datos.praColumnasEvalHidPrecipitacion.Count)
+        Assert.Empty(datos.praColumnasEvalHidETP)
+    End Sub
+
 End Class

@@ -496,4 +496,46 @@ Public Class VentanasPruebas
         Assert.Equal(0.4F, CSng(a.SimGes.AlfaRio))
     End Sub
 
+    ''' <summary>
+    ''' Modelos > EvalHid > Crear archivo de datos en un proyecto nuevo (Main.14): la ventana se abre
+    ''' con fechas aunque el escenario no las tenga, y Main guarda las elegidas.
+    ''' </summary>
+    <Fact>
+    Public Sub ParametrosEvalHidAbreSinFechasYGuardaLasElegidas()
+        Dim datos As Data = Proyecto.Abrir()
+        Using ventana As New AquaToolDMA.ParametrosEvalHid
+            ventana.Escenario = datos.DameEscenarioActual()
+            ventana.Show()
+            Dim inicial As DateTimePicker = Ctl(ventana, "FechaInicial")
+            inicial.Focus()
+            inicial.Value = New Date(1980, 10, 1)
+            Dim final As DateTimePicker = Ctl(ventana, "FechaFinal")
+            final.Focus()
+            final.Value = New Date(1990, 9, 30)
+            Aceptar(ventana, Ctl(ventana, "btnAceptar"))
+            datos.UpdateEscenario(ventana.Escenario)
+        End Using
+        Dim esc As AQTDataSet.EscenarioRow = datos.DameEscenarioActual()
+        Assert.Equal(New Date(1980, 10, 1), esc.EHDFechaIni)
+        Assert.Equal(New Date(1990, 9, 30), esc.EHDFechaFin)
+    End Sub
+
+    ''' <summary>
+    ''' Modelos > Opciones del proyecto aceptadas con EvalHid (Main.12): los archivos de las series
+    ''' salen de los cuadros y los demás archivos del modelo conservan su nombre.
+    ''' </summary>
+    <Fact>
+    Public Sub OpcionesProyectoConservaLosArchivosDeEvalHid()
+        Dim datos As Data = Proyecto.Abrir()
+        Using ventana As New AquaToolDMA.OpcionesProyecto
+            ventana.ArchivosEvalHid = datos.DameListaEHDArchivos()
+            Escribir(ventana, Ctl(ventana, "txtArchETP"), "ETP2.txt")
+            datos.UpdateListaEHDArchivos(ventana.ArchivosEvalHid)
+        End Using
+        Dim nombres = datos.DameListaEHDArchivos().ToDictionary(Function(r) r.CodArchivo, Function(r) r.Nombre)
+        Assert.Equal("Apo_Config.inp", nombres(1))
+        Assert.Equal("ETP2.txt", nombres(5))
+        Assert.Equal("ResAportaciones.txt", nombres(8))
+    End Sub
+
 End Class

@@ -11,7 +11,7 @@ Public Class OpcionesProyecto
     Public Property ArchivosEvalHid() As AQTData.AqtEvalHidDataSet.ArchivosDataTable
         Get
             Dim Nombre As String = ""
-            ' Reading this copies the text boxes into rows 3, 4 and 5, and rows 6 and 7 are
+            ' Reading this copies the text boxes into rows 3, 4 and 5, and the other rows are
             ' skipped. A row is written only when its name differs.
             For Each r As AQTData.AqtEvalHidDataSet.ArchivosRow In _ArchivosEvalHid
 
@@ -22,7 +22,7 @@ Public Class OpcionesProyecto
                         Nombre = txtArchTemp.Text
                     Case 5
                         Nombre = txtArchETP.Text
-                    Case 6, 7
+                    Case Else
                         Continue For
                 End Select
                 If Nombre <> r.Nombre Then
@@ -249,9 +249,9 @@ Public Class OpcionesProyecto
                 ' project, or any other earlier type, leaves here.
                 If Main.ProyectoNuevo OrElse (TipoProyecto <> NewTipoProyecto And TipoProyecto = eTipoProyecto.EvalHid) = False Then Exit Sub
                 Dim h As New DraveZa.HerramientasEvalHid
-                ' The update is offered only when evalhid.info exists in the scenario folder and
+                ' The update is offered only when EvalHid.info exists in the scenario folder and
                 ' the user answers Yes.
-                If IO.File.Exists(IO.Path.Combine(Main.AqtData.praPathBaseDatos, Main.AqtData.praPathEscenario, "evalhid.info")) = False OrElse
+                If IO.File.Exists(IO.Path.Combine(Main.AqtData.praPathBaseDatos, Main.AqtData.praPathEscenario, "EvalHid.info")) = False OrElse
                         MsgBox(String.Format(My.Resources.msgActualizarConEvalHid, "SIMGES"), vbQuestion + vbYesNo) <> MsgBoxResult.Yes Then Exit Sub
                 Dim ctr As Cursor = Me.Cursor
                 Me.Cursor = Cursors.WaitCursor
@@ -285,7 +285,7 @@ Public Class OpcionesProyecto
                 End If
                 Dim ha As New DraveZa.HerramientasEvalHid
                 If (TipoProyecto <> NewTipoProyecto And TipoProyecto = eTipoProyecto.EvalHid) AndAlso
-                IO.File.Exists(IO.Path.Combine(Main.AqtData.praPathBaseDatos, Main.AqtData.praPathEscenario, "evalhid.info")) AndAlso
+                IO.File.Exists(IO.Path.Combine(Main.AqtData.praPathBaseDatos, Main.AqtData.praPathEscenario, "EvalHid.info")) AndAlso
                 MsgBox(String.Format(My.Resources.msgActualizarConEvalHid, "OPTIGES"), vbQuestion + vbYesNo) = MsgBoxResult.Yes Then
                     Dim cc As Cursor = Me.Cursor
                     Me.Cursor = Cursors.WaitCursor

@@ -275,7 +275,7 @@ Partial Public Class AQTDataSet
 
         Public Property EHDFechaIniNull() As Nullable(Of Date)
             Get
-                If Me.IsNull(Me.tableEscenario.EHDFechaIniColumn) Then Return Nothing
+                If Me.IsNull(Me.tableEscenario.EHDFechaIniColumn) Then Return Date.Today
                 Return Me.EHDFechaIni
             End Get
             Set(ByVal value As Nullable(Of Date))
@@ -289,7 +289,7 @@ Partial Public Class AQTDataSet
 
         Public Property EHDFechaFinNull() As Nullable(Of Date)
             Get
-                If Me.IsNull(Me.tableEscenario.EHDFechaFinColumn) Then Return Nothing
+                If Me.IsNull(Me.tableEscenario.EHDFechaFinColumn) Then Return Date.Today
                 Return Me.EHDFechaFin
             End Get
             Set(ByVal value As Nullable(Of Date))

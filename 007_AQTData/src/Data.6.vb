@@ -414,16 +414,26 @@ Partial Public Class Data
     End Sub
 
     ''' <summary>
-    ''' Columnas de un archivo de series de EvalHid de la carpeta del escenario, leídas con
-    ''' LeerColumnasAportacion (mismo formato). Sin nombre o sin archivo, lista vacía.
+    ''' Columnas de un archivo de series de EvalHid de la carpeta del escenario: una por serie, con
+    ''' su número, según la línea que sigue a &lt;NUMEROSERIES&gt; (el formato que leen EscrituraEvalHid
+    ''' y HerramientasEvalHid). Sin nombre, sin archivo o sin esa etiqueta, lista vacía.
     ''' </summary>
     Private Function ColumnasArchivoEvalHid(ByVal Archivo As String) As List(Of String)
-        If String.IsNullOrEmpty(Archivo) Then Return New List(Of String)
+        Dim columnas As New List(Of String)
+        If String.IsNullOrEmpty(Archivo) Then Return columnas
         Dim ruta As String = IO.Path.Combine(praPathBaseDatos, m_praPathEscenario, Archivo)
-        If Not IO.File.Exists(ruta) Then Return New List(Of String)
-        Dim columnas() As String = LeerColumnasAportacion(ruta)
-        If columnas Is Nothing Then Return New List(Of String)
-        Return New List(Of String)(columnas)
+        If Not IO.File.Exists(ruta) Then Return columnas
+        Using sr As IO.StreamReader = IO.File.OpenText(ruta)
+            Dim linea As String = sr.ReadLine()
+            Do Until linea Is Nothing OrElse linea.Trim(" "c, vbTab(0)) = "<NUMEROSERIES>"
+                linea = sr.ReadLine()
+            Loop
+            If linea Is Nothing Then Return columnas
+            For k As Integer = 1 To CInt(Val(sr.ReadLine()))
+                columnas.Add(k.ToString())
+            Next
+        End Using
+        Return columnas
     End Function
 
 #End Region
