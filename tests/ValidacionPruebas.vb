@@ -70,4 +70,18 @@ Public Class ValidacionPruebas
         Assert.NotEqual("", mensaje)
     End Sub
 
+    ''' <summary>Un retorno de la demanda al nudo final, con las filas que le da Main.NewRetorno.</summary>
+    <Fact>
+    Public Sub SimgesEsquemaConRetornoCorrecto()
+        Dim datos As Data = EscrituraPruebas.ProyectoConEsquema()
+        datos.NewEscElemRow(50, Data.TipoElemento.Retorno, "Retorno Vega", 30, 1, 1)
+        datos.NewMC_DepuracionRowsA(50, -1)
+        datos.NewMCTX_ConcentracionesValorDefectoRows(50)
+        datos.NewRetornoRow(50, "Retorno Vega", 1)
+        Dim mensaje As String = Nothing
+        Dim resultado As TipoResultadoRevision = Validar(datos, eModelos.eSimges, mensaje)
+        Assert.True(String.IsNullOrEmpty(mensaje), mensaje)
+        Assert.Equal(TipoResultadoRevision.SinErrores, resultado)
+    End Sub
+
 End Class

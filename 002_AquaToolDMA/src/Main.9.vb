@@ -94,6 +94,7 @@ Partial Public Class Main
         AqtData.NewMC_DepuracionRowsA(CodElemento, -1)
 
         AqtData.NewMCTX_ConcentracionesValorDefectoRows(CodElemento)
+        AqtData.NewRetornoRow(CodElemento, NombreElemento, NudoDestino)
 
         Modelo.CargaListaElementos(CodElemento)
         Cursor = Cursors.Default

@@ -4320,7 +4320,7 @@ Namespace AQTDataSetTableAdapters
         End Sub
         
         Private Sub InitCommandCollection()
-            Me._commandCollection = New OleDbCommand(1) {}
+            Me._commandCollection = New OleDbCommand(2) {}
             Me._commandCollection(0) = New OleDbCommand()
             Me._commandCollection(0).Connection = Me.Connection
             Me._commandCollection(0).CommandText = "INSERT INTO ElemRetorno (pNombre, pNudoConecta, CodElemento, CodEscenario) SELECT pNombre, pNudoConecta, CodElemento, ? FROM ElemRetorno WHERE CodEscenario = ?"
@@ -4333,6 +4333,14 @@ Namespace AQTDataSetTableAdapters
             Me._commandCollection(1).CommandType = Global.System.Data.CommandType.Text
             Me._commandCollection(1).Parameters.Add(New OleDbParameter("CodElemento", OleDbType.[Integer], 0, "CodElemento"))
             Me._commandCollection(1).Parameters.Add(New OleDbParameter("CodEscenario", OleDbType.[Integer], 0, "CodEscenario"))
+            Me._commandCollection(2) = New OleDbCommand()
+            Me._commandCollection(2).Connection = Me.Connection
+            Me._commandCollection(2).CommandText = "INSERT INTO ElemRetorno (pNombre, pNudoConecta, CodElemento, CodEscenario) VALUES (?, ?, ?, ?)"
+            Me._commandCollection(2).CommandType = Global.System.Data.CommandType.Text
+            Me._commandCollection(2).Parameters.Add(New OleDbParameter("pNombre", OleDbType.WChar, 0, "pNombre"))
+            Me._commandCollection(2).Parameters.Add(New OleDbParameter("pNudoConecta", OleDbType.[Integer], 0, "pNudoConecta"))
+            Me._commandCollection(2).Parameters.Add(New OleDbParameter("CodElemento", OleDbType.[Integer], 0, "CodElemento"))
+            Me._commandCollection(2).Parameters.Add(New OleDbParameter("CodEscenario", OleDbType.[Integer], 0, "CodEscenario"))
         End Sub
         
         Public Overloads Overridable Function CopiarDesdeEscenario(ByVal CodEscenario As Integer, ByVal CodEscenarioOrigen As Integer) As Integer
@@ -4359,6 +4367,28 @@ Namespace AQTDataSetTableAdapters
             Dim command As OleDbCommand = Me.CommandCollection(1)
             command.Parameters(0).Value = CType(CodElemento,Integer)
             command.Parameters(1).Value = CType(CodEscenario,Integer)
+            Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
+            If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                command.Connection.Open
+            End If
+            Dim returnValue As Integer
+            Try 
+                returnValue = command.ExecuteNonQuery
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    command.Connection.Close
+                End If
+            End Try
+            Return returnValue
+        End Function
+
+        Public Overloads Overridable Function NuevoRetorno(ByVal pNombre As String, ByVal pNudoConecta As Integer, ByVal CodElemento As Integer, ByVal CodEscenario As Integer) As Integer
+            Dim command As OleDbCommand = Me.CommandCollection(2)
+            command.Parameters(0).Value = CType(pNombre,String)
+            command.Parameters(1).Value = CType(pNudoConecta,Integer)
+            command.Parameters(2).Value = CType(CodElemento,Integer)
+            command.Parameters(3).Value = CType(CodEscenario,Integer)
             Dim previousConnectionState As Global.System.Data.ConnectionState = command.Connection.State
             If ((command.Connection.State And Global.System.Data.ConnectionState.Open)  _
                         <> Global.System.Data.ConnectionState.Open) Then

@@ -487,6 +487,20 @@ Partial Public Class Data
         End Try
     End Function
 
+    ''' <summary>
+    ''' Retorno nuevo: su fila de ElemRetorno, con su nombre y el nudo al que vuelve (el destino),
+    ''' que pide la validación de SIMGES.
+    ''' </summary>
+    Public Function NewRetornoRow(ByVal CodElemento As Integer, ByVal Nombre As String, ByVal NudoDestino As Integer) As Boolean
+        Try
+            dtaRetorno.NuevoRetorno(Nombre, NudoDestino, CodElemento, m_praCodEscenario)
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Return False
+        End Try
+    End Function
+
     Function UpdateTomaRow(ByVal elem As AQTDataSet.TomaDemandaRow) As Boolean
         Return Guardar(Sub() GuardarFilas({elem}, "TomaDemanda"))
     End Function
