@@ -538,4 +538,26 @@ Public Class VentanasPruebas
         Assert.Equal("ResAportaciones.txt", nombres(8))
     End Sub
 
+    ''' <summary>
+    ''' SIMRISK > Datos de restricciones generales (Main.12): entrar en la fila nueva de la rejilla de
+    ''' grupos de isoprioridad crea el grupo con sus claves, y Main lo guarda.
+    ''' </summary>
+    <Fact>
+    Public Sub DatosRestriccionSimRiskAnadeGrupoDeIsoprioridad()
+        Dim datos As Data = ProyectoConNudos()
+        VentanaPrincipalCon(datos, Modelo(datos))
+        Using ventana As New AquaToolDMA.DatosRestriccionSimRisk
+            ventana.GruposIso = datos.DameSimRiskGruposIso()
+            ventana.GrupoIsoCentral = datos.DameSimRiskGrupoIsoCentralRow()
+            ventana.Show()
+            Dim rejilla As DataGridView = Ctl(ventana, "dwGruposIso")
+            rejilla.Focus()
+            rejilla.CurrentCell = rejilla.Rows(rejilla.NewRowIndex).Cells(1)
+            Assert.True(datos.UpdateRKIsoP(ventana.GruposIso))
+        End Using
+        Dim grupo As AQTDataSet.RK_IsopRow = datos.DameSimRiskGruposIso()(0)
+        Assert.Equal(datos.praCodEscenario, grupo.CodEscenario)
+        Assert.Equal(1, grupo.NGrupo)
+    End Sub
+
 End Class

@@ -14,6 +14,7 @@ Public Class DatosRestriccionSimRisk
             ' The grid binds to the table directly, no longer through RKIsopBindingSource, so it
             ' no longer shares a source with txtcoefCentral.
             dwGruposIso.DataSource = Me.mGruposIso
+            AddHandler Me.mGruposIso.TableNewRow, AddressOf mGruposIso_TableNewRow
         End Set
 
     End Property
@@ -31,6 +32,16 @@ Public Class DatosRestriccionSimRisk
 
         End Set
     End Property
+
+    ''' <summary>
+    ''' Las claves de una fila nueva se ponen al crearla, pues la rejilla de Mono la confirma antes de
+    ''' DefaultValuesNeeded: el escenario abierto y el grupo siguiente al mayor.
+    ''' </summary>
+    Private Sub mGruposIso_TableNewRow(sender As Object, e As System.Data.DataTableNewRowEventArgs)
+        Dim mayor As Object = Me.mGruposIso.Compute("Max(NGrupo)", "")
+        e.Row("CodEscenario") = My.Forms.Main.AqtData.praCodEscenario
+        e.Row("NGrupo") = If(IsDBNull(mayor), 1, CInt(mayor) + 1)
+    End Sub
 
     Private Sub dwGruposIso_DefaultValuesNeeded(sender As System.Object, e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dwGruposIso.DefaultValuesNeeded
 

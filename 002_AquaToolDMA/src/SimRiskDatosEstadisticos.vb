@@ -155,6 +155,11 @@ Public Class SimRiskDatosEstadisticos
                 grpCalcProb.Visible = True
                 'filtramos para seleccionar en el calculo de probabilidad
                 Probabilidad.DefaultView.RowFilter = "CodElemento=" & item.CodElemento & " and TipoDato=" & item.TipoDato + 1
+                ' Las claves de una fila nueva se ponen al crearla: la rejilla de Mono la confirma antes
+                ' de DefaultValuesNeeded.
+                Probabilidad.CodElementoColumn.DefaultValue = item.CodElemento
+                Probabilidad.CodEscenarioColumn.DefaultValue = item.CodEscenario
+                Probabilidad.TipoDatoColumn.DefaultValue = item.TipoDato + 1
                 dwCalcProb.DataSource = Probabilidad
             Else
                 grpCalcProb.Visible = False
@@ -164,6 +169,9 @@ Public Class SimRiskDatosEstadisticos
             ' type appear. For example, element 5 of a reservoir gives "CodElemento=5 and
             ' TipoDato=701".
             NivelRiesgo.DefaultView.RowFilter = "CodElemento=" & item.CodElemento & " and TipoDato=" & item.TipoDato
+            NivelRiesgo.CodElementoColumn.DefaultValue = item.CodElemento
+            NivelRiesgo.CodEscenarioColumn.DefaultValue = item.CodEscenario
+            NivelRiesgo.TipoDatoColumn.DefaultValue = item.TipoDato
             dwRiesgoEmbalse.DataSource = NivelRiesgo
 
         End If
