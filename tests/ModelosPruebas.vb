@@ -205,4 +205,47 @@ Public Class ModelosPruebas
         Assert.Equal(63.0, serie(23).Valor)
     End Sub
 
+    ''' <summary>
+    ''' Archivo > Importar proyecto de EvalHid (Main.14) sobre el escenario abierto, con un proyecto de
+    ''' EvalHid hecho para la prueba: las tablas y columnas que lee la importación, con claves
+    ''' "PrimaryKey" que ésta quita y una serie de precipitación en su carpeta de datos.
+    ''' </summary>
+    <Fact>
+    Public Sub ImportarProyectoEvalHidTraeSubcuencasYSeries()
+        Dim datos As Data = Proyecto.Abrir()
+        Dim ehd As String = IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), "proyecto.ehd")
+        Dim carpetaDatos As String = IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), "Datos")
+        IO.Directory.CreateDirectory(carpetaDatos)
+        IO.File.Create(ehd).Close()
+        IO.File.WriteAllText(IO.Path.Combine(carpetaDatos, "Precipitacion.txt"), "<NUMEROSERIES>" & vbCrLf & "1" & vbCrLf & "<CONFIGTABLA>" & vbCrLf & "3" & vbCrLf & "<SERIES>" & vbCrLf & "10" & vbTab & "1980" & vbTab & "40" & vbCrLf)
+        Using cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & ehd)
+            cn.Open()
+            For Each sql As String In {
+                "CREATE TABLE TAuxEscElem (CodEscenario INTEGER NOT NULL, CodElemento INTEGER NOT NULL, CodTipoElem INTEGER, NomElem TEXT, NudoOrigen INTEGER, NudoDestino INTEGER, NumUser INTEGER, CONSTRAINT PrimaryKey PRIMARY KEY (CodEscenario, CodElemento))",
+                "INSERT INTO TAuxEscElem VALUES (1, 1, 200, 'Cuenca alta', 0, 0, 1)",
+                "CREATE TABLE APO_CUENCAS (CODIGO_CUENCA INTEGER NOT NULL, COD_DESAGUE_SUP INTEGER, COD_ACUIF_DESAGUE INTEGER, TIPO_MODELO_CUENCA SMALLINT, TIPO_MODELO_NIEVE SMALLINT, SUPERFICIE_CUENCA REAL, AJ_PRECIP REAL, AJ_ETP REAL, AJ_TEMP REAL, RES_PARCIALES BIT, COD_GIS TEXT, COL_PRECIP INTEGER, COL_EVAPO INTEGER, COL_TEMP INTEGER, CONSTRAINT PrimaryKey PRIMARY KEY (CODIGO_CUENCA))",
+                "INSERT INTO APO_CUENCAS VALUES (1, 1, 0, 1, 0, 12.5, 1, 1, 1, 1, 'C1', 1, 1, 0)",
+                "CREATE TABLE APO_PUNTOS_DESAGUE (Cod_puntos_desague INTEGER, Nombre_puntos_desague TEXT, COD_AQUATOOL INTEGER, COD_GIS TEXT)",
+                "INSERT INTO APO_PUNTOS_DESAGUE VALUES (1, 'Desagüe', 0, 'D1')",
+                "CREATE TABLE APO_ACUIFEROS (Cod_acuifero INTEGER, Nombre_acuifero TEXT, COD_AQUATOOL INTEGER, COD_GIS TEXT)",
+                "CREATE TABLE APO_VAR_ESTADO (CODIGO_CUENCA INTEGER NOT NULL, CODIGO_VARIABLE_ESTADO INTEGER NOT NULL, VALOR_VARIABLE_ESTADO REAL, TIPO_MODELO SMALLINT, CONSTRAINT PrimaryKey PRIMARY KEY (CODIGO_CUENCA, CODIGO_VARIABLE_ESTADO))",
+                "CREATE TABLE APO_PARAMETROS (CODIGO_CUENCA INTEGER NOT NULL, CODIGO_PARAMETRO INTEGER NOT NULL, VALOR_PARAMETRO REAL, TIPO_MODELO SMALLINT, CONSTRAINT PrimaryKey PRIMARY KEY (CODIGO_CUENCA, CODIGO_PARAMETRO))",
+                "INSERT INTO APO_PARAMETROS VALUES (1, 101, 0.3, 0)",
+                "CREATE TABLE APO_ARCHIVOS_SIMULACION (CodArchivo INTEGER, RUTA TEXT)",
+                "INSERT INTO APO_ARCHIVOS_SIMULACION VALUES (0, '" & carpetaDatos & "'), (3, 'Precipitacion.txt'), (4, 'Temperatura.txt'), (5, 'ETP.txt')",
+                "CREATE TABLE APO_FECHA (FECHA_INI INTEGER, FECHA_FIN INTEGER, FORMATO_FECHA INTEGER, ACUMULACION INTEGER)",
+                "INSERT INTO APO_FECHA VALUES (0, 365, 2, 1)",
+                "CREATE TABLE GISCapas (CodID TEXT, CodTipo INTEGER, CodNom TEXT, CampoID TEXT, CodTipoMasa INTEGER, CampoEtiqueta TEXT)"}
+                Using cmd As New OleDbCommand(sql, cn)
+                    cmd.ExecuteNonQuery()
+                End Using
+            Next
+        End Using
+        Assert.True(New DraveZa.HerramientasEvalHid().ImportaEvalHid13(ehd, datos.praBaseDatos, datos.praCodEscenario))
+        Assert.Equal(Data.TipoElemento.Subcuenca, datos.DameTipoElemento(1))
+        Assert.Equal(12.5, datos.DameSubCuencaRow(1).Superficie)
+        Assert.Equal(1, datos.DameSubCuencaArchivos(1).Single(Function(r) r.TipoDato = 620).Columna)
+        Assert.True(IO.File.Exists(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "Precipitacion.txt")))
+    End Sub
+
 End Class

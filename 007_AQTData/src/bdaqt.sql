@@ -673,7 +673,7 @@ CREATE TABLE GIS_Elementos (
     ConecSec1 INTEGER,
     ConecSec2 INTEGER,
     NomTamRelativo BOOLEAN,
-    EtiquetaMovida BOOLEAN,
+    EtiquetaMovida BOOLEAN DEFAULT 0,
     PRIMARY KEY (CodEscenario, CodElemento)
 );
 

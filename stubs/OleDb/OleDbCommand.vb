@@ -148,7 +148,7 @@ Public Class OleDbCommand
         If _conexion.State <> ConnectionState.Open Then Throw New InvalidOperationException(metodo & " requiere una conexión abierta y disponible. El estado actual de la conexión es Cerrada.")
         Dim cn As SqliteConnection = _conexion.Abierta()
         Dim numParametros As Integer
-        Dim sql As String = TraductorJet.Traducir(_texto, numParametros, AddressOf _conexion.ColumnasSiNo)
+        Dim sql As String = TraductorJet.Traducir(_texto, numParametros, AddressOf _conexion.ColumnasSiNo, AddressOf _conexion.DefinicionColumnas)
         ' Lo que cambia las tablas deja viejo lo que se sabe de sus columnas.
         If Text.RegularExpressions.Regex.IsMatch(sql, "^\s*(CREATE|ALTER|DROP)\b", Text.RegularExpressions.RegexOptions.IgnoreCase) Then _conexion.OlvidarEsquema()
         If numParametros > _parametros.Count Then

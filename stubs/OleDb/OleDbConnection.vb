@@ -154,6 +154,22 @@ Public Class OleDbConnection
         Return columnas
     End Function
 
+    ''' <summary>La definición de cada columna de una tabla (nombre, tipo declarado y valor por defecto), sin restricciones.</summary>
+    Friend Function DefinicionColumnas(ByVal tabla As String) As IList(Of String)
+        Dim columnas As New List(Of String)
+        Using cmd As SqliteCommand = Abierta().CreateCommand()
+            cmd.CommandText = "PRAGMA table_info([" & tabla & "])"
+            Using r As SqliteDataReader = cmd.ExecuteReader()
+                While r.Read()
+                    Dim definicion As String = "[" & CStr(r("name")) & "] " & CStr(r("type"))
+                    If Not IsDBNull(r("dflt_value")) Then definicion &= " DEFAULT " & CStr(r("dflt_value"))
+                    columnas.Add(definicion)
+                End While
+            End Using
+        End Using
+        Return columnas
+    End Function
+
     Friend Sub OlvidarEsquema()
         _columnasSiNo.Clear()
     End Sub

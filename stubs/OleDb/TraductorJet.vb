@@ -18,10 +18,12 @@ Friend Module TraductorJet
 
     ''' <summary>
     ''' Devuelve la orden para SQLite y, en numParametros, cuántos "?" lleva. columnasSiNo da las
-    ''' columnas Sí/No de una tabla (para la regla 6).
+    ''' columnas Sí/No de una tabla (para la regla 6); columnas, la definición de cada columna de una
+    ''' tabla (para la regla 8).
     ''' </summary>
     Friend Function Traducir(ByVal sql As String, ByRef numParametros As Integer,
-                             ByVal columnasSiNo As Func(Of String, ICollection(Of String))) As String
+                             ByVal columnasSiNo As Func(Of String, ICollection(Of String)),
+                             Optional ByVal columnas As Func(Of String, IList(Of String)) = Nothing) As String
         Dim literales As New List(Of String)
         Dim t As String = ApartarLiterales(sql, literales)
 
@@ -54,6 +56,26 @@ Friend Module TraductorJet
 
         ' 6. "INSERT INTO T (…) VALUES (…)" con -1 (el True de Jet) en una columna Sí/No: se guarda 1.
         t = SiNoEnInsert(t, columnasSiNo)
+
+        ' 7. "ALTER TABLE T ADD [COLUMN] a tipo, b tipo…": SQLite añade una columna por orden, así que
+        '    pasa a una orden por columna, con el tipo de Jet en su nombre de SQLite.
+        Dim m7 As Match = Regex.Match(t, "^\s*ALTER\s+TABLE\s+(\S+)\s+ADD\s+(?:COLUMN\s+)?(.+?)\s*;?\s*$", Opciones)
+        If m7.Success Then
+            t = String.Join("; ", PartirPorComas(m7.Groups(2).Value).Select(
+                Function(c) "ALTER TABLE " & m7.Groups(1).Value & " ADD COLUMN " & TipoSqlite(c.Trim())))
+        End If
+
+        ' 8. "ALTER TABLE T DROP CONSTRAINT nombre" (la clave principal; el código la cierra a veces con
+        '    un ")" de más): SQLite no quita restricciones, así que se rehace la tabla sin ellas (misma
+        '    definición de columnas), se copian las filas y toma el nombre de la vieja.
+        Dim m8 As Match = Regex.Match(t, "^\s*ALTER\s+TABLE\s+(\S+)\s+DROP\s+CONSTRAINT\s+[^\s)]+\s*\)?\s*;?\s*$", Opciones)
+        If m8.Success AndAlso columnas IsNot Nothing Then
+            Dim tabla As String = m8.Groups(1).Value
+            Dim nueva As String = "[" & tabla.Trim("["c, "]"c) & "_sinclave]"
+            t = "CREATE TABLE " & nueva & " (" & String.Join(", ", columnas(tabla.Trim("["c, "]"c))) & "); " &
+                "INSERT INTO " & nueva & " SELECT * FROM " & tabla & "; DROP TABLE " & tabla & "; " &
+                "ALTER TABLE " & nueva & " RENAME TO " & tabla
+        End If
 
         Return DevolverLiterales(t, literales)
     End Function
@@ -129,6 +151,19 @@ Friend Module TraductorJet
             If siNo.Contains(columnas(i).Trim().Trim("["c, "]"c, "`"c)) AndAlso valores(i).Trim() = "-1" Then valores(i) = "1"
         Next
         Return m.Groups(1).Value & m.Groups(2).Value & m.Groups(3).Value & m.Groups(4).Value & m.Groups(5).Value & String.Join(",", valores) & m.Groups(7).Value
+    End Function
+
+    ''' <summary>
+    ''' Una definición de columna ("nombre tipo …") con el tipo de Jet cambiado por el de SQLite:
+    ''' LONG → INTEGER, SHORT → SMALLINT, BIT → BOOLEAN, CHAR(n) → TEXT; los demás quedan.
+    ''' </summary>
+    Private Function TipoSqlite(ByVal definicion As String) As String
+        Return Regex.Replace(definicion, "^(\S+\s+)(LONG|SHORT|BIT|CHAR\s*\(\s*\d+\s*\))(?=\s|$)",
+            Function(m As Match)
+                Dim tipo As String = m.Groups(2).Value.ToUpperInvariant()
+                If tipo.StartsWith("CHAR") Then Return m.Groups(1).Value & "TEXT"
+                Return m.Groups(1).Value & If(tipo = "LONG", "INTEGER", If(tipo = "SHORT", "SMALLINT", "BOOLEAN"))
+            End Function, RegexOptions.IgnoreCase)
     End Function
 
     ''' <summary>Parte una lista por las comas que no están entre paréntesis.</summary>
