@@ -609,4 +609,68 @@ Public Class VentanasPruebas
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Modelos > EvalHid > Crear archivo de datos en un proyecto nuevo (Main.14): la ventana se abre
+    ''' con fechas aunque el escenario no las tenga, y Main guarda las elegidas.
+    ''' </summary>
+    <Fact>
+    Public Sub ParametrosEvalHidAbreSinFechasYGuardaLasElegidas()
+        Dim datos As Data = Proyecto.Abrir()
+        Using ventana As New AquaToolDMA.ParametrosEvalHid
+            ventana.Escenario = datos.DameEscenarioActual()
+            ventana.Show()
+            Dim inicial As DateTimePicker = Ctl(ventana, "FechaInicial")
+            inicial.Focus()
+            inicial.Value = New Date(1980, 10, 1)
+            Dim final As DateTimePicker = Ctl(ventana, "FechaFinal")
+            final.Focus()
+            final.Value = New Date(1990, 9, 30)
+            Aceptar(ventana, Ctl(ventana, "btnAceptar"))
+            datos.UpdateEscenario(ventana.Escenario)
+        End Using
+        Dim esc As AQTDataSet.EscenarioRow = datos.DameEscenarioActual()
+        Assert.Equal(New Date(1980, 10, 1), esc.EHDFechaIni)
+        Assert.Equal(New Date(1990, 9, 30), esc.EHDFechaFin)
+    End Sub
+
+    ''' <summary>
+    ''' Modelos > Opciones del proyecto aceptadas con EvalHid (Main.12): los archivos de las series
+    ''' salen de los cuadros y los demás archivos del modelo conservan su nombre.
+    ''' </summary>
+    <Fact>
+    Public Sub OpcionesProyectoConservaLosArchivosDeEvalHid()
+        Dim datos As Data = Proyecto.Abrir()
+        Using ventana As New AquaToolDMA.OpcionesProyecto
+            ventana.ArchivosEvalHid = datos.DameListaEHDArchivos()
+            Escribir(ventana, Ctl(ventana, "txtArchETP"), "ETP2.txt")
+            datos.UpdateListaEHDArchivos(ventana.ArchivosEvalHid)
+        End Using
+        Dim nombres = datos.DameListaEHDArchivos().ToDictionary(Function(r) r.CodArchivo, Function(r) r.Nombre)
+        Assert.Equal("Apo_Config.inp", nombres(1))
+        Assert.Equal("ETP2.txt", nombres(5))
+        Assert.Equal("ResAportaciones.txt", nombres(8))
+    End Sub
+
+    ''' <summary>
+    ''' SIMRISK > Datos de restricciones generales (Main.12): entrar en la fila nueva de la rejilla de
+    ''' grupos de isoprioridad crea el grupo con sus claves, y Main lo guarda.
+    ''' </summary>
+    <Fact>
+    Public Sub DatosRestriccionSimRiskAnadeGrupoDeIsoprioridad()
+        Dim datos As Data = ProyectoConNudos()
+        VentanaPrincipalCon(datos, Modelo(datos))
+        Using ventana As New AquaToolDMA.DatosRestriccionSimRisk
+            ventana.GruposIso = datos.DameSimRiskGruposIso()
+            ventana.GrupoIsoCentral = datos.DameSimRiskGrupoIsoCentralRow()
+            ventana.Show()
+            Dim rejilla As DataGridView = Ctl(ventana, "dwGruposIso")
+            rejilla.Focus()
+            rejilla.CurrentCell = rejilla.Rows(rejilla.NewRowIndex).Cells(1)
+            Assert.True(datos.UpdateRKIsoP(ventana.GruposIso))
+        End Using
+        Dim grupo As AQTDataSet.RK_IsopRow = datos.DameSimRiskGruposIso()(0)
+        Assert.Equal(datos.praCodEscenario, grupo.CodEscenario)
+        Assert.Equal(1, grupo.NGrupo)
+    End Sub
+
 End Class
