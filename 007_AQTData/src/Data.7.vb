@@ -492,13 +492,7 @@ Partial Public Class Data
     ''' que pide la validación de SIMGES.
     ''' </summary>
     Public Function NewRetornoRow(ByVal CodElemento As Integer, ByVal Nombre As String, ByVal NudoDestino As Integer) As Boolean
-        Try
-            dtaRetorno.NuevoRetorno(Nombre, NudoDestino, CodElemento, m_praCodEscenario)
-            Return True
-        Catch ex As Exception
-            MsgBox(ex.Message)
-            Return False
-        End Try
+        Return Guardar(Sub() dtaRetorno.NuevoRetorno(Nombre, NudoDestino, CodElemento, m_praCodEscenario))
     End Function
 
     Function UpdateTomaRow(ByVal elem As AQTDataSet.TomaDemandaRow) As Boolean
