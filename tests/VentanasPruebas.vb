@@ -673,4 +673,50 @@ Public Class VentanasPruebas
         Assert.Equal(1, grupo.NGrupo)
     End Sub
 
+    ''' <summary>
+    ''' Subcuenca de EvalHid como la abre Main.EditarSubCuenca: los modelos y las columnas elegidos se
+    ''' guardan, la ventana los muestra al abrirla de nuevo y abrirla sin cambiar nada no los borra.
+    ''' </summary>
+    <Fact>
+    Public Sub SubCuencaGuardaYMuestraModelosYColumnas()
+        Dim datos As Data = ProyectoConNudos()
+        datos.NewEscElemRow(50, Data.TipoElemento.Subcuenca, "Cuenca alta", 0, 1, 1)
+        datos.NewSubCuencaRow(50)
+        Dim editar = Sub(trabajo As Action(Of AquaToolDMA.SubCuenca))
+                         Dim m As Modelo = Modelo(datos)
+                         m.ListaAcuiferos = datos.DameListaAcuiferos()
+                         ' Una lista para cada desplegable, como las de Data.
+                         m.ListaColumnasEvalHidPrecipitacion = New List(Of String) From {"Serie 1", "Serie 2", "Serie 3"}
+                         m.ListaColumnasEvalHidETP = m.ListaColumnasEvalHidPrecipitacion.ToList
+                         m.ListaColumnasEvalHidTemperatura = m.ListaColumnasEvalHidPrecipitacion.ToList
+                         m.ElementosDelModelo(50).IsDirty = True
+                         Using ventana As New AquaToolDMA.SubCuenca
+                             ventana.Escenario = datos.DameEscElemRow(50)
+                             ventana.Elemento = m.ElementosDelModelo(50)
+                             ventana.Show()
+                             trabajo(ventana)
+                         End Using
+                         m.Guardar()
+                     End Sub
+        editar(Sub(v)
+                   Ctl(v, "cmbTipoModeloCca").SelectedIndex = Ctl(v, "cmbTipoModeloCca").FindStringExact("Sacramento")
+                   Ctl(v, "cmbTipoModeloNieve").SelectedIndex = Ctl(v, "cmbTipoModeloNieve").FindStringExact("Nieve grado-día")
+                   Ctl(v, "cmbColumnaPrecipitación").SelectedIndex = 1
+                   Ctl(v, "cmbColumnaETP").SelectedIndex = 2
+                   Ctl(v, "cmbColumnaTemperatura").SelectedIndex = 0
+                   Aceptar(v, Ctl(v, "btnAceptar"))
+                   ' Main lee el elemento al aceptar, que pasa las columnas a sus filas.
+                   Assert.Equal(3, v.Elemento.ArchivosEvalHid.Count)
+               End Sub)
+        ' Abierta de nuevo y cerrada sin Aceptar: muestra lo guardado, que sigue igual.
+        editar(Sub(v)
+                   Assert.Equal("Sacramento", Ctl(v, "cmbTipoModeloCca").Text)
+                   Assert.Equal("Nieve grado-día", Ctl(v, "cmbTipoModeloNieve").Text)
+                   Assert.Equal("Serie 2", Ctl(v, "cmbColumnaPrecipitación").Text)
+               End Sub)
+        Dim cuenca = datos.DameSubCuencaRow(50)
+        Assert.Equal({2S, 21S}, {cuenca.TipoModeloCca, cuenca.TipoModeloNieve})
+        Assert.Equal({2, 3, 1}, datos.DameSubCuencaArchivos(50).OrderBy(Function(r) r.TipoDato).Select(Function(r) r.Columna))
+    End Sub
+
 End Class

@@ -11,6 +11,20 @@ Public Class SubCuenca
         Public Property NOMBRE As String
     End Class
 
+    Public Sub New()
+        InitializeComponent()
+        ' Los desplegables de modelos muestran el nombre y la propiedad guarda el código: cada
+        ' enlace convierte con el convertidor de la propiedad, pues Mono usa el de Integer.
+        For Each enlace As Binding In {cmbTipoModeloCca.DataBindings(0), cmbTipoModeloNieve.DataBindings(0)}
+            AddHandler enlace.Format, Sub(o, e) If TypeOf e.Value Is Integer Then e.Value = ConvertidorModelo(o).ConvertTo(e.Value, GetType(String))
+            AddHandler enlace.Parse, Sub(o, e) If TypeOf e.Value Is String Then e.Value = ConvertidorModelo(o).ConvertFrom(e.Value)
+        Next
+    End Sub
+
+    Private Shared Function ConvertidorModelo(ByVal enlace As Binding) As System.ComponentModel.TypeConverter
+        Return System.ComponentModel.TypeDescriptor.GetProperties(GetType(SimGesSubCuenca))(enlace.BindingMemberInfo.BindingField).Converter
+    End Function
+
     Property Elemento As AquaTool.Elementos.SubCuenca
         Get
             ' Reading this property is not side-effect free: every Get copies the combo selections
@@ -133,16 +147,16 @@ Public Class SubCuenca
 
             ' Parameters and state variables are set for the chosen model before the grids are
             ' bound to them.
-            Elemento.SimGes.SetParametros(modeloCca.CodModelo, TipoModelo)
-            Elemento.SimGes.SetVarEstado(modeloCca.CodModelo, TipoModelo)
+            _Elemento.SimGes.SetParametros(modeloCca.CodModelo, TipoModelo)
+            _Elemento.SimGes.SetVarEstado(modeloCca.CodModelo, TipoModelo)
 
             Select Case TipoModelo
                 Case "cca"
-                    ModeloFicha.ParametrosBindingSource.DataSource = Elemento.SimGes.ParametrosCca
-                    ModeloFicha.VarEstadoBindingSource.DataSource = Elemento.SimGes.VarEstadoCca
+                    ModeloFicha.ParametrosBindingSource.DataSource = _Elemento.SimGes.ParametrosCca
+                    ModeloFicha.VarEstadoBindingSource.DataSource = _Elemento.SimGes.VarEstadoCca
                 Case "nieve"
-                    ModeloFicha.ParametrosBindingSource.DataSource = Elemento.SimGes.ParametrosNieve
-                    ModeloFicha.VarEstadoBindingSource.DataSource = Elemento.SimGes.VarEstadoNieve
+                    ModeloFicha.ParametrosBindingSource.DataSource = _Elemento.SimGes.ParametrosNieve
+                    ModeloFicha.VarEstadoBindingSource.DataSource = _Elemento.SimGes.VarEstadoNieve
             End Select
 
             ModeloFicha.ParametrosBindingSource.ResetBindings(False)
