@@ -218,6 +218,31 @@ Public Class MainPruebas
         Next
     End Sub
 
+    ''' <summary>
+    ''' Borrar un nudo en el editor del esquema borra también la conducción y el retorno que llegan a
+    ''' él, y deja los demás.
+    ''' </summary>
+    <Fact>
+    Public Sub BorrarUnNudoEnElEsquemaBorraLosElementosQueLoUnen()
+        Dim datos As Data = Proyecto.Abrir()
+        datos.NewEscElemRow(1, Data.TipoElemento.Nudo, "Nudo nº 1", 0, 0, 1)
+        datos.NewEscElemRow(2, Data.TipoElemento.Nudo, "Nudo nº 2", 0, 0, 2)
+        datos.NewEscElemRow(3, Data.TipoElemento.Demanda, "Demanda nº 1", 0, 0, 1)
+        datos.NewDemandaRow(3)
+        datos.NewEscElemRow(4, Data.TipoElemento.Conduccion1, "Conducción tipo1 nº 1", 1, 2, 1)
+        datos.NewConduccionRow(4)
+        datos.NewEscElemRow(5, Data.TipoElemento.Retorno, "Retorno nº 1", 3, 2, 1)
+        datos.NewRetornoRow(5, "Retorno nº 1", 2)
+        Abrir(datos.praBaseDatos)
+        _ventana.chVisor.SeleccionarCentrar(2)
+
+        ' Borrar en la barra del editor, tras contestar Sí.
+        _ventana.chVisor.GetType.GetMethod("BorrarSeleccionado", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(_ventana.chVisor, Nothing)
+
+        Assert.Equal({"Nudo nº 1", "Demanda nº 1"}, ElementosDelVisor())
+        Assert.Equal({1, 3}, datos.DameListaElementos().Select(Function(r) r.CodElemento).OrderBy(Function(c) c))
+    End Sub
+
     <Fact>
     Public Sub AbrirOtroEscenarioCargaSusElementosYVolverAlPrimeroTambien()
         Dim archivo = NuevoProyecto()

@@ -234,10 +234,17 @@ Public Class Visor
         RaiseEvent EditarElemento(f.CodElemento, "", 0)
     End Sub
 
-    ''' <summary>Pide a la ventana principal que borre el elemento seleccionado.</summary>
+    ''' <summary>
+    ''' Pide a la ventana principal que borre el elemento seleccionado y, antes, cada elemento que lo
+    ''' tiene por origen o destino, como un editor del esquema borra las uniones de un nudo: ninguno
+    ''' queda unido a un elemento borrado.
+    ''' </summary>
     Friend Sub BorrarSeleccionado()
         Dim f As Figura = Seleccionada()
         If f Is Nothing Then Exit Sub
+        For Each unido As Figura In _Figuras.Values.Where(Function(o) o.NudoOrigen = f.CodElemento OrElse o.NudoDestino = f.CodElemento).ToList
+            RaiseEvent PeticionBorrado(Me, unido.CodElemento, unido.Tipo)
+        Next
         RaiseEvent PeticionBorrado(Me, f.CodElemento, f.Tipo)
     End Sub
 
