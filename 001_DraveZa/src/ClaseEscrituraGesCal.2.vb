@@ -90,9 +90,12 @@ Partial Friend Class ClaseEscrituraGesCal
             ' Codes 50 to 54 are the five conduit kinds, each kept in its own list. Codes not
             ' handled below are skipped.
             If or1("CodTipoElem") = 50 Then
+                varCond = New Conducc
                 varCond.cad = CStr(or1("NomElem"))
                 varCond.num = CInt(or1("NumUser"))
                 varCond.HayCTDifusa = False
+                varCond.codElem = CInt(or1("CodElemento"))
+                varCond.codEsc = CInt(or1("CodEscenario"))
                 ' If several rows of Dat match the element and scenario, the last one read
                 ' supplies the values.
                 For Each row In Dat.Rows
@@ -108,6 +111,7 @@ Partial Friend Class ClaseEscrituraGesCal
                 GenConTempBase.Add(varCond.num)
                 contT1 = contT1 + 1
             ElseIf or1("CodTipoElem") = 51 Then
+                varCond = New Conducc
                 varCond.cad = CStr(or1("NomElem"))
                 varCond.num = CInt(or1("NumUser"))
                 varCond.HayCTDifusa = False
@@ -125,9 +129,12 @@ Partial Friend Class ClaseEscrituraGesCal
                 GenConTempBase2.Add(varCond.num)
                 contT2 = contT2 + 1
             ElseIf or1("CodTipoElem") = 52 Then
+                varCond = New Conducc
                 varCond.cad = CStr(or1("NomElem"))
                 varCond.num = CInt(or1("NumUser"))
                 varCond.HayCTDifusa = False
+                varCond.codElem = CInt(or1("CodElemento"))
+                varCond.codEsc = CInt(or1("CodEscenario"))
                 For Each row In Dat.Rows
                     If row("gtCodOrigen") = or1("CodElemento") And row("CodEscenario") = or1("CodEscenario") Then
                         varCond.tempBase = CDbl(row("tempBase"))
@@ -140,6 +147,7 @@ Partial Friend Class ClaseEscrituraGesCal
                 GenConTempBase3.Add(varCond.num)
                 contT3 = contT3 + 1
             ElseIf or1("CodTipoElem") = 53 Then
+                varCond = New Conducc
                 varCond.cad = CStr(or1("NomElem"))
                 varCond.num = CInt(or1("NumUser"))
                 varCond.HayCTDifusa = False
@@ -157,6 +165,7 @@ Partial Friend Class ClaseEscrituraGesCal
                 GenConTempBase4.Add(varCond.num)
                 contT4 = contT4 + 1
             ElseIf or1("CodTipoElem") = 54 Then
+                varCond = New Conducc
                 varCond.cad = CStr(or1("NomElem"))
                 varCond.num = CInt(or1("NumUser"))
                 varCond.HayCTDifusa = False
