@@ -64,15 +64,19 @@ Partial Friend Class ClaseEscrituraGesCal
             Next
 
             CadAux = My.Resources.Gesc_CoefCorrTemp
-            ' Coefficients are written in row order, space-separated, with no leading space. Note
-            ' that this row order can differ from the code order used for the slots below.
+            ' Coefficients are written in code order, like the slots below, space-separated, with no
+            ' leading space.
             For i = 0 To numContArbi - 1
-                If iPrimero = 1 Then
-                    wr.Write(ContArbi.Item(i).CoefDeg)
-                    iPrimero = 0
-                Else
-                    wr.Write(" " & ContArbi.Item(i).CoefDeg)
-                End If
+                For j = 0 To ContArbi.Count - 1
+                    If ContArbi.Item(j).cod = contaminantes.Item(i) Then
+                        If iPrimero = 1 Then
+                            wr.Write(ContArbi.Item(j).CoefDeg)
+                            iPrimero = 0
+                        Else
+                            wr.Write(" " & ContArbi.Item(j).CoefDeg)
+                        End If
+                    End If
+                Next
             Next
 
             CadAux = My.Resources.Gesc_ContArbitr
@@ -143,7 +147,11 @@ Partial Friend Class ClaseEscrituraGesCal
             ' and a settling-velocity line. Both lines run over conduit types 1 to 5 in order,
             ' followed by the reservoir block when reservoirs exist.
             For k = 0 To numContArbi - 1
-                wr.WriteLine(cCom(ContArbi.Item(k).cad))
+                For j = 0 To ContArbi.Count - 1
+                    If ContArbi.Item(j).cod = contaminantes.Item(k) Then
+                        wr.WriteLine(cCom(ContArbi.Item(j).cad))
+                    End If
+                Next
                 wr.WriteLine(msNombresConducciones)
 
                 CadAux = My.Resources.Gesc_ContDegrad
@@ -201,6 +209,7 @@ Partial Friend Class ClaseEscrituraGesCal
         Catch ex As Exception
 
             MsgBox(My.Resources.Etiq_ERROR + " " + Cad + CadAux + ex.Message, MsgBoxStyle.Critical)
+            Throw
         End Try
     End Sub
 
