@@ -364,7 +364,7 @@ Partial Friend Class ClaseEscrituraGesCal
             If CondT2(cont).HayCTDifusa Then
                 wr.Write(CondT2(cont).cad)
                 wr.WriteLine()
-                wr.Write(contRet + cont + 1)
+                wr.Write(contRet + 1)
                 For cont3 = auxPosi To numContArbi + 9 - columasFinal
                     wr.Write(" " & CondT2(cont).VecCTDifusa(cont3))
                 Next
@@ -376,7 +376,7 @@ Partial Friend Class ClaseEscrituraGesCal
             If CondT3(cont).HayCTDifusa Then
                 wr.Write(CondT3(cont).cad)
                 wr.WriteLine()
-                wr.Write(contRet + cont + 1)
+                wr.Write(contRet + 1)
 
                 For cont3 = auxPosi To numContArbi + 9 - columasFinal
                     wr.Write(" " & CondT3(cont).VecCTDifusa(cont3))
@@ -389,7 +389,7 @@ Partial Friend Class ClaseEscrituraGesCal
             If CondT4(cont).HayCTDifusa Then
                 wr.Write(CondT4(cont).cad)
                 wr.WriteLine()
-                wr.Write(contRet + cont + 1)
+                wr.Write(contRet + 1)
 
                 For cont3 = auxPosi To numContArbi + 9 - columasFinal
                     wr.Write(" " & CondT4(cont).VecCTDifusa(cont3))
@@ -402,7 +402,7 @@ Partial Friend Class ClaseEscrituraGesCal
             If CondT5(cont).HayCTDifusa Then
                 wr.Write(CondT5(cont).cad)
                 wr.WriteLine()
-                wr.Write(contRet + cont + 1)
+                wr.Write(contRet + 1)
 
                 For cont3 = auxPosi To numContArbi + 9 - columasFinal
                     wr.Write(" " & CondT5(cont).VecCTDifusa(cont3))
