@@ -54,6 +54,7 @@ Partial Friend Class ClaseEscrituraGesCal
             ' iSel counts every element of adtElems, flagged or not, so the number written is the
             ' position in the full list. With A, B, C and only C flagged, C is written as 3.
             iSel = iSel + 1
+            Dim nLen As Integer = s.Length
             Try
                 ' Select(...)(0) throws when there is no matching row. The Catch shows the element
                 ' type and code, then the loop goes on with the next element.
@@ -80,6 +81,7 @@ Partial Friend Class ClaseEscrituraGesCal
                     s = s & vbCrLf
                 End If
             Catch ex As Exception
+                s = s.Substring(0, nLen)
                 MsgBox(String.Format(My.Resources.Ges_errDatosInic, aiTipElem, iElem))
             End Try
         Next
@@ -147,7 +149,7 @@ Partial Friend Class ClaseEscrituraGesCal
         ReDim Preserve cods(i)
         ' Toxic names go into the header only; their codes are not put into cods. Their values
         ' come from the separate toxic table instead.
-        If CInt(DTgen("NumToxicos")) > 1 Then
+        If CInt(DTgen("NumToxicos")) > 0 Then
             DTcont = mCL.LeerTabla("MCTX_DatosGenerales", -1, "IdCont", "")
             For Each r In DTcont.Rows
                 slista = slista & " " & cCom(r("NombreContaminante"))
