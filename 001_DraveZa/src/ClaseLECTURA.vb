@@ -203,7 +203,7 @@ Public Class ClaseLectura
 
     ''' <summary>
     ''' Reads one column of a monthly series from a text file under msPathEsc. Slots outside the
-    ''' year window, or not reached before an error, keep 0, and errors while reading are swallowed.
+    ''' year window keep 0, and errors while reading are passed on to the caller.
     ''' </summary>
     Friend Function leeArchAp(ByVal alsFile As String, ByVal aNumAgnios As Integer, ByVal aTipo As Integer, ByVal aiCol As Integer, ByVal aAgnio1 As Integer) As Double()
         Dim strAux As String, str2 As String
@@ -266,8 +266,9 @@ Public Class ClaseLectura
                     End If
                     nlineas += 1 : strAux = entrada.ReadLine
                     str2 = Left(strAux, 3)
-                Loop While entrada.EndOfStream = False And str2 <> "Fin" And str2 <> "FIN" And str2 <> "fin"
+                Loop While strAux IsNot Nothing And str2 <> "Fin" And str2 <> "FIN" And str2 <> "fin"
             Catch ex As Exception
+                Throw
             End Try
             entrada.Close()
         End Using
@@ -354,6 +355,7 @@ EstaMalColumnas:
                         Loop While Cad2 <> "" Or i < 6
 
                     Catch ex As Exception
+                        Throw
                     End Try
                     NumAgnios = (i - 4) / 12
                     entrada.Close()
@@ -743,7 +745,7 @@ EstaMalColumnas:
     Public Sub CopiaTodoaCSV_inv()
         ' Runs the schema upgrade first so the XD tables in the list below exist before they are
         ' read.
-        CompruebaVersion_TPV()
+        If Not CompruebaVersion_TPV() Then Exit Sub
         Dim MiAdaptador As OleDbDataAdapter
         Dim miSelect As String = "select * from "
         Dim miWhere As String = " where CodEscenario=" & Escenario & " order by "
