@@ -467,7 +467,7 @@ Public Class EscrituraEvalHid
         'Lo recorro abriéndolo
         Dim lasColumn() As String = {}
         Try
-            Dim srLect As StreamReader = File.OpenText(lsArchAport)
+            Using srLect As StreamReader = File.OpenText(lsArchAport)
             Dim lbFin As Boolean = False
             While Not lbFin
                 Try
@@ -501,6 +501,7 @@ Public Class EscrituraEvalHid
                     lbFin = True
                 End Try
             End While
+            End Using
 
             ' The leading columns not used by series hold the date. 5 columns with 2 series give
             ' format 3 (day, month, year), 2 gives month and year, and any other value a year
@@ -527,14 +528,16 @@ Public Class EscrituraEvalHid
                     liAnyoIni = CInt(Val(lasColumn(0)))
                     liFechaIni = liAnyoIni * 10000
             End Select
-        Catch
+        Catch ex As Exception
+            msInfoEstado &= ex.Message & vbCrLf
+            Return String.Empty
         End Try
 
         lsTextoFecha &= vbCrLf & "<FORMATO_FECHA>" & liFormatoFecha & "</FORMATO_FECHA>"
         lsTextoFecha &= vbCrLf & "<FECHA_INI>"
         ' A missing start or end date falls back to the current moment.
         Dim ldFecIni As Date = IIf(IsDBNull(adtEsce.Item("EHDFechaIni")), Now, adtEsce.Item("EHDFechaIni"))
-        ' If the file could not be read the year is still 0, and this constructor throws;
+        ' If the file gave no year it is still 0, and this constructor throws;
         ' EscribeEvalHid catches the exception.
         Dim ldFecIniArch As Date = New Date(liAnyoIni, liMesIni, liDiaIni)
         ' Reduces the scenario start to the file's resolution; in format 2, 15 March 2001 becomes
