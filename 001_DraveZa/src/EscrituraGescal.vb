@@ -65,14 +65,14 @@ Public Class EscrituraGescal
         CL = New ClaseLectura(NombreBDA, CodEscenario)
         CL.AbrirBDA()
         Dim dt As DataTable = CL.dtConsultaBD("select * from Escenario where CodEscenario=" & CodEscenario)
-        If dt.Rows.Count = 0 Then Throw New Exception(My.Resources.Err_NoEscen) 'No existe el escenario especificado
+        If dt.Rows.Count = 0 Then CL.CerrarBDA() : Throw New Exception(My.Resources.Err_NoEscen) 'No existe el escenario especificado
         ' lbParaOptiges only changes the model line written at the end of GesArch.cal.
         If dt.Rows(0).Item("SimulaOptiges") Then lbParaOptiges = True
 
 
         ' Simges data is written first because EscSimges is used again in EscribeDatosGenerales
         ' for the element-code text. A failure here stops the run with 0.
-        If escribeDatosSimges(NombreBDA, CodEscenario) = False Then Return 0
+        If escribeDatosSimges(NombreBDA, CodEscenario) = False Then CL.CerrarBDA() : Return 0
         ' PathEscenario is relative to the database folder. The trailing backslash added below
         ' lets file names be appended directly.
         msPathEsc = Path.GetDirectoryName(NombreBDA) & "\" & dt.Rows(0).Item("PathEscenario")
@@ -81,9 +81,9 @@ Public Class EscrituraGescal
         mNVERSIGESCAL = CL.sConsultaBD("select Gescal from Version")
 
 
-        If escGesArchCal(lbParaOptiges) = False Then Return 0
+        If escGesArchCal(lbParaOptiges) = False Then CL.CerrarBDA() : Return 0
 
-        If compruebaArchCoef(CodEscenario) = False Then Return 0 'comprueba si existe el archivo coeficientes. sino lo copia
+        If compruebaArchCoef(CodEscenario) = False Then CL.CerrarBDA() : Return 0 'comprueba si existe el archivo coeficientes. sino lo copia
 
         ' EscribeDatosGenerales sets ModTemp, ModOD, ModNitrogeno and ModFito and loads
         ' DatGeneral. EscribeDatosAportaciones and DatosPostProcesos read both, so this call must
@@ -317,7 +317,7 @@ Public Class EscrituraGescal
                             End If
                         End If
                     End If
-                    If mNVERSIGESCAL > 1.99 Then
+                    If mNVERSIGESCAL > 1.99 And mNVERSIBD > 4.99 Then
                         'agnadimos los contaminantes toxicos
                         Dim numtoxicos As Int32 = Val(DatGeneral.Rows(0).Item("NumToxicos"))
                         For codApor = 0 To numtoxicos - 1 Step 1
