@@ -19,9 +19,9 @@ Module GlobalGescal
     End Function
 
     ' Devuelve el valor mínimo de un variable de hasta 6
-    Friend Function Min(ByVal r1 As Single, ByVal r2 As Single, Optional ByVal r3 As Single = 100000,
-            Optional ByVal r4 As Single = 100000, Optional ByVal r5 As Single = 100000,
-            Optional ByVal r6 As Single = 100000) As Single
+    Friend Function Min(ByVal r1 As Single, ByVal r2 As Single, Optional ByVal r3 As Single = Single.MaxValue,
+            Optional ByVal r4 As Single = Single.MaxValue, Optional ByVal r5 As Single = Single.MaxValue,
+            Optional ByVal r6 As Single = Single.MaxValue) As Single
 
         Min = IIf(r1 < r2, r1, r2)
         If r3 < Min Then Min = r3
@@ -31,9 +31,9 @@ Module GlobalGescal
 
     End Function
     ' Devuelve el valor mínimo de un variable de hasta 6
-    Friend Function Min(ByVal r1 As Integer, ByVal r2 As Integer, Optional ByVal r3 As Integer = 100000,
-            Optional ByVal r4 As Integer = 100000, Optional ByVal r5 As Integer = 100000,
-            Optional ByVal r6 As Integer = 100000) As Integer
+    Friend Function Min(ByVal r1 As Integer, ByVal r2 As Integer, Optional ByVal r3 As Integer = Integer.MaxValue,
+            Optional ByVal r4 As Integer = Integer.MaxValue, Optional ByVal r5 As Integer = Integer.MaxValue,
+            Optional ByVal r6 As Integer = Integer.MaxValue) As Integer
 
         Min = IIf(r1 < r2, r1, r2)
         If r3 < Min Then Min = r3
