@@ -114,7 +114,7 @@ Public Class HerramientasEvalHid
                     cmd.CommandText = "Update TAuxEscElem set CodEscenario=" & aiEscenario
                     cmd.ExecuteNonQuery()
                     'ELIMINA EL INDEX PRIMARIO
-                    cmd.CommandText = "alter table TAuxEscElem drop CONSTRAINT PrimaryKey)"
+                    cmd.CommandText = "alter table TAuxEscElem drop CONSTRAINT PrimaryKey"
                     cmd.ExecuteNonQuery()
                     'SUMA UN NUMERO TODOS LOS ELEMENTOS PARA PODER LUEGO LLAMAR APORTACIONES AL CODIGO DE CUENCA (SI AporCca=-1) 
                     'CON EL NUDO BALBANCE, A LAS CUENCAS CON AportCca>0 Y CON NudoBalance +1
@@ -169,7 +169,7 @@ Public Class HerramientasEvalHid
                     cmd.ExecuteNonQuery()
                     cmd.CommandText = "Update APO_CUENCAS set CodEscenario=" & aiEscenario
                     cmd.ExecuteNonQuery()
-                    cmd.CommandText = "alter table APO_CUENCAS drop CONSTRAINT PrimaryKey)"
+                    cmd.CommandText = "alter table APO_CUENCAS drop CONSTRAINT PrimaryKey"
                     cmd.ExecuteNonQuery()
                     ' Must precede the EHDCuenca insert and the joins at 172 and 176, which match
                     ' CODIGO_CUENCA against the shifted CodElemento.
@@ -222,7 +222,7 @@ Public Class HerramientasEvalHid
                     cmd.CommandText = "Update APO_VAR_ESTADO set CodEscenario=" & aiEscenario
                     cmd.ExecuteNonQuery()
 
-                    cmd.CommandText = "alter table APO_VAR_ESTADO drop CONSTRAINT PrimaryKey)"
+                    cmd.CommandText = "alter table APO_VAR_ESTADO drop CONSTRAINT PrimaryKey"
                     cmd.ExecuteNonQuery()
 
                     'SUMA UN NUMERO TODOS LOS ELEMENTOS PARA PODER LUEGO LLAMAR APORTACIONES AL CODIGO DE CUENCA (SI AporCca=-1) 
@@ -246,7 +246,7 @@ Public Class HerramientasEvalHid
                     cmd.CommandText = "Update APO_PARAMETROS set CodEscenario=" & aiEscenario
                     cmd.ExecuteNonQuery()
 
-                    cmd.CommandText = "alter table APO_PARAMETROS drop CONSTRAINT PrimaryKey)"
+                    cmd.CommandText = "alter table APO_PARAMETROS drop CONSTRAINT PrimaryKey"
                     cmd.ExecuteNonQuery()
 
                     'SUMA UN NUMERO TODAS LAS CUENCAS  
@@ -328,6 +328,10 @@ Public Class HerramientasEvalHid
                                         FinPaso = Val(fcDoble.ReadLine().Trim(" "c).Trim(vbTab))
                                     Case "<SERIES>"
                                         linea = fcDoble.ReadLine().Trim(" "c).Trim(vbTab)
+                                        While conta < IniSim
+                                            linea = fcDoble.ReadLine().Trim(" "c).Trim(vbTab)
+                                            conta += 1
+                                        End While
                                         If conta = IniSim Then
                                             ArrayLinea = linea.Split(vbTab)
                                             ' Fields are split on tabs; if that gives fewer fields
@@ -353,6 +357,7 @@ Public Class HerramientasEvalHid
                                 Salir = True
                             End Try
                         End While
+                        fcDoble.Close()
                     Catch ex As Exception
                     End Try
                     ' A FinSim of 0 makes the end one day after the start; otherwise the end is
@@ -700,7 +705,7 @@ Public Class HerramientasEvalHid
     End Function
     Friend Sub CerrarBDA(ByVal archivo As String)
         Try
-            FileClose(CInt(archivo))
+            If MiConexion IsNot Nothing Then MiConexion.Close()
         Catch ex As Exception
 
         End Try
@@ -718,8 +723,9 @@ Public Class HerramientasEvalHid
         If Not mCL.AbrirBDA() Then
             Return 1
         Else
-            mNVERSIBD = CInt(mCL.sConsultaBD("select BaseDatos from Version"))
-            If mNVERSIBD < 5.83 Then
+            Dim nVersionBD As Double = CDbl(mCL.sConsultaBD("select BaseDatos from Version"))
+            mNVERSIBD = CInt(nVersionBD)
+            If nVersionBD < 5.83 Then
                 Return 2
             End If
             ' coge la version del EvalHid: ignoramos si no es el 9
@@ -898,7 +904,7 @@ Public Class HerramientasEvalHid
                         If Col < 1 Then Throw New Exception(My.Resources.resources.EVH_Err_faltaApoSimges)
                         ColTot.Add(Col)
                     Else
-                        mCL.EjecutaComando("delete from TAuxMensualHistor where CodElmento=" & CodNudosSimgesA(i).ToString & " and CodEscenario=" & MiEscenario)
+                        mCL.EjecutaComando("delete from TAuxMensualHistor where CodElemento=" & CodNudosSimgesA(i).ToString & " and CodEscenario=" & MiEscenario)
                     End If
                 Next
                 mCL.CerrarBDA()
@@ -958,7 +964,7 @@ Public Class HerramientasEvalHid
                                 Next
                                 swEhdnew.Write(ArrResultOld(0) & vbTab & ArrResultOld(1))
                                 For ncol = 0 To iAnchoEHD - 1
-                                    swEhdnew.Write(vbTab & ArrResultNew(ncol).ToString("0.####"))
+                                    swEhdnew.Write(vbTab & ArrResultNew(ncol).ToString("0.####", System.Globalization.CultureInfo.InvariantCulture))
                                 Next
                                 swEhdnew.WriteLine()
                             Next
