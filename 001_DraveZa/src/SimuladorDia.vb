@@ -14,6 +14,7 @@ Public Class SimuladorDia
     Public Function Escribe(ByVal asBD As String, ByVal aiEscenario As Integer) As String
 
         Dim code As String = IniciaDatos(asBD, aiEscenario)
+        If code <> "" Then Return code
         Using sw As New StreamWriter(msPathEsc & "Datos.1", False, Encoding.GetEncoding(28591))
             Dim str As String = "Select NomModelo, NomEscenario from Escenario where CodEscenario=" & miEscenario
             Dim dTable As Data.DataTable = mCL.dtConsultaBD(str)
