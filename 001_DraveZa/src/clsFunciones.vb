@@ -25,7 +25,7 @@ Friend Class clsFunciones
                     If Val(lsMsg.Chars(0)) = iCod Then
                         Return laMsg(1)
                     End If
-                Loop While Val(lsMsg.Chars(0)) <= 0
+                Loop
             End Using
 
         Catch ex As Exception
