@@ -53,7 +53,7 @@ Public Class Acuifero11
     End Property
 
     Private Sub dwGrid_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles dwCondIniciales.DataError, _
-        dwRecarga.DataError
+        dwRecarga.DataError, dwAlfa.DataError
         'This event is raised when the user attempts to commit invalid data.
         If (e.Context And DataGridViewDataErrorContexts.Commit) <> 0 Then
             MsgBox(My.Resources.msgValorNoValido, MsgBoxStyle.Critical)
