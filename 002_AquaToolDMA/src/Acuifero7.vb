@@ -65,6 +65,9 @@ Public Class Acuifero7
             Dim lrowNewMDP As AcuifMatrizdePasoRow
             With m_MatrizPasoParam
                 Dim x As Integer
+                For Each lrowOld As DataRow In m_MatrizPasoParam.Select("CODAcElem=" & lCODAcElem & " and CodElemento=" & m_Elemento.CodElemento & " and CodEscenario=" & m_Elemento.CodEscenario)
+                    lrowOld.Delete()
+                Next
                 ' Adds one null coefficient per cell, indices 1 to NumCeldas, so the new
                 ' parameter's vector matches the current size.
                 For x = 1 To System.Convert.ToInt32(NumCeldas.Value)
@@ -106,7 +109,7 @@ Public Class Acuifero7
             ' The loop walks backwards because Delete on a row added since the last AcceptChanges
             ' removes it from Rows, which shifts later positions.
             For lRow = m_MatrizPasoParam.Rows.Count - 1 To 0 Step -1
-                If m_MatrizPasoParam.Rows(lRow).Item("CODAcElem") = lCODAcElem Then
+                If m_MatrizPasoParam.Rows(lRow).RowState <> DataRowState.Deleted AndAlso m_MatrizPasoParam.Rows(lRow).Item("CODAcElem") = lCODAcElem Then
                     m_MatrizPasoParam.Rows(lRow).Delete()
                 End If
             Next
@@ -120,7 +123,11 @@ Public Class Acuifero7
         If e.Row.IsNewRow Then
             e.Row.Cells("codEscenario").Value = m_Elemento.CodEscenario
             e.Row.Cells("CodElemento").Value = m_Elemento.CodElemento
-            e.Row.Cells("IndiceAutovalor").Value = m_Autovalores.Compute("max(IndiceAutovalor)", "1=1") + 1
+            If IsDBNull(m_Autovalores.Compute("max(IndiceAutovalor)", "1=1")) Then
+                e.Row.Cells("IndiceAutovalor").Value = 1
+            Else
+                e.Row.Cells("IndiceAutovalor").Value = m_Autovalores.Compute("max(IndiceAutovalor)", "1=1") + 1
+            End If
         End If
     End Sub
 
@@ -166,7 +173,7 @@ Public Class Acuifero7
         Try
             ' Walks backwards for the same reason as the parameter handler.
             For lRow = m_MatrizPaso.Rows.Count - 1 To 0 Step -1
-                If m_MatrizPaso.Rows(lRow).Item("CODAcElem") = lCODAcElem Then
+                If m_MatrizPaso.Rows(lRow).RowState <> DataRowState.Deleted AndAlso m_MatrizPaso.Rows(lRow).Item("CODAcElem") = lCODAcElem Then
                     m_MatrizPaso.Rows(lRow).Delete()
                 End If
             Next
@@ -243,6 +250,7 @@ Public Class Acuifero7
 
 
                 For Each rowAcciones As TAuxAccElemRow In m_AccElem
+                    If rowAcciones.RowState = DataRowState.Deleted Then Continue For
                     lrowNewMDP = m_MatrizPaso.NewRow
                     lrowNewMDP.CodEscenario = m_Elemento.CodEscenario
                     lrowNewMDP.CodElemento = m_Elemento.CodElemento
@@ -503,19 +511,19 @@ Public Class Acuifero7
 
     Private Sub btnLeerAquival_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLeerAquival.Click
         Dim cadErrores As String = ""
-        ' The stored data and all six tables are cleared as soon as the user confirms, before a
-        ' file is chosen, so cancelling the file dialog leaves them empty.
+        ' The stored data and all six tables are cleared once the user confirms and chooses a
+        ' file, so cancelling the file dialog leaves them as they were.
         If MsgBox(My.Resources.msgCargarAqiVal, MsgBoxStyle.Question Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
-            Main.AqtData.BorrarAquival(m_Elemento.CodElemento)
-            m_AccElem.Clear()
-            m_Autovalores.Clear()
-            m_EstadoInicial.Clear()
-            m_MatrizPaso.Clear()
-            m_ParamControl.Clear()
-            m_MatrizPasoParam.Clear()
-
             If Me.FileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+                Main.AqtData.BorrarAquival(m_Elemento.CodElemento)
+                m_AccElem.Clear()
+                m_Autovalores.Clear()
+                m_EstadoInicial.Clear()
+                m_MatrizPaso.Clear()
+                m_ParamControl.Clear()
+                m_MatrizPasoParam.Clear()
+
                 CargaArchivo(Main.AqtData.praBaseDatos, m_Elemento.CodEscenario, m_Elemento.CodElemento, FileDialog.FileName, cadErrores)
                 If cadErrores <> "" Then
                     MsgBox(cadErrores, MsgBoxStyle.Critical)
