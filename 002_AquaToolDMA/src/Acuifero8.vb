@@ -110,7 +110,7 @@ Public Class Acuifero8
             ' Runs backwards because deleting a newly added row removes it from Rows and shifts
             ' the rows after it.
             For i = m_AcuifAEPozos.Rows.Count - 1 To 0 Step -1
-                If m_AcuifAEPozos.Rows(i)("CODAcElem") = CodAe Then
+                If m_AcuifAEPozos.Rows(i).RowState <> DataRowState.Deleted AndAlso m_AcuifAEPozos.Rows(i)("CODAcElem") = CodAe Then
                     m_AcuifAEPozos.Rows(i).Delete()
                 End If
             Next
@@ -185,7 +185,7 @@ Public Class Acuifero8
             If cmb.SelectedValue = 1 Then
                 Panel1.Visible = False
                 Panel2.Visible = True
-                m_AcuifAEPozos.DefaultView.RowFilter = "CODAcElem=" & m_AccElem.Rows(TAuxAccElemBindingSource.Position)("CODAcElem")
+                m_AcuifAEPozos.DefaultView.RowFilter = "CODAcElem=" & CType(TAuxAccElemBindingSource.Current, DataRowView)("CODAcElem")
                 AcuifAEPozosBindingSource.DataSource = m_AcuifAEPozos.DefaultView
                 CodEscenarioAE.Visible = False
             Else
@@ -264,7 +264,7 @@ Public Class Acuifero8
     End Sub
     Private Sub TAuxAccElemBindingSource_CurrentChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TAuxAccElemBindingSource.CurrentChanged
         ' A row with no TipoAE leaves the panels as they were for the previous row.
-        If Not CType(TAuxAccElemBindingSource.Current.row, AQTData.AQTDataSet.TAuxAccElemRow).IsTipoAENull Then
+        If TAuxAccElemBindingSource.Current IsNot Nothing AndAlso Not CType(TAuxAccElemBindingSource.Current.row, AQTData.AQTDataSet.TAuxAccElemRow).IsTipoAENull Then
             If CType(TAuxAccElemBindingSource.Current.row, AQTData.AQTDataSet.TAuxAccElemRow).TipoAE = 1 Then
                 Panel1.Visible = False
                 Panel2.Visible = True
