@@ -75,41 +75,42 @@ Public Class AportacionSeries
     Private Sub btnPegarDatos_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPegarDatos.Click
         Dim iData As IDataObject = Clipboard.GetDataObject
         If (iData.GetDataPresent(DataFormats.CommaSeparatedValue)) Then
-            Dim st As New IO.StreamReader(CType(iData.GetData(DataFormats.CommaSeparatedValue), IO.Stream))
-            ' Peek returns -1 at the end of the stream and 0 on a NUL character, so reading also
-            ' stops at a trailing NUL in the clipboard text.
-            Do While st.Peek > 0
-                Dim linea As String
-                linea = st.ReadLine
-                Dim separador As String = Globalization.CultureInfo.CurrentCulture.TextInfo.ListSeparator
-                ' Only the first character of the current culture's list separator is used, so the
-                ' pasted text must use that same separator.
-                Dim s As Array = linea.Split(separador)
-                Select Case Tipo
-                    Case 1
-                        Try
-                            ' Rows added before a failing line stay in the table; the import stops
-                            ' at that line.
-                            DatosHisto.AddTAuxMensualHistorRow(s.GetValue(0), s.GetValue(1), s.GetValue(2), mTipoDato, mCodElem, mCodEscenario)
-                        Catch ex As System.Data.ConstraintException
-                            MsgBox(String.Format(My.Resources.msgDatoExiste, linea), MsgBoxStyle.Critical)
-                            Exit Sub
-                        Catch ex As Exception
-                            MsgBox(ex.Message)
-                            Exit Sub
-                        End Try
-                    Case 2
-                        Try
-                            DatosMedio.AddTAuxMensualMedioRow(s.GetValue(0), s.GetValue(1), mTipoDato, mCodElem, mCodEscenario)
-                        Catch ex As System.Data.ConstraintException
-                            MsgBox(String.Format(My.Resources.msgDatoExiste, linea), MsgBoxStyle.Critical)
-                            Exit Sub
-                        Catch ex As Exception
-                            MsgBox(ex.Message)
-                            Exit Sub
-                        End Try
-                End Select
-            Loop
+            Using st As New IO.StreamReader(CType(iData.GetData(DataFormats.CommaSeparatedValue), IO.Stream))
+                ' Peek returns -1 at the end of the stream and 0 on a NUL character, so reading also
+                ' stops at a trailing NUL in the clipboard text.
+                Do While st.Peek > 0
+                    Dim linea As String
+                    linea = st.ReadLine
+                    Dim separador As String = Globalization.CultureInfo.CurrentCulture.TextInfo.ListSeparator
+                    ' Only the first character of the current culture's list separator is used, so the
+                    ' pasted text must use that same separator.
+                    Dim s As Array = linea.Split(separador)
+                    Select Case Tipo
+                        Case 1
+                            Try
+                                ' Rows added before a failing line stay in the table; the import stops
+                                ' at that line.
+                                DatosHisto.AddTAuxMensualHistorRow(s.GetValue(0), s.GetValue(1), s.GetValue(2), mTipoDato, mCodElem, mCodEscenario)
+                            Catch ex As System.Data.ConstraintException
+                                MsgBox(String.Format(My.Resources.msgDatoExiste, linea), MsgBoxStyle.Critical)
+                                Exit Sub
+                            Catch ex As Exception
+                                MsgBox(ex.Message)
+                                Exit Sub
+                            End Try
+                        Case 2
+                            Try
+                                DatosMedio.AddTAuxMensualMedioRow(s.GetValue(0), s.GetValue(1), mTipoDato, mCodElem, mCodEscenario)
+                            Catch ex As System.Data.ConstraintException
+                                MsgBox(String.Format(My.Resources.msgDatoExiste, linea), MsgBoxStyle.Critical)
+                                Exit Sub
+                            Catch ex As Exception
+                                MsgBox(ex.Message)
+                                Exit Sub
+                            End Try
+                    End Select
+                Loop
+            End Using
         End If
     End Sub
 
