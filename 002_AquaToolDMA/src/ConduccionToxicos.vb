@@ -59,10 +59,13 @@ Public Class ConduccionToxicos
                 ConduccionToxicosSedimentos1.Visible = True
             Case Is > 0 'Resto de contaminantes tóxicos
                 Dim cc As Object = CType(cmbContaminantesToxicos.SelectedItem.row, AQTData.AQTDataSet.MCTX_DatosGeneralesRow).idCont
-                ' Assumes one Toxicos row shares the selected idCont. With none, indexing the view
-                ' throws; with several, only the first is used.
-                ConduccionToxicosResto1.Toxicos = (From con In _Toxicos Where con.idCont = cc).AsDataView(0).Row
-                ConduccionToxicosResto1.Visible = True
+                ' Assumes one Toxicos row shares the selected idCont. With none, the panel stays
+                ' hidden; with several, only the first is used.
+                Dim dvToxicos = (From con In _Toxicos Where con.idCont = cc).AsDataView()
+                If dvToxicos.Count > 0 Then
+                    ConduccionToxicosResto1.Toxicos = dvToxicos(0).Row
+                    ConduccionToxicosResto1.Visible = True
+                End If
         End Select
     End Sub
 End Class
