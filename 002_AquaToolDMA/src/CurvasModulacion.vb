@@ -22,6 +22,7 @@ Public Class CurvasModulacion
 
     Private Sub btnAsignarCurva_Click(sender As Object, e As EventArgs) Handles btnAsignarCurva.Click
         ' Columns are not sortable, so the grid row index is taken to match the row index in mc.
+        Me.GridBindingSource.EndEdit()
         Main.AqtData.UpdateCurvaModulacion(mc)
         'Recupera el Id de la curva sobre la que se pulsa Asignar
         m_NumCurva = mc.Rows(dwCurva.CurrentRow.Index)("id")
@@ -53,6 +54,7 @@ Public Class CurvasModulacion
     Private Sub btnNuevo_Click(sender As System.Object, e As System.EventArgs) Handles btnNuevo.Click
         ' The table is reloaded after an add, which would drop unsaved edits, so they are saved
         ' first or the add is abandoned.
+        Me.GridBindingSource.EndEdit()
         If mc.GetChanges(DataRowState.Added Or DataRowState.Deleted Or DataRowState.Modified) IsNot Nothing Then
             If MsgBox(My.Resources.mgbAceptarCambiosCurvasModulacion, MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
@@ -104,11 +106,6 @@ Public Class CurvasModulacion
         End Try
     End Sub
 
-    Private Sub dwCurva_UserDeletedRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dwCurva.UserDeletedRow
-        ' m_index was set to the deleted row's index in UserDeletingRow just before this runs.
-        mc.Rows(m_index).Delete()
-    End Sub
-
 
     Private Sub dwCurva_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dwCurva.CellContentClick
         Dim i As Integer
@@ -122,7 +119,7 @@ Public Class CurvasModulacion
     End Sub
 
     Private Sub dwCurva_UserDeletingRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowCancelEventArgs) Handles dwCurva.UserDeletingRow
-        Dim idCurva As Integer = CType(sender, DataGridView).CurrentRow.DataBoundItem("id")
+        Dim idCurva As Integer = e.Row.DataBoundItem("id")
 
         ' Id 1 is the unit curve, which can never be deleted.
         If idCurva = 1 Then
@@ -144,7 +141,6 @@ Public Class CurvasModulacion
                 Exit Sub
             End If
         End If
-        ' Remembered so UserDeletedRow knows which table row to delete.
         m_index = e.Row.Index
     End Sub
 
