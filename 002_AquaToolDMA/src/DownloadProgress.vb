@@ -24,6 +24,9 @@ Public Class DownloadProgress : Inherits Form
         Me.InitializeComponent()
         Me.mFile = downloadfile
         Me.mDestination = destination
+    End Sub
+
+    Private Sub DownloadProgress_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         Me.bgworker.RunWorkerAsync()
     End Sub
 
@@ -44,7 +47,7 @@ Public Class DownloadProgress : Inherits Form
         Dim httpRes As HttpWebResponse
         Const bin As Integer = 1024
         Const size As Integer = 4096
-        Dim bpr As Integer
+        Dim bpr As Long
         Dim bjump As Integer = 0
         Dim speed As Double = -1
 
@@ -55,6 +58,8 @@ Public Class DownloadProgress : Inherits Form
             MsgBox(My.Resources.msgErrorDescargando, MsgBoxStyle.Critical)
             Dim downloadComp As New DownloadCompleteSafe(AddressOf Me.DownloadComplete)
             Me.Invoke(downloadComp, New Object() {True})
+            Me.mCancelled = True
+            Me.Invoke(New Action(AddressOf Me.Close))
             Exit Sub
         End Try
 
@@ -69,37 +74,39 @@ Public Class DownloadProgress : Inherits Form
         Dim fileStream As New FileStream(Me.mDestination, FileMode.Create)
         Dim sw As New Stopwatch
 
-        Do
-            ' Cancellation is seen only between chunks, so a pending read finishes first.
-            If Me.mCancelDownload Then Exit Do
-            sw.Start()
-            Dim numread As Integer
-            Dim b(size - 1) As Byte
-            numread = httpRes.GetResponseStream.Read(b, 0, size)
-            bpr += numread
-            Dim percent = CShort((bpr / blen) * 100)
-            'change medida de progreso
-            Try
-                Me.Invoke(changeTextsHandler, New Object() {blen, bpr, percent, speed})
-            Catch ex As Exception
-            End Try
-            ' The final zero-byte read still reports progress before the loop ends.
-            If numread = 0 Then Exit Do
-            fileStream.Write(b, 0, numread)
-            sw.Stop()
-            bjump += 1
+        Try
+            Do
+                ' Cancellation is seen only between chunks, so a pending read finishes first.
+                If Me.mCancelDownload Then Exit Do
+                sw.Start()
+                Dim numread As Integer
+                Dim b(size - 1) As Byte
+                numread = httpRes.GetResponseStream.Read(b, 0, size)
+                bpr += numread
+                Dim percent As Short = If(blen > 0, CShort((bpr / blen) * 100), CShort(0))
+                'change medida de progreso
+                Try
+                    Me.Invoke(changeTextsHandler, New Object() {blen, CInt(Math.Min(bpr, Integer.MaxValue)), percent, speed})
+                Catch ex As Exception
+                End Try
+                ' The final zero-byte read still reports progress before the loop ends.
+                If numread = 0 Then Exit Do
+                fileStream.Write(b, 0, numread)
+                sw.Stop()
+                bjump += 1
 
-            If bjump >= 5 Then
-                ' 20480 bytes is five full 4096-byte reads; e.g. 20480 bytes in 500 ms gives 40960
-                ' bytes per second.
-                speed = (bin * 20) / (sw.ElapsedMilliseconds / 1000)
-                sw.Reset()
-                bjump = 0
-            End If
-        Loop
-
-        httpRes.GetResponseStream.Close()
-        fileStream.Close()
+                If bjump >= 5 Then
+                    ' 20480 bytes is five full 4096-byte reads; e.g. 20480 bytes in 500 ms gives 40960
+                    ' bytes per second.
+                    speed = (bin * 20) / (sw.ElapsedMilliseconds / 1000)
+                    sw.Reset()
+                    bjump = 0
+                End If
+            Loop
+        Finally
+            httpRes.GetResponseStream.Close()
+            fileStream.Close()
+        End Try
         If Me.mCancelDownload Then
             File.Delete(Me.mDestination)
             Dim downloadComp As New DownloadCompleteSafe(AddressOf Me.DownloadComplete)
