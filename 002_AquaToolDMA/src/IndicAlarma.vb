@@ -5,10 +5,9 @@
 ''' </summary>
 Public Class IndicAlarma
     ''' <summary>
-    ''' Grid index of the indicator row being deleted. UserDeletingRow sets it and UserDeletedRow
-    ''' reads it, because the row has left the grid by the time the second event runs.
+    ''' CodElemento of the indicator row being deleted, stored by UserDeletingRow.
     ''' </summary>
-    Private m_index As Integer
+    Private m_CodBorrado As Integer
     ''' <summary>
     ''' Tabla que almacena los indicadores
     ''' </summary>
@@ -93,6 +92,7 @@ Public Class IndicAlarma
             Next
 
             listMeses.SelectedIndex = -1
+            m_Curvas.DefaultView.RowFilter = "CodElemento=" & current.CodElemento
 
             ' At this point the view is filtered by CodElemento only, so every month with at least
             ' one curve row gets checked. gtMes runs 1 to 12 and maps to list index 0 to 11, e.g.
@@ -194,9 +194,7 @@ Public Class IndicAlarma
         If e.Row.IsNewRow Then
             Dim dgvc As DataGridViewCell
             dgvc = e.Row.Cells.Item("CodElementoE")
-            ' Position is used as an index into the table's Rows, so this relies on the binding
-            ' order matching the table order.
-            dgvc.Value = CType(IndicAlarmaBindingSource.DataSource.Rows(IndicAlarmaBindingSource.Position), AQTData.AQTDataSet.IndicAlarmaRow).CodElemento
+            dgvc.Value = CType(dgIndic.CurrentRow.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).CodElemento
             e.Row.Cells.Item("codEscenarioE").Value = Main.AqtData.praCodEscenario
         End If
     End Sub
@@ -207,7 +205,7 @@ Public Class IndicAlarma
         If e.Row.IsNewRow Then
             Dim dgvc As DataGridViewCell
             dgvc = e.Row.Cells.Item("CodElementoC")
-            dgvc.Value = CType(IndicAlarmaBindingSource.DataSource.Rows(IndicAlarmaBindingSource.Position), AQTData.AQTDataSet.IndicAlarmaRow).CodElemento
+            dgvc.Value = CType(dgIndic.CurrentRow.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).CodElemento
             e.Row.Cells.Item("codEscenarioC").Value = Main.AqtData.praCodEscenario
             ' A new curve row takes the selected month (index + 1). With nothing selected it goes
             ' to month 1.
@@ -272,7 +270,7 @@ Public Class IndicAlarma
     ''' </summary>
     Private Sub rbCriterio1_CheckedChanged(sender As Object, e As EventArgs) Handles rbCriterio5.CheckedChanged, rbCriterio4.CheckedChanged, rbCriterio3.CheckedChanged, rbCriterio2.CheckedChanged, rbCriterio1.CheckedChanged
         If sender.Checked Then
-            CType(IndicAlarmaBindingSource.DataSource.Rows(IndicAlarmaBindingSource.Position), AQTData.AQTDataSet.IndicAlarmaRow).tipoCurva = sender.tag()
+            CType(dgIndic.CurrentRow.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).tipoCurva = sender.tag()
             ' Criteria 1 and 4 use one curve for month 1, so the month list is hidden. The others
             ' show it with no month selected.
             Select Case sender.tag
@@ -311,7 +309,7 @@ Public Class IndicAlarma
     ''' </summary>
     Private Sub rbTipo1_CheckedChanged(sender As Object, e As EventArgs) Handles rbTipo2.CheckedChanged, rbTipo1.CheckedChanged
         If sender.Checked Then
-            CType(IndicAlarmaBindingSource.DataSource.Rows(IndicAlarmaBindingSource.Position), AQTData.AQTDataSet.IndicAlarmaRow).tipoAccion = sender.tag()
+            CType(dgIndic.CurrentRow.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).tipoAccion = sender.tag()
         End If
     End Sub
     ''' <summary>
@@ -321,14 +319,14 @@ Public Class IndicAlarma
     ''' </summary>
     Private Sub rbElemento1_CheckedChanged(sender As Object, e As EventArgs) Handles rbElemento1.CheckedChanged
         If sender.Checked Then
-            CType(IndicAlarmaBindingSource.DataSource.Rows(IndicAlarmaBindingSource.Position), AQTData.AQTDataSet.IndicAlarmaRow).tipoElemento = 12
+            CType(dgIndic.CurrentRow.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).tipoElemento = 12
             lblMesesAcumulados.Enabled = False
             txtMesesAportacion.Enabled = False
             m_ListaElemento.DefaultView.RowFilter = "CodTipoElem=12"
             GtCodEmbalse.DataSource = m_ListaElemento.DefaultView
         Else
             If m_ElementosCalculo.DefaultView.Count > 0 Then
-                If CType(IndicAlarmaBindingSource.DataSource.Rows(IndicAlarmaBindingSource.Position), AQTData.AQTDataSet.IndicAlarmaRow).tipoElemento = 12 Then
+                If CType(dgIndic.CurrentRow.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).tipoElemento = 12 Then
                     If MsgBox(My.Resources.msgIndicadorBorrarElementos, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                         Try
                             ' Loops backwards because each deleted row leaves the DefaultView,
@@ -353,14 +351,14 @@ Public Class IndicAlarma
     End Sub
     Private Sub rbElemento2_CheckedChanged(sender As Object, e As EventArgs) Handles rbElemento2.CheckedChanged
         If sender.Checked Then
-            CType(IndicAlarmaBindingSource.DataSource.Rows(IndicAlarmaBindingSource.Position), AQTData.AQTDataSet.IndicAlarmaRow).tipoElemento = 20
+            CType(dgIndic.CurrentRow.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).tipoElemento = 20
             lblMesesAcumulados.Enabled = True
             txtMesesAportacion.Enabled = True
             m_ListaElemento.DefaultView.RowFilter = "CodTipoElem=20"
             GtCodEmbalse.DataSource = m_ListaElemento.DefaultView
         Else
             If m_ElementosCalculo.DefaultView.Count > 0 Then
-                If CType(IndicAlarmaBindingSource.DataSource.Rows(IndicAlarmaBindingSource.Position), AQTData.AQTDataSet.IndicAlarmaRow).tipoElemento = 20 Then
+                If CType(dgIndic.CurrentRow.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).tipoElemento = 20 Then
                     If MsgBox(My.Resources.msgIndicadorBorrarElementos, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                         Try
                             For i As Integer = m_ElementosCalculo.DefaultView.Count - 1 To 0 Step -1
@@ -380,7 +378,7 @@ Public Class IndicAlarma
     End Sub
 
     Private Sub listMeses_ItemCheck(sender As Object, e As ItemCheckEventArgs) Handles listMeses.ItemCheck
-        If e.CurrentValue = CheckState.Checked Then
+        If e.NewValue = CheckState.Checked Then
             Panel1.Enabled = True
         Else
             Panel1.Enabled = False
@@ -406,8 +404,9 @@ Public Class IndicAlarma
     End Sub
 
     Private Sub dgIndic_UserDeletedRow(sender As Object, e As DataGridViewRowEventArgs) Handles dgIndic.UserDeletedRow
-        ' Removes the child rows currently visible in the filtered views, i.e. those MostrarDatos
-        ' selected for the indicator last shown.
+        ' Removes the child rows of the deleted indicator, whose code UserDeletingRow stored.
+        m_ElementosCalculo.DefaultView.RowFilter = "CodElemento=" & m_CodBorrado
+        m_Curvas.DefaultView.RowFilter = "CodElemento=" & m_CodBorrado
         For j As Integer = m_ElementosCalculo.DefaultView.Count - 1 To 0 Step -1
             m_ElementosCalculo.DefaultView.Item(j).Row.Delete()
         Next
@@ -415,17 +414,16 @@ Public Class IndicAlarma
             m_Curvas.DefaultView.Item(j).Row.Delete()
         Next
 
-        ' AcceptChanges drops the Deleted row from the table instead of leaving it marked. The
-        ' grid is then rebound to the table.
-        m_Indic.Rows(m_index).Delete()
-        m_Indic.AcceptChanges()
+        ' The grid has already deleted the bound row, which stays marked so the deletion can be
+        ' saved. The grid is then rebound to the table.
         dgIndic.DataSource = m_Indic
+        dgIndic_SelectionChanged(dgIndic, EventArgs.Empty)
 
     End Sub
 
     Private Sub dgIndic_UserDeletingRow(sender As Object, e As DataGridViewRowCancelEventArgs) Handles dgIndic.UserDeletingRow
         ' The answer to the confirmation decides whether the delete goes ahead.
-        m_index = e.Row.Index
+        m_CodBorrado = CType(e.Row.DataBoundItem.row, AQTData.AQTDataSet.IndicAlarmaRow).CodElemento
         If MsgBox(My.Resources.msgEliminarIndicadorAlarma, MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
             e.Cancel = False
         Else
