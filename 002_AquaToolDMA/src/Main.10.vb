@@ -221,6 +221,7 @@ Partial Public Class Main
                 mnuVerResultadosGesCal.Visible = False
                 mnuVerResultadosSimGes.Visible = False
                 mnuVerResultadosOptiGes.Visible = False
+                mnuVerResultadosEvalHid.Visible = False
                 MsgBox(My.Resources.errSeleccionarModelo, MsgBoxStyle.Information)
             End If
         End If
