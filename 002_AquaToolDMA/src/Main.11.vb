@@ -300,7 +300,7 @@ Partial Public Class Main
                                 aRelSecunds.Add(.pNVertidos)
                             End If
 
-                            If .pCodAcuifInfilt > 0 AndAlso diccionarioSecundarios.ContainsKey(.pAccElemInfilt) Then
+                            If .pCodAcuifInfilt > 0 AndAlso diccionarioSecundarios.ContainsKey(.pCodAcuifInfilt) Then
                                 aCodElems.Add(re.CodElemento)
                                 aRelSecunds.Add(.pCodAcuifInfilt)
                             End If
