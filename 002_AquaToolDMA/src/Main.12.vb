@@ -47,7 +47,7 @@ Partial Public Class Main
                             ' runs on the UI thread.
                             Me.Enabled = False
 
-                            If CType(tablageneralgescal.Rows(0), AQTDataSet.MC_DatosGeneralesRow).ArchAport <> "" Then
+                            If tablageneralgescal.Rows.Count > 0 AndAlso CType(tablageneralgescal.Rows(0), AQTDataSet.MC_DatosGeneralesRow).ArchAport <> "" Then
                                 mensaje.Show()
                                 mensaje.Label1.Text = My.Resources.txtCargandoAportacionesGescal
                                 My.Application.DoEvents()
@@ -88,7 +88,7 @@ Partial Public Class Main
                     AqtData.UpdateDatosGeneralesCalidad(CType(OpcionesProyecto.DatosGeneralesGesCal.Table, AQTData.AQTDataSet.MC_DatosGeneralesDataTable))
                     AqtData.praArchAportGescal = OpcionesProyecto.DatosGeneralesGesCal.ArchAport
                 Catch ae As Exception
-
+                    MsgBox(ae.Message, MsgBoxStyle.Critical)
                 End Try
             End If 'Preguntamos si simulamos calidad
             ' Same sequence as the GesCal block above, applied to the SimGes inflow source. It
@@ -427,12 +427,11 @@ Partial Public Class Main
             ParametrosOptiGes.Escenario = AqtData.DameEscenarioActual
 
             If ParametrosOptiGes.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                Dim dirOriginal As String = System.IO.Directory.GetCurrentDirectory
                 Try
                     ParametrosOptiGes.Escenario.TipoModelo = 2
                     AqtData.UpdateEscenario(ParametrosOptiGes.Escenario)
 
-                    Dim dirOriginal As String
-                    dirOriginal = System.IO.Directory.GetCurrentDirectory
                     ' The input files are written to the current directory, which the solver also
                     ' inherits. Both therefore run inside the scenario folder.
                     System.IO.Directory.SetCurrentDirectory(AqtData.praPathBaseDatos & AqtData.praPathEscenario)
@@ -457,6 +456,7 @@ Partial Public Class Main
 
 
                 Catch ex As Exception
+                    System.IO.Directory.SetCurrentDirectory(dirOriginal)
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
                     Exit Sub
 
