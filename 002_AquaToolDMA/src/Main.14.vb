@@ -422,17 +422,17 @@ Partial Public Class Main
             End If
         End If
 
-        'Borramos el proyecto
         Dim prova As String = AqtData.praBaseDatos
         Dim NumEscenario As Integer = AqtData.praCodEscenario
-        AqtData.BorrarVariablesEstado()
-        Modelo.ElementosDelModelo.Clear()
 
         Dim FileDialog As New OpenFileDialog
         FileDialog.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\AquaTool\Modelos"
         FileDialog.Filter = "EvalHid (*.ehd)|*.ehd"
         FileDialog.Multiselect = False
         If FileDialog.ShowDialog(Me) = DialogResult.OK Then
+            'Borramos el proyecto
+            AqtData.BorrarVariablesEstado()
+            Modelo.ElementosDelModelo.Clear()
             Dim Exportar As DraveZa.HerramientasEvalHid = New DraveZa.HerramientasEvalHid()
             Me.Cursor = Cursors.WaitCursor
             Dim Correcto As Boolean = Exportar.ImportaEvalHid13(FileDialog.FileName, prova, NumEscenario)
