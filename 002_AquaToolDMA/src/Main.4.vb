@@ -70,7 +70,8 @@ Partial Public Class Main
                             Try
                                 System.Diagnostics.Process.Start(Location)
                             Catch ex As Exception
-
+                                MsgBox(ex.Message, MsgBoxStyle.Critical, "AquaTool+")
+                                Return False
                             End Try
                             CompruebaVersionAQT = True
                             Exit Function
@@ -83,7 +84,9 @@ Partial Public Class Main
                 End If
             End If
         Catch ex As Exception
-
+            If HArdCheck Then MsgBox(ex.Message, MsgBoxStyle.Exclamation, path)
+        Finally
+            key.Close()
         End Try
 
         Return False
