@@ -257,12 +257,13 @@ Partial Public Class Main
 
             If AqtData.praModelarGesCal Then
                 Try
-                    ' A failure while reading the quality data is swallowed and the dialog still
-                    ' opens.
+                    ' A failure while reading the quality data is passed on and the dialog does
+                    ' not open.
                     Acuifero1.MCCondIniciales = AqtData.CalidadDameCondIniciales(CodElemento)
                     Acuifero1.Toxicos = AqtData.CalidadDameConcentracionesToxicos(CodElemento)
 
                 Catch msg As Exception
+                    Throw
                 End Try
             End If
 
@@ -345,7 +346,7 @@ Partial Public Class Main
                     Acuifero4.Toxicos = AqtData.CalidadDameConcentracionesToxicos(CodElemento)
 
                 Catch msg As Exception
-
+                    Throw
                 End Try
             End If
 
@@ -396,7 +397,7 @@ Partial Public Class Main
                         Acuifero11.Toxicos = AqtData.CalidadDameConcentracionesToxicos(CodElemento)
 
                     Catch msg As Exception
-
+                        Throw
                     End Try
                 End If
                 Acuifero11.tdSimGes.Open()
