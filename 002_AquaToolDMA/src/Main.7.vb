@@ -66,7 +66,8 @@ Partial Public Class Main
                     Conduccion3.ToxicosInicial = AqtData.CalidadDameConcentracionesToxicos(CodElemento)
 
                 Catch ex As Exception
-
+                    MsgBox(ex.Message)
+                    Return False
                 End Try
             Else
                 Conduccion3.tdCalidad.Close()
@@ -203,9 +204,8 @@ Partial Public Class Main
                 ActualizarPropertyGrid(CodElemento)
                 UpdateEscElem_y_Topologia(Embalse.Escenario)
                 ActualizarPropertyGrid(CodElemento)
-                ' This save is guarded only by SimRisk, while loading also required that OptiGes
-                ' be off.
-                If AqtData.praModelarSimRisk Then
+                ' This save uses the same guard as loading: SimRisk on and OptiGes off.
+                If AqtData.praModelarSimRisk AndAlso Not AqtData.praModelarOptiGes Then
                     AqtData.UpdateRKEstadisticas(Embalse.SimRiskRiesgoEmbalse)
                     AqtData.UpdateRKEstadisticas(Embalse.SimRiskCalcProb)
                 End If
