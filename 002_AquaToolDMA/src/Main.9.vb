@@ -253,6 +253,7 @@ Partial Public Class Main
             Dim Gescal As New DraveZa.EscrituraGescal
             AqtData.SinCambios = False
             Gescal.GenerarDatosGesCal(AqtData.praBaseDatos, AqtData.praCodEscenario)
+            Gescal.Dispose()
         Else
             MsgBox(My.Resources.errSeleccionarModelo, MsgBoxStyle.Information)
         End If
@@ -271,8 +272,12 @@ Partial Public Class Main
             ' shown as a critical message.
             Dim OldCurso As Cursor = Cursor
             Cursor = Cursors.WaitCursor
-            errorDatos = Esc.EscribeSimges(AqtData.praBaseDatos, AqtData.praCodEscenario)
-            Cursor = OldCurso
+            Try
+                errorDatos = Esc.EscribeSimges(AqtData.praBaseDatos, AqtData.praCodEscenario)
+            Finally
+                Esc.Dispose()
+                Cursor = OldCurso
+            End Try
             If errorDatos <> "" Then
                 MsgBox(errorDatos, MsgBoxStyle.Critical)
             End If
@@ -346,13 +351,13 @@ Partial Public Class Main
                 'Hay que actualizarlo porque nuevo proyecto solo lo actualiza si pulsan aceptar
 
 
+                Dim PathInicial As String = Nothing
                 Try
                     'si pasamos por aqui es porque es un simges
                     My.Forms.NuevoProyecto.Escenario.TipoModelo = 1
                     AqtData.UpdateEscenario(My.Forms.NuevoProyecto.Escenario)
                     AqtData.ActualizaVersionSimGes(My.Forms.NuevoProyecto.VersionSimGes)
 
-                    Dim PathInicial As String
                     PathInicial = Directory.GetCurrentDirectory()
                     ' The current directory is switched to the scenario folder for the run and
                     ' restored afterwards, including on the early exit when writing the data files
@@ -363,9 +368,12 @@ Partial Public Class Main
                     Dim errorDatos As String
                     Dim OldCurso As Cursor = Cursor
                     Cursor = Cursors.WaitCursor
-                    errorDatos = Simges.EscribeSimges(AqtData.praBaseDatos, AqtData.praCodEscenario)
-                    Simges.Dispose()
-                    Cursor = OldCurso
+                    Try
+                        errorDatos = Simges.EscribeSimges(AqtData.praBaseDatos, AqtData.praCodEscenario)
+                    Finally
+                        Simges.Dispose()
+                        Cursor = OldCurso
+                    End Try
                     If errorDatos <> "" Then
                         MsgBox(errorDatos, MsgBoxStyle.Critical)
                         Directory.SetCurrentDirectory(PathInicial)
@@ -379,6 +387,7 @@ Partial Public Class Main
                     Directory.SetCurrentDirectory(PathInicial)
 
                 Catch ex As Exception
+                    If PathInicial IsNot Nothing Then Directory.SetCurrentDirectory(PathInicial)
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
                 End Try
 
@@ -572,8 +581,11 @@ Partial Public Class Main
                         PathInicial = Directory.GetCurrentDirectory()
                         Directory.SetCurrentDirectory(AqtData.praPathBaseDatos & AqtData.praPathEscenario)
                         'Ejecutar el gescal y consultar los resultados
-                        Shell(Chr(34) & My.Application.Info.DirectoryPath & "\gescal.exe" & Chr(34), AppWinStyle.NormalFocus, True, 60000)
-                        Directory.SetCurrentDirectory(PathInicial)
+                        Try
+                            Shell(Chr(34) & My.Application.Info.DirectoryPath & "\gescal.exe" & Chr(34), AppWinStyle.NormalFocus, True, 60000)
+                        Finally
+                            Directory.SetCurrentDirectory(PathInicial)
+                        End Try
                     End If
 
                 Catch ex As Exception
