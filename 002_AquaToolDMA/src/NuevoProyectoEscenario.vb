@@ -32,9 +32,9 @@ Public Class NuevoProyectoEscenario
 
 	Public ReadOnly Property RowEscenario() As AQTData.AQTDataSet.EscenarioRow
 		Get
-			' Late-bound Rows lookup on the list from DameListaEscenarios, indexed by the grid row
+			' Lookup through the binding source (in grid display order), indexed by the grid row
 			' last entered.
-			Return CType(EscenarioBindingSource.DataSource.rows(m_RowEscenario), AQTData.AQTDataSet.EscenarioRow)
+			Return CType(CType(EscenarioBindingSource(CInt(m_RowEscenario)), System.Data.DataRowView).Row, AQTData.AQTDataSet.EscenarioRow)
 		End Get
 	End Property
 
