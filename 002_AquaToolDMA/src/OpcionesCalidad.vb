@@ -71,7 +71,7 @@ Public Class OpcionesCalidad
                 Else
                     ' When the box is unchecked the toxic rows stay in their table and only the
                     ' count written here is 0.
-                    m_DatosGenerales.Rows(0).Item("NumToxicos") = _DatosGeneralesToxicos.Rows.Count
+                    m_DatosGenerales.Rows(0).Item("NumToxicos") = _DatosGeneralesToxicos.Select("", "", System.Data.DataViewRowState.CurrentRows).Length
                 End If
 
             Catch ex As Exception
