@@ -282,6 +282,7 @@ Public Class OpcionesProyecto
                 If Not cls.CopiaApoArchivosaBD(msg, mensaje, CType(2, DraveZa.ClaseLectura.eModelos)) Then
                     MsgBox(msg, vbExclamation)
                     SimulaSimGes.Checked = True
+                    Exit Sub
                 End If
                 Dim ha As New DraveZa.HerramientasEvalHid
                 If (TipoProyecto <> NewTipoProyecto And TipoProyecto = eTipoProyecto.EvalHid) AndAlso
