@@ -251,7 +251,7 @@ Public Class ReglasOperacionEditar
             ElseIf r = 3 Then
                 Me.listMeses.Visible = True
                 Me.listMeses.SelectedIndex = -1
-                Me.Panel1.Enabled = True
+                Me.Panel1.Enabled = False
             ElseIf r = 4 Then
                 Me.listMeses.Visible = False
                 Me.listMeses.SelectedIndex = 0
@@ -259,7 +259,7 @@ Public Class ReglasOperacionEditar
             ElseIf r = 5 Then
                 Me.listMeses.Visible = True
                 Me.listMeses.SelectedIndex = -1
-                Me.Panel1.Enabled = True
+                Me.Panel1.Enabled = False
             End If
             Dim row As DataRowView
             ' Checks the months of whatever rows the current m_Curvas view filter shows.
@@ -403,7 +403,7 @@ Public Class ReglasOperacionEditar
 
     Private Sub listMeses_ItemCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckEventArgs) Handles listMeses.ItemCheck
         ' e.CurrentValue is the state before the click takes effect, not the new state.
-        If e.CurrentValue = CheckState.Checked Then
+        If e.NewValue = CheckState.Checked Then
             Me.Panel1.Enabled = True
         Else
             Me.Panel1.Enabled = False
