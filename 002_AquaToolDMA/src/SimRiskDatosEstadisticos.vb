@@ -184,7 +184,7 @@ Public Class SimRiskDatosEstadisticos
     ''' committed. This needs item to be set, which only happens after a type has been chosen.
     ''' </summary>
     Private Sub dwRiesgoEmbalse_DefaultValuesNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dwRiesgoEmbalse.DefaultValuesNeeded
-        If e.Row.IsNewRow Then
+        If e.Row.IsNewRow AndAlso item IsNot Nothing Then
 
             e.Row.Cells("colRiesgoCodElemento").Value = item.CodElemento
             e.Row.Cells("colRiesgoCodEscenario").Value = item.CodEscenario
@@ -194,7 +194,7 @@ Public Class SimRiskDatosEstadisticos
     End Sub
 
     Private Sub dwCalcProb_DefaultValuesNeeded(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles dwCalcProb.DefaultValuesNeeded
-        If e.Row.IsNewRow Then
+        If e.Row.IsNewRow AndAlso item IsNot Nothing Then
 
             e.Row.Cells("colProbCodElemento").Value = item.CodElemento
             e.Row.Cells("colProbcodEscenario").Value = item.CodEscenario
