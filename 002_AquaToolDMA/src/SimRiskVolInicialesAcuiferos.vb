@@ -87,15 +87,14 @@ Public Class SimRiskVolInicialesAcuiferos
         Me.Validate()
         SimRiskVolIniEmbalsesBindingSource.EndEdit()
         ' Needs InicializarVolumenesAcuiferos to run first, so that DataSource holds the
-        ' VolumenInicial list. Each VolIni must have a value, because .Value throws on an empty
-        ' one.
+        ' VolumenInicial list. An empty VolIni is stored as zero, the same as the initial value.
         For Each o As VolumenInicial In SimRiskVolIniEmbalsesBindingSource.DataSource
             mVolumenes.DefaultView.RowFilter = "CodElemento=" & o.CodElemento & " and TipoDato=" & o.TipoDato
             If mVolumenes.DefaultView.Count > 0 Then
                 Dim VolIniE = DirectCast(mVolumenes.DefaultView.Item(0).Row, AQTData.AQTDataSet.TAuxMensualHistorRow)
-                VolIniE.Valor = o.VolIni.Value
+                VolIniE.Valor = o.VolIni.GetValueOrDefault()
             Else
-                mVolumenes.AddTAuxMensualHistorRow(CShort(anio), CByte(mes), o.VolIni.Value, o.TipoDato, o.CodElemento, o.CodEscenario)
+                mVolumenes.AddTAuxMensualHistorRow(CShort(anio), CByte(mes), o.VolIni.GetValueOrDefault(), o.TipoDato, o.CodElemento, o.CodEscenario)
             End If
         Next
     End Sub
