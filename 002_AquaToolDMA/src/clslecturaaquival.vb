@@ -22,16 +22,16 @@ Public Class clsLecturaAquival
                 ' first two lines are read.
                 Fila = 3
 
-                NMallas = sr.ReadLine
-                Dim HMallas As Integer = CInt(Val(SigValor(NMallas)))
-                Dim VMallas As Integer = CInt(Val(SigValor(NMallas)))
-                Dim NMallas2 As Integer = CInt(Val(SigValor(NMallas)))
+                Dim Linea As String = sr.ReadLine
+                Dim HMallas As Integer = CInt(Val(SigValor(Linea)))
+                Dim VMallas As Integer = CInt(Val(SigValor(Linea)))
+                Dim NMallas2 As Integer = CInt(Val(SigValor(Linea)))
 
                 Fila = Fila + 1
 
-                NMallas = sr.ReadLine
-                Dim X0 As Integer = CInt(Val(SigValor(NMallas)))
-                Dim Y0 As Integer = CInt(Val(SigValor(NMallas)))
+                Linea = sr.ReadLine
+                Dim X0 As Integer = CInt(Val(SigValor(Linea)))
+                Dim Y0 As Integer = CInt(Val(SigValor(Linea)))
 
                 For i = 0 To VMallas - 1
                 Next
@@ -63,7 +63,7 @@ Public Class clsLecturaAquival
             s = sw.ReadLine
             v = SigValor(s)
             Do While v <> ""
-                Vector(i) = Val(SigValor(s))
+                Vector(i) = Val(v)
                 If i = aDim - 1 Then
                     Exit Do
                 Else
@@ -79,7 +79,7 @@ Public Class clsLecturaAquival
     ''' <summary>
     ''' Returns the next token delimited by space, semicolon or tab, skipping leading delimiters,
     ''' and cuts aStr so it starts at the delimiter after that token. For example, "12 34;5" returns
-    ''' "12" and leaves " 34;5". If the token runs to the end of the string, aStr is not changed.
+    ''' "12" and leaves " 34;5". If the token runs to the end of the string, aStr is left empty.
     ''' </summary>
     Private Function SigValor(ByRef aStr As String) As String
         Dim ch As Char
@@ -97,6 +97,7 @@ Public Class clsLecturaAquival
             End If
         Next
 
+        aStr = ""
         Return s
     End Function
 
