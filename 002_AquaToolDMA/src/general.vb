@@ -205,6 +205,7 @@ Public Class Print
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Dim actualHeight As Single
+        If img Is Nothing Then Exit Sub
         If PageSetupDialog1.PageSettings.Landscape Then
             ' The image is scaled to the printable width and keeps its aspect ratio. In landscape
             ' the area's Height is used as that width. For example, a 1000x500 image on an
@@ -217,7 +218,9 @@ Public Class Print
         End If
         ' The title goes at the top-left corner, which the 20 offset above leaves clear of the
         ' image.
-        e.Graphics.DrawString(Main.Text, New Font("Arial", 10), Brushes.Black, 0, 0)
+        Using titleFont As New Font("Arial", 10)
+            e.Graphics.DrawString(Main.Text, titleFont, Brushes.Black, 0, 0)
+        End Using
 
     End Sub
 
