@@ -178,10 +178,10 @@ Public Class Acuifero4
         <System.ComponentModel.Editor(GetType(MensualMedioEditor), GetType(System.Drawing.Design.UITypeEditor))> _
         Public Property Recarga() As MensualMedio()
             Get
-                ' Reading Recarga sets the owner's Titulo. Type 114 sets no title, so the previous
-                ' one remains.
+                ' Reading Recarga sets the owner's Titulo. Types 110 and 114 share the recharge
+                ' title.
                 Select Case Me.Parent.CodTipoElemento
-                    Case 110
+                    Case 110, 114
                         Me.Parent.Parent.Titulo = "Recarga"
                     Case 111
                         Me.Parent.Parent.Titulo = "Q Aforado"
