@@ -28,12 +28,12 @@ Public Class CentralHidroelectrica
         With SimGes
             ' A null or zero alarm indicator loads as -1, so 0 never reaches SimGes from here.
             ' GuardarDatos writes -1 back unchanged, and a stored -1 reloads as -1.
-            If ele.IsgtIndAlarmaNull Or ele.gtIndAlarma = 0 Then .gtIndAlarma = -1 Else .gtIndAlarma = ele.gtIndAlarma
+            If ele.IsgtIndAlarmaNull OrElse ele.gtIndAlarma = 0 Then .gtIndAlarma = -1 Else .gtIndAlarma = ele.gtIndAlarma
             .gtNPrioridad = ele.gtNPrioridad
             .pCMinTurb = ele.pCMinTurb
             ' Same mapping as the alarm indicator: a null or zero downstream reservoir code
             ' becomes -1.
-            If ele.IspCodEmbalsePieNull Or ele.pCodEmbalsePie = 0 Then .pCodEmbalsePie = -1 Else .pCodEmbalsePie = ele.pCodEmbalsePie
+            If ele.IspCodEmbalsePieNull OrElse ele.pCodEmbalsePie = 0 Then .pCodEmbalsePie = -1 Else .pCodEmbalsePie = ele.pCodEmbalsePie
             .pCoefEnergia = ele.pCoefEnergia
             .pQMax = ele.pQMax
             .pQMinTurb = ele.pQMinTurb
@@ -177,7 +177,7 @@ Public Class CentralHidroelectrica
         End Property
 
         <System.ComponentModel.Category("Datos"),
-            System.ComponentModel.DisplayName("CentralHidro_CaudalMinimoTurbinado"),
+            DisplayNombre("CentralHidro_CaudalMinimoTurbinado"),
             Descripcion("CentralHidro_CaudalMinimoTurbinado_Desc"),
             SimGes(), OptiGes()> Public Property pQMinTurb() As Single
             Get
