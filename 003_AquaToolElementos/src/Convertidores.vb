@@ -133,11 +133,11 @@ Public Class NudosConverter
         If value.GetType Is GetType(String) Then
 
             Try
-                ' Unlike the other converters, an unknown name returns Nothing here instead of
-                ' reaching the base converter, so no exception gets to the grid.
+                ' As in the other converters, an unknown name reaches the base converter,
+                ' which throws NotSupportedException so the grid reports an error.
                 Return CType(context.Instance.parent.parent.listanudosembalses, AQTDataSet.TAuxEscElemDataTable).Where(Function(o As AQTDataSet.TAuxEscElemRow) o.NomElem = value.ToString()).FirstOrDefault.CodElemento
             Catch ex As Exception
-                Return Nothing
+                Return MyBase.ConvertFrom(context, culture, value)
             End Try
         End If
         Return MyBase.ConvertFrom(context, culture, value)
