@@ -32,10 +32,10 @@ Public Class EHDTipoModeloNieveConverter : Inherits System.ComponentModel.TypeCo
         If value.GetType Is GetType(System.String) Then
             Try
                 ' The first entry with a matching name gives the code. If the lookup throws,
-                ' Nothing is returned instead.
+                ' the base converter rejects the value.
                 Return Modelo.ListaEHDModelosNieve.Where(Function(o) o.Nombre = value.ToString).FirstOrDefault.CodModelo
             Catch ex As Exception
-                Return Nothing
+                Return MyBase.ConvertFrom(context, culture, value)
             End Try
         Else
             Return MyBase.ConvertFrom(context, culture, value)
