@@ -44,6 +44,7 @@ Public Class Recarga
             ele.QMaxRecarga = .QMaxRecarga
             Data.UpdateRecargaRow(ele)
         End With
+        MyBase.GuardarDatos()
     End Sub
 
     Public Class SimGesRecarga
