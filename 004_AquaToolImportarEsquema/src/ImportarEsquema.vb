@@ -341,12 +341,12 @@ Public Class ImportarEsquema
             ' MaxCodElemento, the same as CodElemento, so links between imported elements still
             ' match.
             If IsDBNull(ModeloImportar.Elementos.Rows(i)("NudoOrigen")) Then
-                ModeloImportar.Elementos.Rows(i)("NudoOrigen") = MaxCodElemento
+                ModeloImportar.Elementos.Rows(i)("NudoOrigen") = 0
             ElseIf Not ModeloImportar.Elementos.Rows(i)("NudoOrigen") = 0 Then
                 ModeloImportar.Elementos.Rows(i)("NudoOrigen") = IIf(IsDBNull(ModeloImportar.Elementos.Rows(i)("NudoOrigen")), 0, ModeloImportar.Elementos.Rows(i)("NudoOrigen")) + MaxCodElemento
             End If
             If IsDBNull(ModeloImportar.Elementos.Rows(i)("NudoDestino")) Then
-                ModeloImportar.Elementos.Rows(i)("NudoDestino") = MaxCodElemento
+                ModeloImportar.Elementos.Rows(i)("NudoDestino") = 0
             ElseIf Not ModeloImportar.Elementos.Rows(i)("NudoDestino") = 0 Then
                 ModeloImportar.Elementos.Rows(i)("NudoDestino") = IIf(IsDBNull(ModeloImportar.Elementos.Rows(i)("NudoDestino")), 0, ModeloImportar.Elementos.Rows(i)("NudoDestino")) + MaxCodElemento
             End If
