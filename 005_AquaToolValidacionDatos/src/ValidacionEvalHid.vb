@@ -36,7 +36,7 @@ Public Class ValidacionEvalHid
         If Not (elemento.EstaCargado) Then
             Return AsignaTipoError(TipoResultadoRevision.ErrorInterno, My.Resources.err_ElemNoCargado)
         End If
-        CodError = TipoResultadoRevision.SinErrores
+        If CodError <> TipoResultadoRevision.ErrorInterno Then CodError = TipoResultadoRevision.SinErrores
         Select Case elemento.CodTipoElemento
             Case 25
                 Return ValidaSubCuenca(elemento)
