@@ -113,7 +113,7 @@ Partial Public Class Main
                         sw.WriteStartElement("path")
                         sw.WriteAttributeString("id", "path4018")
                         sw.WriteAttributeString("connector-curvature", "0")
-                        sw.WriteAttributeString("style", "fill:none;stroke:rgb(" & ColorSquare.B.ToString & "," & ColorSquare.R.ToString & "," & ColorSquare.G.ToString & ");stroke-width:" & _
+                        sw.WriteAttributeString("style", "fill:none;stroke:rgb(" & ColorSquare.B.ToString & "," & ColorSquare.G.ToString & "," & ColorSquare.R.ToString & ");stroke-width:" & _
                                                     "0.60000002;stroke-linecap:butt;stroke-linejoin:miter;stroke-miterlimit:4;stroke-opacity:1;stroke-dasharray:none")
                         ' This relative cubic curve starts 4 units left of the element point, and
                         ' its shape does not depend on the element.
@@ -124,7 +124,7 @@ Partial Public Class Main
                         sw.WriteStartElement("path")
                         sw.WriteAttributeString("id", "path4528")
                         sw.WriteAttributeString("connector-curvature", "0")
-                        sw.WriteAttributeString("style", "fill:rgb(" & ColorSquare.B.ToString & "," & ColorSquare.R.ToString & "," & ColorSquare.G.ToString & ");stroke:none")
+                        sw.WriteAttributeString("style", "fill:rgb(" & ColorSquare.B.ToString & "," & ColorSquare.G.ToString & "," & ColorSquare.R.ToString & ");stroke:none")
                         ' This is a small filled triangle placed 2.5 right of and 5 below the
                         ' element point.
                         Dim sPosT As String = "m " & CStr(posX + 2.5) & "," & CStr(posY + 5) & " 0.47354,-2.43068 2.06765,1.79934 z"
