@@ -257,12 +257,12 @@ Partial Public Class Main
                     Invoke(_safedelegate, "Inicio del proceso de exportación de la topología.", False, _numElementos, _modelo.ElementosDelModelo.Count)
 
                     'Valores mínimos
-                    Dim minX As Double = Math.Min(_gisElem.Min(Function(o) o.X), If(_gisPuntos.Any, _gisPuntos.Min(Function(o) o.X), 10000))
-                    Dim maxY As Double = -Math.Max(_gisElem.Max(Function(o) o.Y), If(_gisPuntos.Any, _gisPuntos.Max(Function(o) o.Y), -10000))
+                    Dim minX As Double = If(_gisPuntos.Any, Math.Min(_gisElem.Min(Function(o) o.X), _gisPuntos.Min(Function(o) o.X)), _gisElem.Min(Function(o) o.X))
+                    Dim maxY As Double = -If(_gisPuntos.Any, Math.Max(_gisElem.Max(Function(o) o.Y), _gisPuntos.Max(Function(o) o.Y)), _gisElem.Max(Function(o) o.Y))
 
                     'Valores máximos
-                    Dim maxX As Double = Math.Max(_gisElem.Max(Function(o) o.X), If(_gisPuntos.Any, _gisPuntos.Max(Function(o) o.X), -10000))
-                    Dim minY As Double = -Math.Min(_gisElem.Min(Function(o) o.Y), If(_gisPuntos.Any, _gisPuntos.Min(Function(o) o.Y), 10000))
+                    Dim maxX As Double = If(_gisPuntos.Any, Math.Max(_gisElem.Max(Function(o) o.X), _gisPuntos.Max(Function(o) o.X)), _gisElem.Max(Function(o) o.X))
+                    Dim minY As Double = -If(_gisPuntos.Any, Math.Min(_gisElem.Min(Function(o) o.Y), _gisPuntos.Min(Function(o) o.Y)), _gisElem.Min(Function(o) o.Y))
 
                     'Ancho de la imagen
                     Dim widthImag As Double
@@ -412,6 +412,7 @@ Partial Public Class Main
                     Else
 
                         Invoke(_safedelegate, "Error: Se ha producido un error o no se ha podido leer el archivo de topología.", True, _numElementos, -1)
+                        Return
 
                     End If
 
