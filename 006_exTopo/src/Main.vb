@@ -242,8 +242,8 @@ Partial Public Class Main
       isArchivo = o.FileName
       Dim ext As String
       ext = IO.Path.GetExtension(isArchivo)
-      ' The match is case-sensitive, so ".TPA" or ".BDA" goes to Case Else.
-      Select Case ext
+      ' The match ignores case, so ".TPA" or ".BDA" is accepted too.
+      Select Case ext.ToLowerInvariant()
         Case ".tpa"
           TB_Topologia.Text = isArchivo
           _rutaTpa = isArchivo
