@@ -36,8 +36,9 @@ Partial Public Class Data
                     Next
                 Catch ex As Exception
                     ' An error here stops the remaining updates. Rows already updated keep the new
-                    ' text.
+                    ' text, and the stored language stays as it was.
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Exit Sub
                 Finally
                 End Try
             End Using
@@ -401,7 +402,7 @@ Partial Public Class Data
                 ' A missing file returns an empty array. Other failures return Nothing.
                 Return {}
             End If
-            Dim sr As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(FileName, System.Text.Encoding.UTF8)
+            Using sr As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(FileName, System.Text.Encoding.UTF8)
             Dim kk As Integer
             Dim nn As Integer
             Dim line1() As String
@@ -429,6 +430,7 @@ Partial Public Class Data
             ' + 2 fields, ConstrainedCopy throws and the function returns Nothing.
             Array.ConstrainedCopy(line1, 2, Columnas, 0, nn)
             Return Columnas
+            End Using
         Catch ex As ArgumentNullException
             MsgBox(My.Resources.msgNoArchivoAport, MsgBoxStyle.Critical)
             Return Nothing
