@@ -471,7 +471,7 @@ Partial Public Class Data
 
         dtaDGEmbalses.Insert(CodElemento, 1, 0, 0, 1, 1, 1, 1, 1, 1, 1, 0, 1, Me.m_praCodEscenario, 0 _
                              , 30)
-        Return 0
+        Return True
 
     End Function
 
