@@ -228,13 +228,14 @@ Partial Public Class Data
     ''' after.
     ''' </summary>
     Sub BorrarContaminanteMCCondIni(ByVal idCont As Integer)
-        ' Any exception is discarded with no message and no result, so the caller cannot tell
-        ' whether the delete ran. The same holds for the three methods below.
+        ' Any exception shows its message but returns no result, so the caller cannot tell
+        ' whether the delete ran. The next method does the same; the two after it discard the
+        ' exception with no message.
         Try
             dtaMCCondIniciales.BorrarContaminante(m_praCodEscenario, idCont)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Sub BorrarContaminanteMC1erOrden(ByVal idCont As Integer)
@@ -242,7 +243,7 @@ Partial Public Class Data
             dtaMCCtte1Orden.BorrarContaminante(idCont, m_praCodEscenario)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Sub BorrarContaminanteMCCargaDifusa(ByVal idCont As Integer)
