@@ -180,7 +180,7 @@ Partial Class Capa
         '
         'CampoArea
         '
-        Me.CampoArea.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.GisCapasBindingSource, "CampoEtiqueta", True))
+        Me.CampoArea.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.GisCapasBindingSource, "CodArea", True))
         Me.CampoArea.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         resources.ApplyResources(Me.CampoArea, "CampoArea")
         Me.CampoArea.FormattingEnabled = True
