@@ -73,7 +73,7 @@ Public Class Capa
         End Get
         Set(value As List(Of String))
             _grupos = value
-            cmbGrupo.DataSource = _gisGrupos
+            cmbGrupo.DataSource = _grupos
         End Set
     End Property
 
@@ -202,7 +202,7 @@ Public Class Capa
         _gisCapas = _aqtData.DameGisCapas()
         ' The table is reloaded and the new row is found by its Orden to read back its Id.
         IdCapaCreada = (From o In _gisCapas
-                Where o.Orden = _gisCapa.Orden
+                Where o.Orden = _gisCapa.Orden AndAlso o.CodEscenario = _gisCapa.CodEscenario
                 Select o).FirstOrDefault().Id
         CodFuncion = _gisCapa.CodTipoMasa
         DialogResult = Windows.Forms.DialogResult.OK
