@@ -106,7 +106,7 @@ Public Class Topologia
     ''' Posiciones en el array _capas de los diferentes tipos de elementos, según se definen en la clase clsAqtData.TipoElem
     ''' </summary>
     ''' <remarks></remarks>
-    Private ReadOnly _miOrdenCapas As Short() = {19, 18, 17, 16, 15, 14, 13, 12, 11, 10, 9, -1, -1, 6, 5, 4, 3, 2, 1, 0, 20, 21}
+    Private ReadOnly _miOrdenCapas As Short() = {19, 18, 17, 16, 15, 14, 13, 12, 11, 10, 9, 8, 7, 6, 5, 4, 3, 2, 1, 0, 20, 21}
 
     Private _miElemId As Integer ' contador de elementos
     Private _efCapaActiva As FeatureSet
@@ -262,8 +262,7 @@ Public Class Topologia
             For i = 0 To 21
 
                 ' _miOrdenCapas gives the creation order, not an index map. Entries of -1 skip a
-                ' slot, and indices 7 and 8 never appear, so those two layers are never created
-                ' and their Feature stays Nothing.
+                ' slot.
                 ifeature = _miOrdenCapas(i)
                 If ifeature < 0 Then
                     Continue For
