@@ -146,11 +146,13 @@ Public Class VisorDot
                                              }
             If opcionesCapa.ShowDialog <> DialogResult.OK Then
                 Map1.Layers.Remove(capaGis)
+                opcionesCapa.Dispose()
                 _abriendoCapa = False
                 Return String.Empty
             End If
             idCapa = opcionesCapa.IdCapaCreada
             codFunc = opcionesCapa.CodFuncion
+            opcionesCapa.Dispose()
         End If
 
         Dim rowCapa = AqtData.DameGisCapa(idCapa)
@@ -287,6 +289,7 @@ Public Class VisorDot
         'Insertamos las Subcuencas en la Tabla SubCuenca
         modelarEvalHid = AqtData.praModelarEvalHid
         AqtData.praModelarEvalHid = True
+        Try
         ' Function code 4 marks the sub-basin layers. TS_Agregar_Click uses the same filter.
         Dim idVisoresTipoSubcuenca = (From idLayer In _dictIdFuncion
                     Where idLayer.Value = 4
@@ -406,7 +409,9 @@ Public Class VisorDot
 
         Next
 
-        AqtData.praModelarEvalHid = modelarEvalHid
+        Finally
+            AqtData.praModelarEvalHid = modelarEvalHid
+        End Try
 
         RaiseEvent Progreso(-1, 0)
         If InsertarGuardando Then
@@ -426,7 +431,13 @@ Public Class VisorDot
         RaiseEvent NuevoElemento(Me, CType(25, AqtData.Data.TipoElemento), -1, String.Empty, CInt(Nothing), CInt(Nothing), CInt(Nothing))
 
         Map1.Enabled = True
+        TS_Agregar.Enabled = True
         Cursor = Cursors.Default
+
+        If e.Error IsNot Nothing Then
+            RaiseEvent Progreso(-1, 0)
+            MsgBox(e.Error.Message, vbCritical + vbOKOnly, "AquaTool")
+        End If
 
         If Not _mensaje.Equals(String.Empty) Then
             MsgBox("Las siguientes subcuencas ya estaban agregadas:" & VbCrLf & _mensaje.Trim(VbCr), vbExclamation + vbOKOnly, "AquaTool")
@@ -442,7 +453,10 @@ Public Class VisorDot
             Dim directorioActual = IO.Path.Combine(IO.Path.GetDirectoryName(AqtData.praBaseDatos), AqtData.praPathEscenario)
             ' Removes the scenario folder from the path so the layer is stored relative to it. The
             ' -1 ids are replaced by the dialog's result.
-            AbrirCapa(dialogo.FileName.Replace(directorioActual, String.Empty), -1, -1, True)
+            Dim resultado = AbrirCapa(dialogo.FileName.Replace(directorioActual.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, String.Empty), -1, -1, True)
+            If resultado.Length > 0 Then
+                MsgBox(resultado)
+            End If
             dialogo = Nothing
         End If
     End Sub
@@ -465,6 +479,7 @@ Public Class VisorDot
                     AqtData.SinCambios = False
                     Map1.Layers.RemoveAt(i)
                     _dictIdLayers.Remove(id)
+                    _dictIdFuncion.Remove(id)
                 End If
             Next
 
@@ -479,6 +494,7 @@ Public Class VisorDot
                         AqtData.SinCambios = False
                         grupoLayer.RemoveAt(j)
                         _dictIdLayers.Remove(id)
+                        _dictIdFuncion.Remove(id)
                     End If
                 Next
             Next
@@ -615,9 +631,11 @@ Public Class VisorDot
         If frm.ShowDialog = DialogResult.OK Then
             'Agrega elemento subcuencas
             Map1.Enabled = False
+            TS_Agregar.Enabled = False
             Me.Cursor = Cursors.WaitCursor
             _backgroundWorkerSubcuencas.RunWorkerAsync(frm.CodAportacion)
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub TSB_CrearTopo_Click(sender As Object, e As EventArgs) Handles TSB_CrearTopo.Click
