@@ -48,7 +48,9 @@ Public Class VisorElementos
    End Property
 
    Public Sub BorrarElemento(CodElemento As Integer) Implements Interfaces.IVisor.BorrarElemento
-      SeleccionarCentrar(CodElemento)
+      If _ListaElementos IsNot Nothing Then
+         Me.ListaElementos = _ListaElementos
+      End If
    End Sub
 
    Public Function DameImage() As System.Drawing.Image Implements Interfaces.IVisor.DameImage
@@ -128,6 +130,7 @@ Public Class VisorElementos
             Me.Seleccionar = False
          End If
       End If
+      Me.Seleccionar = False
    End Sub
 
 
