@@ -24,10 +24,10 @@ Friend Class clsFunciones
                     ' Each line holds its text between double quotes, in the layout ecoMensajes
                     ' writes. For 12 "Texto", splitting on the quote gives asEle(1) = Texto.
                     asEle = asVal.Split(""""c)
-                    If Val(asVal(0)) = iCod Then
+                    If Val(asVal) = iCod Then
                         Return asEle(1)
                     End If
-                Loop While Val(asVal(0)) <= 0
+                Loop Until objReader.EndOfStream
             End Using
         Catch e As Exception
         End Try
