@@ -134,12 +134,13 @@ Friend Class clsManejaXML
 
       For indice = 1 To aStr.Length
          caracter = Mid(aStr, indice, 1)
-         'Si está entre comillas o no está entre comillas tengo que parar con
-         'cualquier carácter excepto ".
+         'Si está entre comillas tengo que parar con la comilla de cierre; si no,
+         'con un separador.
          If (Not entreComillas And (caracter = " " Or caracter = ";" Or caracter = ControlChars.Tab Or caracter = vbCr Or caracter = vbLf Or caracter = vbCrLf)) Or _
-            (entreComillas And caracter <> """"c) Then
+            (entreComillas And caracter = """"c) Then
             'Cortamos el valor solo si llevamos algo
             If Len(miValor) > 0 Then
+               If entreComillas Then indice = indice + 1 'Saltamos la comilla de cierre
                aStr = Mid(aStr, indice) 'Truncamos lo leído
                Return miValor
             Else
