@@ -250,7 +250,7 @@ Friend Class clsValidaGescal
                     If Val(adrCond("VelSedimFosOrg")) > 10 Or Val(adrCond("VelSedimFosOrg")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 561)
                     'fin umrales
                     If Val(adrCond("radiacmedia")) < 0 Then Call RevisaError(TipoResultadoRevision.ErroresFatales, 562)
-                    If Val(adrCond("Fotoperiodo")) > 1 Or Val(adrCond("VelSedimFosOrg")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 563)
+                    If Val(adrCond("Fotoperiodo")) > 1 Or Val(adrCond("Fotoperiodo")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 563)
                     'umrales:velocs degradacion y sedimentacion
                     If Val(adrCond("VelocViento")) > 10 Or Val(adrCond("VelocViento")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 564)
                     If Val(adrCond("Isat")) > 10000 Or Val(adrCond("Isat")) < 0 Then Call RevisaError(TipoResultadoRevision.ErroresFatales, 565)
@@ -306,9 +306,9 @@ Friend Class clsValidaGescal
 
             If Val(drCond("FormHidraul")) = 2 Then
                 If Val(drCond("CoefHidraul")) < 0 Or Val(drCond("CoefHidraul")) > 1 Then Call RevisaError(TipoResultadoRevision.FaltaDatos, 585)
-                If Val(drCond("AnchoExpHidraul")) < 0 Or Val(drCond("CoefHidraul")) > 1 Then Call RevisaError(TipoResultadoRevision.FaltaDatos, 585)
-                If Val(drCond("ptesocoefhidaul")) < 0 Or Val(drCond("CoefHidraul")) > 1 Then Call RevisaError(TipoResultadoRevision.FaltaDatos, 585)
-                If Val(drCond("ptetrexphidraul")) < 0 Or Val(drCond("CoefHidraul")) > 1 Then Call RevisaError(TipoResultadoRevision.FaltaDatos, 585)
+                If Val(drCond("AnchoExpHidraul")) < 0 Or Val(drCond("AnchoExpHidraul")) > 1 Then Call RevisaError(TipoResultadoRevision.FaltaDatos, 585)
+                If Val(drCond("ptesocoefhidaul")) < 0 Or Val(drCond("ptesocoefhidaul")) > 1 Then Call RevisaError(TipoResultadoRevision.FaltaDatos, 585)
+                If Val(drCond("ptetrexphidraul")) < 0 Or Val(drCond("ptetrexphidraul")) > 1 Then Call RevisaError(TipoResultadoRevision.FaltaDatos, 585)
                 ' With FormHidraul 2 the two exponents must add up to at most 1; 0.6 and 0.5 give
                 ' 1.1 and are flagged.
                 If (Val(drCond("AnchoExpHidraul")) + Val(drCond("ptetrexphidraul"))) > 1 Then Call RevisaError(TipoResultadoRevision.FaltaDatos, 588)
@@ -345,19 +345,14 @@ Friend Class clsValidaGescal
 
             Dim i As Integer
             If mModContArbitrarios > 0 Then
-                'Ahora la Temperatura
-                dtTemper = mCL.LeerTabla("MC_Temperatura", agfCodSIG, "")
+                'para cada concontam arbitrarios
+                dtTemper = mCL.LeerTabla("MC_ctmt1orden", agfCodSIG, "")
                 For i = 0 To dtTemper.Rows.Count - 1
                     atemper = dtTemper.Rows(i)
-                    If Val(atemper("TempBase")) <= 0 Then Call RevisaError(TipoResultadoRevision.ErroresFatales, 590)
-                    ' This pass only rejects the value -1; it does not check that the curve
-                    ' exists.
-                    If Val(atemper("numeroCurva")) = -1 Then
-                        Call RevisaError(TipoResultadoRevision.Avisos, 591)
-                    End If
-                    If mModTemper = True Then
-                        If Val(atemper("CoefIntercCalor")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 592)
-                    End If
+                    'umrales:velocs degradacion y sedimentacion
+                    If Val(atemper("ctteDegradacion")) > 500 Or Val(atemper("ctteDegradacion")) < -500 Then Call RevisaError(TipoResultadoRevision.Avisos, 543)
+                    If Val(atemper("velocsediment")) > 500 Or Val(atemper("velocsediment")) < -500 Then Call RevisaError(TipoResultadoRevision.Avisos, 544)
+                    'fin umrales
                     atemper = Nothing
                 Next
             End If
@@ -392,7 +387,7 @@ Friend Class clsValidaGescal
                         If Val(acont("VelSedimFosOrg")) > 10 Or Val(acont("VelSedimFosOrg")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 561)
                         'fin umrales
                         If Val(acont("radiacmedia")) < 0 Then Call RevisaError(TipoResultadoRevision.ErroresFatales, 562)
-                        If Val(acont("Fotoperiodo")) > 1 Or Val(acont("VelSedimFosOrg")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 563)
+                        If Val(acont("Fotoperiodo")) > 1 Or Val(acont("Fotoperiodo")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 563)
                         'umrales:velocs degradacion y sedimentacion
                         If Val(acont("VelocViento")) > 10 Or Val(acont("VelocViento")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 564)
                         If Val(acont("Isat")) > 10000 Or Val(acont("Isat")) < 0 Then Call RevisaError(TipoResultadoRevision.ErroresFatales, 565)
@@ -425,8 +420,9 @@ Friend Class clsValidaGescal
 
 
     Private Function exCurvaModul(ByVal idC As Integer) As Boolean
-        ' leeCurvasModul treats a negative id as "all curves", so a curve number of -1 passes this
-        ' check whenever the scenario has at least one modulation curve.
+        ' leeCurvasModul treats a negative id as "all curves", so a negative curve number is
+        ' rejected before the lookup.
+        If idC < 0 Then Return False
         If leeCurvasModul(idC).Rows.Count < 1 Then Return False
         Return True
     End Function
