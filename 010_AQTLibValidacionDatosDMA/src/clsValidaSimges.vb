@@ -164,7 +164,7 @@ Friend Class clsValidaSimges
         Try
             ' The rows are ordered by Mes, TipoDato and hold four values per month, so month iT
             ' reads rows iT*4 to iT*4+3. For example, the third month (iT = 2) reads rows 8 to 11.
-            ' Fewer than 48 rows throws, and the empty Catch then ends both loops with no message.
+            ' Fewer than 48 rows throws, and the Catch then ends both loops and records an error.
             For iT = 0 To 11 '_____________ cotas y volumenes por Mes
                 lcota = ldtDatos.Rows((iT * 4))("Valor")
                 lSup = ldtDatos.Rows((iT * 4) + 1)("Valor")
@@ -195,6 +195,7 @@ Friend Class clsValidaSimges
                 End With
             Next
         Catch
+            RevisaError(TipoResultadoRevision.ErroresFatales, 0)
         End Try
 
         If Len(msMsgErr) > 0 Then
@@ -477,7 +478,7 @@ Friend Class clsValidaSimges
         If lTipoElem < 110 Or lTipoElem > 117 Then RevisaError(TipoResultadoRevision.ErroresFatales, 35)
 
         lTipoElem = Val(mCL.sConsultaBD("select CodTipoElem from TAuxEscElem where CodElemento=" & anDest, True)) '.fG_TipoElem
-        If Not lTipoElem = 10 And Not lTipoElem = 11 And Not lTipoElem = 12 Then RevisaError(TipoResultadoRevision.ErroresFatales, 27)
+        If Not lTipoElem = 10 And Not lTipoElem = 11 And Not lTipoElem = 12 Then RevisaError(TipoResultadoRevision.ErroresFatales, 28)
 
 
         compruebaAcuiferoConexion(anOrig, lrDat("pAccElemBombeo"), lrDat("pParContBombeo"))
