@@ -35,6 +35,7 @@ Public Class clsValidador
         ' Simrisk are not checked.
         If mSimulaOptiges Then
             msg = clsOPTIGES.Elemento(gfCodSIG, dt.Rows(0))
+            mCodigoRetorno = clsOPTIGES.pInfoErr
         Else
             'pasamos primero por SimGes
             msg = clsSIMGES.Elemento(gfCodSIG, dt.Rows(0))
