@@ -3,12 +3,13 @@ Public Class Reproyectar
     Private _GisCoor As AQTData.AQTDataSet.GISCoordenadasRow
     Public Property GisCoor() As AQTData.AQTDataSet.GISCoordenadasRow
         Get
-            ' Reading the property copies the text boxes back into the row. Val takes only the
+            ' Reading the property copies the text boxes back into the row. Text in the current
+            ' culture's number format is read as such; otherwise Val takes only the
             ' leading numeric part and gives 0 when the text starts with none.
-            _GisCoor.SumaX = Val(txtSumaX.Text)
-            _GisCoor.SumaY = Val(txtSumaY.Text)
-            _GisCoor.multX = Val(txtPorX.Text)
-            _GisCoor.multY = Val(txtPorY.Text)
+            _GisCoor.SumaX = ToSng(txtSumaX.Text)
+            _GisCoor.SumaY = ToSng(txtSumaY.Text)
+            _GisCoor.multX = ToSng(txtPorX.Text)
+            _GisCoor.multY = ToSng(txtPorY.Text)
 
             Return _GisCoor
         End Get
@@ -16,6 +17,12 @@ Public Class Reproyectar
             _GisCoor = value
         End Set
     End Property
+
+    Private Function ToSng(ByVal s As String) As Single
+        Dim v As Single
+        If Single.TryParse(s, v) Then Return v
+        Return Val(s)
+    End Function
 
 
     ''' <summary>
@@ -33,18 +40,18 @@ Public Class Reproyectar
             Me.DialogResult = Nothing
             Exit Sub
         End If
-        If txtPorX.Text = "" Or Not IsNumeric(txtPorX.Text) Or Val(txtPorX.Text) <= 0 Then
+        If txtPorX.Text = "" Or Not IsNumeric(txtPorX.Text) Or ToSng(txtPorX.Text) <= 0 Then
             MsgBox(My.Resources.reproy3, vbExclamation)
             Me.DialogResult = Nothing
             Exit Sub
         End If
-        If txtPorY.Text = "" Or Not IsNumeric(txtPorY.Text) Or Val(txtPorY.Text) <= 0 Then
+        If txtPorY.Text = "" Or Not IsNumeric(txtPorY.Text) Or ToSng(txtPorY.Text) <= 0 Then
             MsgBox(My.Resources.reproy4, vbExclamation)
             Me.DialogResult = Nothing
             Exit Sub
         End If
 
-        _GisCoor.SumaX = Val(txtSumaX.Text)
+        _GisCoor.SumaX = CSng(txtSumaX.Text)
         _GisCoor.SumaY = CSng(txtSumaY.Text)
         _GisCoor.multX = CSng(txtPorX.Text)
         _GisCoor.multY = CSng(txtPorY.Text)
