@@ -202,7 +202,7 @@ Public Class VisorMaps
 
                     For Each trz In vertexQuery
 
-                        Dim o As Marker = m(trz.CodElemento)
+                        Dim o As Marker = If(trz.CodElemento < m.Length, m(trz.CodElemento), Nothing)
 
                         If Not o Is Nothing Then
 
