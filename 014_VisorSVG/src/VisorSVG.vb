@@ -109,10 +109,10 @@ Public Class VisorSVG
                     Select CodElemento, e)
 
             For Each inf In puntos
-                ' First needs a marker for every element code found in the points table, or it
-                ' throws.
+                ' An element code in the points table with no marker yields Nothing and is
+                ' skipped.
                 Dim mar As Marker = (From m In Markers _
-                                    Where m.CodElemento = inf.CodElemento).First
+                                    Where m.CodElemento = inf.CodElemento).FirstOrDefault
 
                 If Not mar Is Nothing Then
                     ' Sorting by Trazado and then Orden keeps each trace in its stored order.
