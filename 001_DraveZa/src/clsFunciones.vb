@@ -20,9 +20,7 @@ Friend Class clsFunciones
                     ' The message is the text between the first and second double quotes, e.g. 12
                     ' "Sin datos" gives Sin datos.
                     laMsg = lsMsg.Split(CChar(""""))
-                    ' Only the line's first character is compared with iCod, so only codes 0 to 9
-                    ' can match here.
-                    If Val(lsMsg.Chars(0)) = iCod Then
+                    If Val(lsMsg) = iCod Then
                         Return laMsg(1)
                     End If
                 Loop
