@@ -92,4 +92,23 @@ Public Class EscrituraPruebas
         Assert.NotEmpty(IO.Directory.GetFiles(CarpetaEscenario(datos)))
     End Sub
 
+    ''' <summary>
+    ''' Una conducción sin fila de temperatura leída tras otra que sí la tiene: GESCAL le escribe la
+    ''' temperatura base 0, no la de la conducción anterior.
+    ''' </summary>
+    <Fact>
+    Public Sub GescalNoDaALaConduccionSinTemperaturaLaDeLaAnterior()
+        Dim datos As Data = ProyectoConEsquema()
+        Using cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & datos.praBaseDatos)
+            cn.Open()
+            Using cmd As New OleDbCommand("DELETE FROM MC_Temperatura WHERE gtCodOrigen = 13", cn)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+        Assert.Equal("", New DraveZa.EscrituraGescal().EscribeGescal(datos.praBaseDatos, 1))
+        Dim lineas() As String = IO.File.ReadAllLines(IO.Path.Combine(CarpetaEscenario(datos), datos.DameCalidadArchivosSimulacion()(0).ArchFCal), Text.Encoding.GetEncoding(28591))
+        Dim i As Integer = Array.IndexOf(lineas, """TEMPERATURA""")
+        Assert.Equal({"20", "0"}, lineas(i + 2).Split(" "c))
+    End Sub
+
 End Class

@@ -72,6 +72,30 @@ Public Class ModelosPruebas
         Assert.Contains("Riego Vega", IO.File.ReadAllText(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "simges.res"), Text.Encoding.GetEncoding(28591)))
     End Sub
 
+    ''' <summary>
+    ''' Una aportación que toma su serie de una columna del archivo de aportaciones (FuenteDatos 3),
+    ''' escrito como lo deja SIMGES, sin línea de cierre tras la última fila: al escribir los datos el
+    ''' archivo se reescribe y su último mes conserva el valor.
+    ''' </summary>
+    <Fact>
+    Public Sub SimgesReescribeElArchivoDeAportacionesConSuUltimoMes()
+        Dim datos As Data = EscrituraPruebas.ProyectoConEsquema()
+        Dim esc As AQTDataSet.EscenarioRow = datos.DameEscenarioActual()
+        Dim aportacion As AQTDataSet.AportacionRow = datos.DameAportacionRow(22)
+        aportacion.FuenteDatos = 3
+        datos.UpdateAportacionRow(aportacion)
+        Ejecutar(datos, "UPDATE TAuxArchivos SET Columna = 1 WHERE CodDato = 22 AND TipoDato = 202")
+        Dim archivo As String = IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), esc.ArchAport)
+        Dim sb As New Text.StringBuilder("""APORTACIONES""" & vbCrLf & """M""" & vbCrLf & """E""" & vbCrLf & "1" & vbCrLf & vbTab & "AÑO" & vbTab & "MES" & vbTab & "apo22" & vbCrLf)
+        For m As Integer = 0 To esc.NumAgnios * 12 - 1
+            sb.Append((esc.Agnio1 + (m + 9) \ 12) & vbTab & ((m + 9) Mod 12 + 1) & vbTab & (m + 1) & vbCrLf)
+        Next
+        IO.File.WriteAllText(archivo, sb.ToString)
+        Assert.Equal("", New DraveZa.simges().EscribeSimges(datos.praBaseDatos, datos.praCodEscenario))
+        Dim ultima() As String = IO.File.ReadAllLines(archivo).Last.Split(vbTab(0))
+        Assert.Equal(esc.NumAgnios * 12.0, Val(ultima(2)))
+    End Sub
+
     <Fact>
     Public Sub GescalTrasSimgesEscribeYEjecutaConSusArchivosDeResultados()
         Dim datos As Data = EscrituraPruebas.ProyectoConEsquema()
