@@ -307,7 +307,9 @@ Partial Friend Class ClaseEscrituraGesCal
         End If
 
         For i = 0 To ContArbi.Count - 1
-            cadena = cadena & ContArbi(i).cad & " "
+            For cont2 = 0 To ContArbi.Count - 1
+                If posicion(ContArbi(cont2).cod) = i Then cadena = cadena & ContArbi(cont2).cad & " "
+            Next
         Next
         ' The process columns are nested: nitrogen columns appear only with OD, and phytoplankton
         ' columns only with nitrogen. Without OD all 8 process columns are cut; without nitrogen 6
