@@ -117,4 +117,50 @@ Public Class ExTopoPruebas
         Assert.Contains("Río Tpa", textos)
     End Sub
 
+    ''' <summary>
+    ''' El símbolo de un retorno se pinta con el color que tiene guardado (entero con el rojo en el
+    ''' byte bajo): 65280 es el verde, rgb(0,255,0), como su flecha.
+    ''' </summary>
+    <Fact>
+    Public Sub ElSimboloDelRetornoLlevaSuColor()
+        Dim datos As Data = ProyectoDibujado()
+        datos.NewEscElemRow(6, Data.TipoElemento.Retorno, "Retorno Vega", 3, 1, 1)
+        datos.NewRetornoRow(6, "Retorno Vega", 1)
+        datos.NewGis_ElementosRow(6, 125, -80, 2, 2, 65280, 0, 1, 1, True, -1, False, -1, -1, False)
+
+        Dim salida As String = LanzaExTopo("<Comandos><ArchivoProy>" & datos.praBaseDatos & "</ArchivoProy><Escenario>" & datos.praCodEscenario &
+                    "</Escenario><Oculto>True</Oculto></Comandos>")
+
+        Dim svg As String = IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), "escenario001", "Esquema.svg")
+        Assert.True(IO.File.Exists(svg), "no se ha escrito " & svg & " (" & salida & ")")
+        Dim ns As XNamespace = "http://www.w3.org/2000/svg"
+        Dim retorno As XElement = XDocument.Load(svg).Descendants(ns + "g").First(Function(g) CStr(g.Attribute("id")) = "Retorno6")
+        Dim estilos = retorno.Elements(ns + "path").ToDictionary(Function(p) CStr(p.Attribute("id")), Function(p) CStr(p.Attribute("style")))
+        Assert.StartsWith("fill:none;stroke:rgb(0,255,0);", estilos("path4018"))
+        Assert.StartsWith("fill:rgb(0,255,0);", estilos("path4528"))
+    End Sub
+
+    ''' <summary>
+    ''' Un esquema sin vértices (sólo nudos) lejos del origen, como con coordenadas UTM: el dibujo se
+    ''' desplaza hasta sus elementos (15 de margen a la izquierda, 35 arriba).
+    ''' </summary>
+    <Fact>
+    Public Sub SinVerticesElDibujoSeDesplazaASusElementos()
+        Dim datos As Data = Proyecto.Abrir()
+        datos.NewEscElemRow(1, Data.TipoElemento.Nudo, "Nudo Norte", 0, 0, 1)
+        datos.NewEscElemRow(2, Data.TipoElemento.Nudo, "Nudo Sur", 0, 0, 2)
+        datos.NewGis_ElementosRow(1, 725100, 4370200, 2, 2, -1, 0, 1, 1, True, -1, False, -1, -1, False)
+        datos.NewGis_ElementosRow(2, 725000, 4370000, 2, 2, -1, 0, 1, 1, True, -1, False, -1, -1, False)
+
+        Dim salida As String = LanzaExTopo("<Comandos><ArchivoProy>" & datos.praBaseDatos & "</ArchivoProy><Escenario>" & datos.praCodEscenario &
+                    "</Escenario><Oculto>True</Oculto></Comandos>")
+
+        Dim svg As String = IO.Path.Combine(IO.Path.GetDirectoryName(datos.praBaseDatos), "escenario001", "Esquema.svg")
+        Assert.True(IO.File.Exists(svg), "no se ha escrito " & svg & " (" & salida & ")")
+        Dim doc As XDocument = XDocument.Load(svg)
+        Assert.Equal("0 0 250 250", CStr(doc.Root.Attribute("viewBox")))
+        Dim esquema As XElement = doc.Descendants(XNamespace.Get("http://www.w3.org/2000/svg") + "g").First(Function(g) CStr(g.Attribute("id")) = "Esquema")
+        Assert.Equal("translate(-724985,4370235)", CStr(esquema.Attribute("transform")))
+    End Sub
+
 End Class
