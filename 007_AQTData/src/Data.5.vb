@@ -229,8 +229,7 @@ Partial Public Class Data
     ''' </summary>
     Sub BorrarContaminanteMCCondIni(ByVal idCont As Integer)
         ' Any exception shows its message but returns no result, so the caller cannot tell
-        ' whether the delete ran. The next method does the same; the two after it discard the
-        ' exception with no message.
+        ' whether the delete ran. The same holds for the three methods below.
         Try
             dtaMCCondIniciales.BorrarContaminante(m_praCodEscenario, idCont)
 
@@ -251,7 +250,7 @@ Partial Public Class Data
             dtaMCCargaDifusa.BorrarContaminante(idCont, m_praCodEscenario)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     Sub BorrarContaminanteMCDepuracion(ByVal idCont As Integer)
@@ -259,7 +258,7 @@ Partial Public Class Data
             dtaMCDepuracion.BorrarContaminante(idCont, m_praCodEscenario)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
     '---Indicadore
