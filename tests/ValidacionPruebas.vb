@@ -46,6 +46,15 @@ Public Class ValidacionPruebas
     End Sub
 
     <Fact>
+    Public Sub SimgesEmbalseSinVolumenMinimo()
+        Dim datos As Data = EscrituraPruebas.ProyectoConEsquema()
+        datos.dtaTAuxMensualMedio.BorrarEmbalseVolumenMinimo(2, datos.praCodEscenario)
+        Dim mensaje As String = Nothing
+        Assert.Equal(TipoResultadoRevision.ErroresFatales, Validar(datos, eModelos.eSimges, mensaje))
+        Assert.Contains("Embalse 1", mensaje)
+    End Sub
+
+    <Fact>
     Public Sub GescalSinResultadosDeSimges()
         Dim datos As Data = EscrituraPruebas.ProyectoConEsquema()
         Dim esc As AQTDataSet.EscenarioRow = datos.DameEscenarioActual()

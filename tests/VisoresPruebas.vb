@@ -216,7 +216,8 @@ Public Class VisoresPruebas
         ' La aportación, sin nudo de origen, traza su línea desde su propio punto.
         Dim aportacion = Assert.Single(Shapefile.ReadAllFeatures(IO.Path.Combine(carpetaTopo, "aqtAportaciones_linAux.shp")))
         Assert.Equal({(-100.0, 50.0), (0.0, 0.0)}, aportacion.Geometry.Coordinates.Select(Function(c) (c.X, c.Y)))
-        Assert.Equal(20, IO.Directory.GetFiles(carpetaTopo, "*.shp").Length)
+        ' Una capa por cada una de las 22, también las de las conducciones de tipo 53 y 54.
+        Assert.Equal(22, IO.Directory.GetFiles(carpetaTopo, "*.shp").Length)
     End Sub
 
 #End Region
@@ -241,6 +242,15 @@ Public Class VisoresPruebas
         Assert.Equal({1, 2, 4}, visor.Bound.elementos.Select(Function(m) m.CodElemento).OrderBy(Function(c) c))
         ' Los vértices van a la página con la Y cambiada de signo.
         Assert.Equal("100, 20 190, 0", visor.Bound.elementos.Single(Function(m) m.CodElemento = 4).M1)
+    End Sub
+
+    <Fact>
+    Public Sub VisorSvgDaALaPaginaLosElementosSinLaConduccionSinPosicion()
+        ' La conducción 4 conserva sus vértices en GIS_Puntos, pero no su posición.
+        _datos.BorrarGIS_ElementosByCodElem(4)
+        Dim visor = AbrirVisorSvg()
+
+        Assert.Equal({1, 2, 3}, visor.Bound.elementos.Select(Function(m) m.CodElemento).OrderBy(Function(c) c))
     End Sub
 
     <Fact>
