@@ -32,7 +32,7 @@ Public Class EHDTipoModeloCcaConverter : Inherits System.ComponentModel.TypeConv
             Try
                 Return Modelo.ListaEHDModelosCca.Where(Function(o) o.Nombre = value.ToString).FirstOrDefault.CodModelo
             Catch ex As Exception
-                Return Nothing
+                Return MyBase.ConvertFrom(context, culture, value)
             End Try
         Else
             Return MyBase.ConvertFrom(context, culture, value)
