@@ -47,6 +47,28 @@ Public Class ElementosPruebas
         Assert.Equal(3, releido.ElementosDelModelo.Count)
     End Sub
 
+    ''' <summary>
+    ''' Una central guardada sin indicador de alarma ni embalse a pie (columnas nulas) se carga con
+    ''' -1 en los dos.
+    ''' </summary>
+    <Fact>
+    Public Sub CentralSinIndicadorNiEmbalseAPieSeCarga()
+        Dim datos As Data = Proyecto.Abrir()
+        datos.NewEscElemRow(1, Data.TipoElemento.CentralHidro, "Central 1", 0, 0, 1)
+        datos.NewCentralHidroRow(1)
+        datos.NewCentralCaudalObjetivo(1)
+        Dim fila As AQTDataSet.CentralHidroRow = datos.DameCentralHidroRow(1)
+        fila("gtIndAlarma") = DBNull.Value
+        fila("pCodEmbalsePie") = DBNull.Value
+        datos.UpdateCentralHidroRow(fila)
+        Dim modelo As New Modelo(datos)
+        modelo.CargaListaElementos(-1)
+
+        Dim central As CentralHidroelectrica = CType(modelo.ElementosDelModelo(1), CentralHidroelectrica)
+        central.CargaDatos()
+        Assert.Equal({-1, -1}, {central.SimGes.gtIndAlarma, central.SimGes.pCodEmbalsePie})
+    End Sub
+
     <Fact>
     Public Sub VisorElementosSeleccionaElElementoEnSuTipo()
         Dim datos As Data = Proyecto.Abrir()
