@@ -129,6 +129,26 @@ Public Class ImportarPruebas
         Assert.Equal({210.0, 260.0}, b.DameGis_PuntosElemento(4).Select(Function(p) p.X))
     End Sub
 
+    ''' <summary>
+    ''' Un elemento de A sin nudos (nulos) entra sin nudos, no unido al elemento de código mayor de B.
+    ''' </summary>
+    <Fact>
+    Public Sub UnElementoSinNudosEntraSinNudos()
+        Dim a As Data = ProyectoA()
+        Dim fila As AQTDataSet.TAuxEscElemRow = a.dtaEscElem.GetDataByListaElementos(a.praCodEscenario).Single(Function(e) e.CodElemento = 4)
+        fila.NudoOrigenNull = Nothing
+        fila.NudoDestinoNull = Nothing
+        a.UpdateEscElemRow(fila)
+        Dim b As Data = ProyectoB()
+        Dim modelo As New Modelo(b)
+        modelo.CargaListaElementos(-1)
+
+        Assert.Empty(ImportarAceptando(b, modelo, a, "0", "0"))
+
+        Dim riego As AQTDataSet.TAuxEscElemRow = b.dtaEscElem.GetDataByListaElementos(b.praCodEscenario).Single(Function(e) e.CodElemento = 5)
+        Assert.Equal({0, 0}, {riego.NudoOrigen, riego.NudoDestino})
+    End Sub
+
     <Fact>
     Public Sub LasCurvasDeModulacionDelEsquemaImportadoVanConEl()
         Dim a As Data = ProyectoA()
