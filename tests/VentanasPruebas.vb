@@ -323,6 +323,35 @@ Public Class VentanasPruebas
         Assert.Equal(1995, fila.RKAnioInicioSimulacion)
     End Sub
 
+    ''' <summary>
+    ''' Volúmenes iniciales de los acuíferos de SimRisk, como los abre OpcionesSimRisk: una casilla
+    ''' vaciada se guarda como 0 al cerrar.
+    ''' </summary>
+    <Fact>
+    Public Sub SimRiskVolumenVaciadoSeGuardaComoCero()
+        Dim datos As Data = ProyectoConNudos()
+        datos.NewEscElemRow(12, Data.TipoElemento.Acuifero, "Acuífero 12", 0, 0, 12)
+        datos.NewAcuiferoRow(12)
+        VentanaPrincipalCon(datos, Modelo(datos))
+        Using ventana As New AquaToolDMA.SimRiskVolInicialesAcuiferos
+            ventana.Año = 1995
+            ventana.Mes = 10
+            ventana.Embalses = datos.DameListaAcuiferos()
+            ventana.Volumenes = datos.DameSimRiskAcuifero(1995, 10)
+            ventana.AutoValores = New AQTDataSet.AcuifAutovaloresDataTable
+            ventana.InicializarVolumenesAcuiferos()
+            ventana.Show()
+            Dim rejilla As DataGridView = Ctl(ventana, "TAuxMensualHistorDataGridView")
+            rejilla.CurrentCell = rejilla.Rows(0).Cells(1)
+            rejilla.BeginEdit(True)
+            rejilla.EditingControl.Text = ""
+            rejilla.EndEdit()
+            Ctl(ventana, "btnCerrar").PerformClick()
+            Dim fila As AQTDataSet.TAuxMensualHistorRow = ventana.Volumenes.Single(Function(r) r.CodElemento = 12)
+            Assert.Equal({1101.0F, 0.0F}, {CSng(fila.TipoDato), fila.Valor})
+        End Using
+    End Sub
+
     ''' <summary>Un escenario sin fila de archivos de simulación recibe una suya.</summary>
     <Fact>
     Public Sub OpcionesSimRiskDaFilaAlEscenarioQueNoLaTiene()
