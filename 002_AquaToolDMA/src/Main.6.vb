@@ -223,6 +223,8 @@ Partial Public Class Main
                         Conduccion1.Contaminantes = AqtData.CalidadDameDatosGeneralesToxicos
                         Conduccion1.ToxicosInicial = AqtData.CalidadDameConcentracionesToxicos(CodElemento)
                     Catch ex As Exception
+                        MsgBox(ex.Message)
+                        Return False
                     End Try
                 End If
                 Conduccion1.tdSimGes.Open()
