@@ -412,6 +412,7 @@ Partial Public Class Main
 
             ' EscribeOptiges returns an empty string on success and error text otherwise.
             strError = esc.EscribeOptiges(AqtData.praBaseDatos, AqtData.praCodEscenario)
+            esc.Dispose()
             If strError <> "" Then
                 MsgBox(strError, MsgBoxStyle.Critical)
             End If
@@ -440,6 +441,7 @@ Partial Public Class Main
                     Dim strError As String
 
                     strError = esc.EscribeOptiges(AqtData.praBaseDatos, AqtData.praCodEscenario)
+                    esc.Dispose()
                     If strError <> "" Then
                         MsgBox(strError, MsgBoxStyle.Critical)
                         ' The working directory is restored before leaving on a write error.
