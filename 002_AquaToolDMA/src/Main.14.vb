@@ -368,8 +368,9 @@ Partial Public Class Main
     End Sub
 
     Private Function EscribeEvalHid(ByVal archivo As String, ByVal escenario As Integer) As String
-        Dim EscrituraEvalHid As New DraveZa.EscrituraEvalHid()
-        Return EscrituraEvalHid.EscribeEvalHid(archivo, escenario)
+        Using EscrituraEvalHid As New DraveZa.EscrituraEvalHid()
+            Return EscrituraEvalHid.EscribeEvalHid(archivo, escenario)
+        End Using
     End Function
 
     Private Sub EjecutarEvalHidToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EjecutarEvalHidToolStripMenuItem.Click, BT_EvalHid.Click
