@@ -444,4 +444,23 @@ Public Class MainPruebas
         Assert.Equal(112, CInt(_ventana.Modelo.ElementosDelModelo(4).CodTipoElemento))
     End Sub
 
+    ''' <summary>
+    ''' Importar un proyecto de EvalHid y cancelar la elección del archivo deja abierto el proyecto con
+    ''' sus elementos.
+    ''' </summary>
+    <Fact>
+    Public Sub ImportarEvalHidCanceladoDejaElProyectoAbierto()
+        Dim archivo = NuevoProyecto()
+        Abrir(archivo)
+
+        ContestandoVentanas(Sub(f)
+                                Dim dialogo = f.GetType.GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+                                CType(GetType(FileDialog).GetField("cancelButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo), Button).PerformClick()
+                            End Sub,
+                            Sub() Llamar("ImportarProyectoEvalHidToolStripMenuItem_Click", Nothing, EventArgs.Empty))
+
+        Assert.Equal(archivo, _ventana.AqtData.praBaseDatos)
+        Assert.Equal(5, _ventana.Modelo.ElementosDelModelo.Count)
+    End Sub
+
 End Class
