@@ -748,4 +748,25 @@ Public Class VentanasPruebas
         Assert.Equal({2, 3, 1}, datos.DameSubCuencaArchivos(50).OrderBy(Function(r) r.TipoDato).Select(Function(r) r.Columna))
     End Sub
 
+    ''' <summary>
+    ''' Nuevo escenario a partir de otro, con la lista ordenada por su código de mayor a menor: el
+    ''' escenario elegido es el de la fila que se ve.
+    ''' </summary>
+    <Fact>
+    Public Sub NuevoProyectoEscenarioDaElEscenarioElegidoConLaListaOrdenada()
+        Dim datos As Data = ProyectoConNudos()
+        Dim segundo As AQTDataSet.EscenarioRow = datos.CrearDesdeEscenario(datos.praBaseDatos, datos.DameEscenarioActual)
+        VentanaPrincipalCon(datos, Modelo(datos))
+        Using ventana As New AquaToolDMA.NuevoProyectoEscenario
+            ventana.Show()
+            CType(Ctl(ventana, "rbEscenario"), RadioButton).Checked = True
+            ' El orden que deja el clic en la cabecera de la rejilla: el de su origen de datos.
+            CType(Ctl(ventana, "EscenarioBindingSource"), BindingSource).Sort = "CodEscenario DESC"
+            Dim rejilla = CType(Ctl(ventana, "dwEscenarios"), DataGridView)
+            rejilla.CurrentCell = rejilla.Rows(0).Cells("NomEscenarioDataGridViewTextBoxColumn")
+            Assert.Equal(segundo.CodEscenario, CType(rejilla.CurrentRow.DataBoundItem, DataRowView)("CodEscenario"))
+            Assert.Equal(segundo.CodEscenario, ventana.RowEscenario.CodEscenario)
+        End Using
+    End Sub
+
 End Class
