@@ -769,4 +769,32 @@ Public Class VentanasPruebas
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Opciones de calidad: tras borrar en la rejilla uno de los tóxicos guardados, el número de
+    ''' tóxicos de los datos generales es el de los que quedan.
+    ''' </summary>
+    <Fact>
+    Public Sub OpcionesCalidadCuentaLosToxicosQueQuedanTrasBorrarUno()
+        Dim datos As Data = ProyectoConNudos()
+        datos.NuevoEscenarioCalidad(datos.praCodEscenario)
+        ' Los sólidos en suspensión, que pone el escenario de calidad, y un tóxico más.
+        Dim toxicos As AQTDataSet.MCTX_DatosGeneralesDataTable = datos.CalidadDameDatosGeneralesToxicos()
+        Dim fila = toxicos.NewMCTX_DatosGeneralesRow()
+        fila.CodEscenario = datos.praCodEscenario
+        fila.IdCont = 2
+        fila.NombreContaminante = "Tóxico 2"
+        fila.Valor = 1
+        toxicos.Rows.Add(fila)
+        Assert.True(datos.UpdateDatosGeneralesToxicos(toxicos))
+        Dim generales As AQTDataSet.MC_DatosGeneralesDataTable = datos.DameDatosGeneralesCalidad()
+        generales(0).NumToxicos = 2
+        Using ventana As New AquaToolDMA.OpcionesCalidad
+            ventana.DatosGenerales = generales
+            ventana.DatosGeneralesToxicos = datos.CalidadDameDatosGeneralesToxicos()
+            ventana.Show()
+            CType(Ctl(ventana, "MCTXDatosGeneralesBindingSource"), BindingSource).RemoveAt(1)
+            Assert.Equal(1, ventana.DatosGenerales(0).NumToxicos)
+        End Using
+    End Sub
+
 End Class
