@@ -285,7 +285,7 @@ Public Class IndicAlarma
                 Case 3
                     listMeses.Visible = True
                     listMeses.SelectedIndex = -1
-                    Panel1.Enabled = True
+                    Panel1.Enabled = False
                 Case 4
                     listMeses.Visible = False
                     listMeses.SelectedIndex = 0
@@ -293,7 +293,7 @@ Public Class IndicAlarma
                 Case 5
                     listMeses.Visible = True
                     listMeses.SelectedIndex = -1
-                    Panel1.Enabled = True
+                    Panel1.Enabled = False
             End Select
             ' This only adds checks and never clears any.
             For Each rfv As DataRowView In m_Curvas.DefaultView
