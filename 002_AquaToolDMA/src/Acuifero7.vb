@@ -263,6 +263,7 @@ Public Class Acuifero7
 
                 If m_Tipo = TipoElemento.AcuiferoAutovalores Then
                     For Each rowParametros As TAuxParContRow In m_ParamControl
+                        If rowParametros.RowState = DataRowState.Deleted Then Continue For
                         lrowNewMDP = m_MatrizPasoParam.NewRow
                         lrowNewMDP.CodEscenario = m_Elemento.CodEscenario
                         lrowNewMDP.CodElemento = m_Elemento.CodElemento
