@@ -103,6 +103,9 @@ Public Class DownloadProgress : Inherits Form
                     bjump = 0
                 End If
             Loop
+        Catch ex As Exception
+            MsgBox(My.Resources.msgErrorDescargando, MsgBoxStyle.Critical)
+            Me.mCancelDownload = True
         Finally
             httpRes.GetResponseStream.Close()
             fileStream.Close()
