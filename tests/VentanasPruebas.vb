@@ -526,6 +526,82 @@ Public Class VentanasPruebas
     End Sub
 
     ''' <summary>
+    ''' Acuífero del tipo dado con dos celdas y dos acciones ya guardadas, preparado como en
+    ''' Main.EditarAcuifero7.
+    ''' </summary>
+    Private Shared Function Acuifero7Con(ByVal datos As Data, ByVal tipo As Data.TipoElemento) As AquaToolDMA.Acuifero7
+        datos.NewEscElemRow(20, tipo, "Acuífero 20", 0, 0, 1)
+        datos.NewAcuiferoRow(20)
+        Dim auto As AQTDataSet.AcuifAutovaloresDataTable = datos.DameAcuifAutovalores(20)
+        Dim paso As AQTDataSet.AcuifMatrizdePasoDataTable = datos.DameAcuifMatrizPaso(20, 0)
+        Dim acciones As AQTDataSet.TAuxAccElemDataTable = datos.DameAccElem(20)
+        For x As Integer = 1 To 2
+            auto.AddAcuifAutovaloresRow(datos.praCodEscenario, 20, x, 0.5)
+            acciones.AddTAuxAccElemRow(datos.praCodEscenario, 20, x, "Acción " & x, 0, 0, 0, 0, 0)
+            For celda As Integer = 1 To 2
+                paso.AddAcuifMatrizdePasoRow(20, datos.praCodEscenario, x, celda, 0.1, 0)
+            Next
+        Next
+        datos.UpdateAcuiferoAutovalores(auto)
+        datos.UpdateAcuiferoAccionesElementales(acciones)
+        datos.UpdateAcuiferoMatrizDePaso(paso)
+        Dim v As New AquaToolDMA.Acuifero7
+        Ctl(v, "tdCalidad").Close()
+        Ctl(v, "tdSimGes").Open()
+        v.Tipo = tipo
+        v.EstadoInicial = datos.DameAcuifEstadoInicial(20)
+        v.Autovalores = datos.DameAcuifAutovalores(20)
+        v.MatrizPaso = datos.DameAcuifMatrizPaso(20, 0)
+        v.MatrizPasoParam = datos.DameAcuifMatrizPaso(20, 1)
+        v.AccionesElementales = datos.DameAccElem(20)
+        v.ParamControl = datos.DameParamControl(20)
+        v.Elemento = datos.DameAcuiferoRow(20)
+        Return v
+    End Function
+
+    ''' <summary>
+    ''' Borrar una acción con la tecla Supr y aumentar luego las celdas: la celda nueva lleva fila de
+    ''' la matriz de paso sólo para la acción que queda.
+    ''' </summary>
+    <Fact>
+    Public Sub Acuifero7AumentarCeldasTrasBorrarUnaAccion()
+        Using ventana As AquaToolDMA.Acuifero7 = Acuifero7Con(ProyectoConNudos(), Data.TipoElemento.AcuiferoTablas)
+            ventana.Show()
+            Dim rejilla As DataGridView = Ctl(ventana, "dwAcciones")
+            rejilla.CurrentCell = rejilla.Rows(0).Cells(0)
+            rejilla.Rows(0).Selected = True
+            GetType(DataGridView).GetMethod("ProcessDeleteKey", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(rejilla, {Keys.Delete})
+            Assert.Equal(DataRowState.Deleted, ventana.AccionesElementales.Rows(0).RowState)
+            CType(Ctl(ventana, "NumCeldas"), NumericUpDown).Value = 3
+            Assert.Equal(2, CInt(Assert.Single(ventana.MatrizPaso.Select("IndiceAutoValor=3"))("CODAcElem")))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' «Leer Aquival» confirmado y el archivo sin elegir (Cancelar) deja los datos del acuífero en
+    ''' la ventana y en el proyecto.
+    ''' </summary>
+    <Fact>
+    Public Sub Acuifero7CancelarLaLecturaDeAquivalConservaLosDatos()
+        Dim datos As Data = ProyectoConNudos()
+        VentanaPrincipalCon(datos, Modelo(datos))
+        Dim ventanas As New List(Of String)
+        Using ventana As AquaToolDMA.Acuifero7 = Acuifero7Con(datos, Data.TipoElemento.AcuiferoAutovalores)
+            ventana.Show()
+            ContestandoVentanas(Sub(f)
+                                    ventanas.Add(f.GetType.Name)
+                                    If f.GetType.Name = "MessageBoxForm" Then f.DialogResult = DialogResult.Yes Else f.Close()
+                                End Sub,
+                                Sub() CType(Ctl(ventana, "btnLeerAquival"), Button).PerformClick())
+            Assert.Equal(2, ventana.Autovalores.Rows.Count)
+            Assert.Equal(2, ventana.AccionesElementales.Rows.Count)
+        End Using
+        Assert.Equal({"MessageBoxForm", "DialogForm"}, ventanas)
+        Assert.Equal(2, datos.DameAcuifAutovalores(20).Rows.Count)
+        Assert.Equal(2, datos.DameAccElem(20).Rows.Count)
+    End Sub
+
+    ''' <summary>
     ''' La regla dada a ReglasOperacionEditar pone sus claves en las filas nuevas de sus dos tablas
     ''' (Agregar nuevo de cada rejilla): el elemento de cálculo y el punto de la curva se guardan
     ''' con la regla.
