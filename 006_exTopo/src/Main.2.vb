@@ -126,11 +126,11 @@ Partial Public Class Main
             Dim cuantos As String = _lectXml.DimeCuantos("ColorLinea")
             Dim puntos As String = "."
             For i As Double = 0 To CDbl(cuantos) - 1
-                Dim valao As String = _lectXml.DameValor("ColorLinea", CInt(i))
+                Dim colorLinea As String = _lectXml.DameValor("ColorLinea", CInt(i))
                 ' -1 means the line has no colour of its own, so it gets no marker.
-                If CDbl(valao) = -1 Then Continue For
+                If CDbl(colorLinea) = -1 Then Continue For
 
-                Dim colorgen() As Integer = RgB(CInt(valao))
+                Dim colorgen() As Integer = RgB(CInt(colorLinea))
 
                 Dim encontrado As Boolean = False
 

@@ -222,18 +222,18 @@ Partial Public Class Main
 
                         ' Invoke waits until the UI thread has run the status delegate.
                         Invoke(_safedelegate, "Cargando información del modelo.", False, _numElementos, -1)
-                        Dim dataTika As New AQTData.Data With {.SysFileName = _msArchProy, .praBaseDatos = _msArchProy}
+                        Dim datos As New AQTData.Data With {.SysFileName = _msArchProy, .praBaseDatos = _msArchProy}
 
-                        dataTika.ConnectString()
+                        datos.ConnectString()
 
-                        dataTika.dsEscenarios = dataTika.dtEscenarios.GetData
+                        datos.dsEscenarios = datos.dtEscenarios.GetData
                         Dim existe As Boolean = False
                         ' The first scenario row with the chosen code is used, and only that row
                         ' sets the background image path.
-                        For Each esc As AQTData.AQTDataSet.EscenarioRow In dataTika.dsEscenarios.Rows
+                        For Each esc As AQTData.AQTDataSet.EscenarioRow In datos.dsEscenarios.Rows
                             If esc.CodEscenario = _miEscenario Then
-                                dataTika.praCodEscenario = _miEscenario
-                                dataTika.praPathEscenario = esc.PathEscenario
+                                datos.praCodEscenario = _miEscenario
+                                datos.praPathEscenario = esc.PathEscenario
                                 pathImagenFondo = esc.ImagenFondo
                                 existe = True
                                 Exit For
@@ -246,12 +246,12 @@ Partial Public Class Main
                             Return
                         End If
 
-                        _modelo = New AquaTool.Elementos.Modelo(dataTika)
+                        _modelo = New AquaTool.Elementos.Modelo(datos)
 
                         _modelo.CargaListaElementos(-1)
 
-                        _gisElem = dataTika.DameGis_Elementos.AsQueryable.ToList
-                        _gisPuntos = dataTika.DameGis_Puntos.AsQueryable.ToList
+                        _gisElem = datos.DameGis_Elementos.AsQueryable.ToList
+                        _gisPuntos = datos.DameGis_Puntos.AsQueryable.ToList
                     End If
 
                     Invoke(_safedelegate, "Inicio del proceso de exportación de la topología.", False, _numElementos, _modelo.ElementosDelModelo.Count)

@@ -53,11 +53,11 @@ Partial Public Class Main
       'inkscape:connector-curvature="0"
       'style="fill:none;stroke:#000000;stroke-width:2;stroke-linecap:butt;stroke-linejoin:miter;stroke-miterlimit:4;stroke-opacity:1;stroke-dasharray:none;marker-start:url(#Arrow1Mend);marker-end:none" />
 
-      Dim nelper As Integer = lcTomas.DimeCuantos("Punto")
+      Dim nPuntos As Integer = lcTomas.DimeCuantos("Punto")
       'Leo las coordenadas del contorno punto a punto
-      Dim arX(nelper - 1) As Double
-      Dim arY(nelper - 1) As Double
-      For j As Integer = 0 To nelper - 1
+      Dim arX(nPuntos - 1) As Double
+      Dim arY(nPuntos - 1) As Double
+      For j As Integer = 0 To nPuntos - 1
         arX(j) = CDbl(lcTomas.DameValor("X", j))
         ' Y is negated because the drawing's y axis points down; every Y written here (points,
         ' label, link ends) is negated the same way, so any new Y must be too.
@@ -131,7 +131,7 @@ Partial Public Class Main
       ' x from y here, so this path data relies on '.' being the decimal separator. Assumes at
       ' least one point.
       Dim linea As String = "M " & arX(0) & "," & arY(0)
-      For j As Integer = 1 To nelper - 1
+      For j As Integer = 1 To nPuntos - 1
         linea &= " " & arX(j) & "," & arY(j)
       Next
       escarc.WriteAttributeString("d", linea)
@@ -163,7 +163,7 @@ Partial Public Class Main
               ' With more than two points the link starts at the second point; otherwise at the
               ' midpoint of the first segment, e.g. (0,0) and (10,-4) give (5,-2). Both cases read
               ' arX(1), so at least two points are assumed.
-              If nelper > 2 Then
+              If nPuntos > 2 Then
                 linea = "M "
                 linea &= arX(1) & "," & arY(1) & " "
                 ' The aquifer end is shifted one unit in x and, after the negation, one unit up,
@@ -243,11 +243,11 @@ Partial Public Class Main
       'inkscape:connector-curvature="0"
       'style="fill:none;stroke:#000000;stroke-width:2;stroke-linecap:butt;stroke-linejoin:miter;stroke-miterlimit:4;stroke-opacity:1;stroke-dasharray:none;marker-start:url(#Arrow1Mend);marker-end:none" />
 
-      Dim nelper As Integer = lcTomas.DimeCuantos("Punto")
+      Dim nPuntos As Integer = lcTomas.DimeCuantos("Punto")
       'Leo las coordenadas del contorno punto a punto
-      Dim arX(nelper - 1) As Double
-      Dim arY(nelper - 1) As Double
-      For j As Integer = 0 To nelper - 1
+      Dim arX(nPuntos - 1) As Double
+      Dim arY(nPuntos - 1) As Double
+      For j As Integer = 0 To nPuntos - 1
         arX(j) = CDbl(lcTomas.DameValor("X", j))
         arY(j) = -Convert.ToDouble(lcTomas.DameValor("Y", j))
         _listX.Add(arX(j))
@@ -300,7 +300,7 @@ Partial Public Class Main
         escarc.WriteAttributeString("style", "fill:none;stroke:rgb(" & _colorGris & "," & _colorGris & "," & _colorGris & ");stroke-width:0.5;stroke-linecap:butt;stroke-linejoin:miter;stroke-miterlimit:4;stroke-opacity:1;stroke-dasharray:3,1;marker-end:url(#Arrow_" & _colorGris & "_" & _colorGris & "_" & _colorGris & ")")
       End If
       Dim linea As String = "M " & arX(0) & "," & arY(0)
-      For j As Integer = 1 To nelper - 1
+      For j As Integer = 1 To nPuntos - 1
         linea &= " " & arX(j) & "," & arY(j)
       Next
       escarc.WriteAttributeString("d", linea)
@@ -326,7 +326,7 @@ Partial Public Class Main
           For k As Integer = 0 To numacue - 1
             Dim codigo As Integer = CInt(lcAcu.DameValor("gfCodSig", k))
             If conecaguas = codigo Then
-              If nelper > 2 Then
+              If nPuntos > 2 Then
                 linea = "M "
                 linea &= arX(1) & "," & arY(1) & " "
               Else
@@ -406,11 +406,11 @@ Partial Public Class Main
       'inkscape:connector-curvature="0"
       'style="fill:none;stroke:#000000;stroke-width:2;stroke-linecap:butt;stroke-linejoin:miter;stroke-miterlimit:4;stroke-opacity:1;stroke-dasharray:none;marker-start:url(#Arrow1Mend);marker-end:none" />
 
-      Dim nelper As Integer = lcTomas.DimeCuantos("Punto")
+      Dim nPuntos As Integer = lcTomas.DimeCuantos("Punto")
       'Leo las coordenadas del contorno punto a punto
-      Dim arX(nelper - 1) As Double
-      Dim arY(nelper - 1) As Double
-      For j As Integer = 0 To nelper - 1
+      Dim arX(nPuntos - 1) As Double
+      Dim arY(nPuntos - 1) As Double
+      For j As Integer = 0 To nPuntos - 1
         arX(j) = CDbl(lcTomas.DameValor("X", j))
         arY(j) = -Convert.ToDouble(lcTomas.DameValor("Y", j))
         _listX.Add(arX(j))
@@ -465,7 +465,7 @@ Partial Public Class Main
 
       End If
       Dim linea As String = "M " & arX(0) & "," & arY(0)
-      For j As Integer = 1 To nelper - 1
+      For j As Integer = 1 To nPuntos - 1
         linea &= " " & arX(j) & "," & arY(j)
       Next
       escarc.WriteAttributeString("d", linea)
