@@ -192,7 +192,7 @@ Public Class Modelo
     ''' </summary>
     Public Sub CargaListaElementos(Optional CodElemento As Integer = -1)
         Dim ListaElems As AQTDataSet.TAuxEscElemDataTable
-        Dim ElemStec As AQTDataSet.TAuxEscElemRow
+        Dim ElemEsc As AQTDataSet.TAuxEscElemRow
 
         If CodElemento = -1 Then
             ListaElems = AqtData.DameListaElementos
@@ -205,84 +205,84 @@ Public Class Modelo
         ' The lookup lists are reloaded on every call, including single-element reloads, so a
         ' reload also discards unsaved edits to those lists.
         CargarListas()
-        Dim inej As Integer = 0
-        For Each ElemStec In ListaElems
+        Dim cont As Integer = 0
+        For Each ElemEsc In ListaElems
             ' Each row is handled in its own Try: a failing row shows its message and loading goes
-            ' on with the next row. inej has already been counted, so progress still reaches the
+            ' on with the next row. cont has already been counted, so progress still reaches the
             ' total.
             Try
-                inej += 1
-                If CodElemento = -1 Then RaiseEvent Progreso(My.Resources.msgCargandoElem, inej, ListaElems.Count)
-                Select Case ElemStec.CodTipoElem
+                cont += 1
+                If CodElemento = -1 Then RaiseEvent Progreso(My.Resources.msgCargandoElem, cont, ListaElems.Count)
+                Select Case ElemEsc.CodTipoElem
                     Case Elemento.TiposElemento.SUBCUENCA, Elemento.TiposElemento.APORTACIÓN
-                        Dim EleAportacion As New Aportacion(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim EleAportacion As New Aportacion(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(EleAportacion.CodElemento, EleAportacion)
                     Case Elemento.TiposElemento.SUBCUEN
-                        Dim eleSub As New SubCuenca(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleSub As New SubCuenca(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleSub.CodElemento, eleSub)
                     Case Elemento.TiposElemento.NUDO, Elemento.TiposElemento.NUDO_AUXILIAR
-                        Dim elenudo As New Nudo(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim elenudo As New Nudo(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(elenudo.CodElemento, elenudo)
                     Case Elemento.TiposElemento.BOMB_ADICIONAL
-                        Dim eleBombeo As New BombeoAdicional(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleBombeo As New BombeoAdicional(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleBombeo.CodElemento, eleBombeo)
                     Case Elemento.TiposElemento.CONDUCCION
                         ' The three conduit types build the same Conduccion class and differ only
                         ' in SubTipo, which must be set to match CodTipoElem.
-                        Dim eleConduccion As New Conduccion(Me) With {.Data = AqtData, .SubTipo = Data.TipoElemento.CONDUCCION, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleConduccion As New Conduccion(Me) With {.Data = AqtData, .SubTipo = Data.TipoElemento.CONDUCCION, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleConduccion.CodElemento, eleConduccion)
                     Case Elemento.TiposElemento.ALBERCA_CONDUCCION
-                        Dim eleConduccion As New Conduccion(Me) With {.Data = AqtData, .SubTipo = Data.TipoElemento.ALBERCA_CONDUCCION, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleConduccion As New Conduccion(Me) With {.Data = AqtData, .SubTipo = Data.TipoElemento.ALBERCA_CONDUCCION, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleConduccion.CodElemento, eleConduccion)
                     Case Elemento.TiposElemento.ALBERCA
-                        Dim eleConduccion As New Conduccion(Me) With {.Data = AqtData, .SubTipo = Data.TipoElemento.ALBERCA, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleConduccion As New Conduccion(Me) With {.Data = AqtData, .SubTipo = Data.TipoElemento.ALBERCA, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleConduccion.CodElemento, eleConduccion)
                     Case Elemento.TiposElemento.DEMANDA
-                        Dim eleDemanda As New Demanda(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleDemanda As New Demanda(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleDemanda.CodElemento, eleDemanda)
                     Case Elemento.TiposElemento.EMBALSE
-                        Dim eleemb As New Embalse(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleemb As New Embalse(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleemb.CodElemento, eleemb)
                     Case Elemento.TiposElemento.RECARGA
-                        Dim eleRecarga As New Recarga(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleRecarga As New Recarga(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleRecarga.CodElemento, eleRecarga)
                     ' The class names do not follow the type numbers. ACUIFERO4 and ACUIFERO5 map
                     ' to Acuifero4, ACUIFERO10 maps to Acuifero11, DETRITICO and ACUFERO16 map to
                     ' Acuifero7, both irrigation-zone types map to Acuifero8, and ACUIFERO1 maps
                     ' to Acuifero1.
                     Case Elemento.TiposElemento.ACUIFERO4, Elemento.TiposElemento.ACUIFERO5
-                        Dim eleAcu As New Acuifero4(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleAcu As New Acuifero4(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleAcu.CodElemento, eleAcu)
                     Case Elemento.TiposElemento.ACUIFERO10
-                        Dim eleAcu As New Acuifero11(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleAcu As New Acuifero11(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleAcu.CodElemento, eleAcu)
                     Case Elemento.TiposElemento.DETRITICO
-                        Dim eleDetrito As New Acuifero7(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleDetrito As New Acuifero7(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleDetrito.CodElemento, eleDetrito)
                     Case Elemento.TiposElemento.ACUFERO16
-                        Dim eleDetrito As New Acuifero7(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleDetrito As New Acuifero7(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleDetrito.CodElemento, eleDetrito)
                     Case Elemento.TiposElemento.ZONA_REGADIO
-                        Dim eleZona As New Acuifero8(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleZona As New Acuifero8(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleZona.CodElemento, eleZona)
                     Case Elemento.TiposElemento.ZONA_REGADIO_AFECTADA
-                        Dim eleZona As New Acuifero8(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleZona As New Acuifero8(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleZona.CodElemento, eleZona)
                     Case Elemento.TiposElemento.ACUIFERO1
-                        Dim eleAcu As New Acuifero1(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleAcu As New Acuifero1(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleAcu.CodElemento, eleAcu)
                     Case Elemento.TiposElemento.CENTRAL_HIDROELECTRICA
-                        Dim eleCHidro As New CentralHidroelectrica(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleCHidro As New CentralHidroelectrica(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleCHidro.CodElemento, eleCHidro)
                     Case Elemento.TiposElemento.RETORNO
-                        Dim eleRetorno As New Retorno(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleRetorno As New Retorno(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleRetorno.CodElemento, eleRetorno)
                     ' No element is created for this type. Any type not listed in this Select is
                     ' skipped the same way.
                     Case Elemento.TiposElemento.ELEMENTO_GEN
                         'Nuevo pasa a clase elemento estandar
                     Case Elemento.TiposElemento.TOMA
-                        Dim eleToma As New Toma(Me) With {.Data = AqtData, .CodEscenario = ElemStec.CodEscenario, .CodElemento = ElemStec.CodElemento, .CodTipoElemento = ElemStec.CodTipoElem, .Nombre = ElemStec.NomElem, .NudoDestino = ElemStec.NudoDestinoNull, .NudoOrigen = ElemStec.NudoOrigenNull, .NumUser = ElemStec.NumUserNull}
+                        Dim eleToma As New Toma(Me) With {.Data = AqtData, .CodEscenario = ElemEsc.CodEscenario, .CodElemento = ElemEsc.CodElemento, .CodTipoElemento = ElemEsc.CodTipoElem, .Nombre = ElemEsc.NomElem, .NudoDestino = ElemEsc.NudoDestinoNull, .NudoOrigen = ElemEsc.NudoOrigenNull, .NumUser = ElemEsc.NumUserNull}
                         Me.Elementos.Add(eleToma.CodElemento, eleToma)
                 End Select
             Catch ex As Exception
