@@ -10,13 +10,13 @@ Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
     Private Sub OpcionesDelProyectoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpcionesDelProyectoToolStripMenuItem.Click
-        Dim mievento As AQTDataSet.EscenarioRow
+        Dim miEscenario As AQTDataSet.EscenarioRow
         Dim acPreviaGesCal As Integer
         Dim acPreviaSimGes As Integer
 
-        mievento = AqtData.DameEscenarioActual
-        acPreviaSimGes = mievento.DatosAportacionesSimGes
-        acPreviaGesCal = mievento.DatosAportacionesGesCal
+        miEscenario = AqtData.DameEscenarioActual
+        acPreviaSimGes = miEscenario.DatosAportacionesSimGes
+        acPreviaGesCal = miEscenario.DatosAportacionesGesCal
 
         Dim tablageneralgescal As AQTDataSet.MC_DatosGeneralesDataTable
         tablageneralgescal = AqtData.DameDatosGeneralesCalidad()
@@ -26,7 +26,7 @@ Partial Public Class Main
             OpcionesProyecto.DatosGeneralesGesCal = tablageneralgescal.Rows(0)
         End If
 
-        OpcionesProyecto.Escenario = mievento
+        OpcionesProyecto.Escenario = miEscenario
         OpcionesProyecto.ArchivosEvalHid = AqtData.DameListaEHDArchivos()
 
         If OpcionesProyecto.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -99,7 +99,7 @@ Partial Public Class Main
                 Select Case OpcionesProyecto.Escenario.DatosAportacionesSimGes
                     Case 2
 
-                        If mievento.ArchAport <> "" Then
+                        If miEscenario.ArchAport <> "" Then
                             Me.Enabled = False
                             mensaje.Show()
                             mensaje.Label1.Text = My.Resources.txtCargandoAportacionesSimges
@@ -109,7 +109,7 @@ Partial Public Class Main
                             Dim bOk As Boolean = objLectura.CopiaApoArchivosaBD(texto, mensaje, ClaseLectura.eModelos.eSimges)
                             If Not bOk Then MsgBox(texto, MsgBoxStyle.Critical)
                             My.Application.DoEvents()
-                            mievento = AqtData.DameEscenarioActual()
+                            miEscenario = AqtData.DameEscenarioActual()
                         End If
 
                         Me.Enabled = True
@@ -205,9 +205,9 @@ Partial Public Class Main
     Private Sub mnuEscenarios_Click(sender As Object, e As EventArgs) Handles mnuEscenarios.Click
         If AqtData.praBaseDatos <> "" Then
             If Not AqtData.bCargandoProyecto Then
-                Dim mievento As AQTDataSet.EscenarioRow = SeleccionarEscenario()
+                Dim miEscenario As AQTDataSet.EscenarioRow = SeleccionarEscenario()
 
-                If Not mievento Is Nothing Then   'Puede salirse del formulario de selección de esce
+                If Not miEscenario Is Nothing Then   'Puede salirse del formulario de selección de esce
                     Dim escena As New AQTDataSet.EscenarioDataTable
                     Dim dirbase As String
                     ' Read before BorrarVariablesEstado so AbrirEscenario receives the database
@@ -226,7 +226,7 @@ Partial Public Class Main
                     ' Elements are cleared before the new scenario loads. Windows and secondary
                     ' relations are rebuilt only when AbrirEscenario succeeds.
                     Modelo.ElementosDelModelo.Clear()
-                    If AbrirEscenario(dirbase, mievento) Then
+                    If AbrirEscenario(dirbase, miEscenario) Then
                         MostrarVentanas()
                         RelSecundarias(-1)
                     End If
