@@ -127,7 +127,7 @@ Friend Class clsValidaGescal
         Dim i As Integer
         Dim adrCond As DataRow
         Dim adrtemper As DataRow
-        Dim charsaver As DataTable
+        Dim adtConta As DataTable
 
         adtCond = mCL.LeerTabla("MC_DGEmbalses", agfCodSIG, "")
 
@@ -206,9 +206,9 @@ Friend Class clsValidaGescal
         'nuevo 4/4/2018
         'para cada concontam arbitrarios
         If mModContArbitrarios > 0 Then
-            charsaver = mCL.LeerTabla("MC_ctmt1orden", agfCodSIG, "")
-            For i = 0 To charsaver.Rows.Count - 1
-                adrCond = charsaver.Rows(i)
+            adtConta = mCL.LeerTabla("MC_ctmt1orden", agfCodSIG, "")
+            For i = 0 To adtConta.Rows.Count - 1
+                adrCond = adtConta.Rows(i)
                 'umrales:velocs degradacion y sedimentacion
                 If Val(adrCond("ctteDegradacion")) > 500 Or Val(adrCond("ctteDegradacion")) < -500 Then Call RevisaError(TipoResultadoRevision.Avisos, 543)
                 If Val(adrCond("velocsediment")) > 500 Or Val(adrCond("velocsediment")) < -500 Then Call RevisaError(TipoResultadoRevision.Avisos, 544)
@@ -218,15 +218,15 @@ Friend Class clsValidaGescal
         End If
 
         If mModOD = True Then
-            charsaver = mCL.LeerTabla("MC_OxigenoDisuelto", agfCodSIG, "")
+            adtConta = mCL.LeerTabla("MC_OxigenoDisuelto", agfCodSIG, "")
 
             ' The oxygen data must be a single row; an empty or duplicated table ends the
             ' reservoir check here, skipping the nitrogen and phytoplankton checks.
-            If charsaver.Rows.Count <> 1 Then
+            If adtConta.Rows.Count <> 1 Then
                 Return My.Resources.e1
             End If
 
-            adrCond = charsaver.Rows(0)
+            adrCond = adtConta.Rows(0)
             'umrales:velocs degradacion y sedimentacion
             If Val(adrCond("ctteReairKa")) > 500 Or Val(adrCond("ctteReairKa")) < -500 Then Call RevisaError(TipoResultadoRevision.Avisos, 550)
             If Val(adrCond("ctteDegrMatOrgKd")) > 10 Or Val(adrCond("ctteDegrMatOrgKd")) < 0 Then Call RevisaError(TipoResultadoRevision.Avisos, 551)
