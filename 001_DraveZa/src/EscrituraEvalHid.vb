@@ -9,7 +9,7 @@ Public Class EscrituraEvalHid
     Implements IDisposable
 
     Friend mCL As ClaseLectura        '   Clase manipulante de la BD de Aquatool
-    Private mbInboEstado As Boolean = False
+    Private mbInfoEstado As Boolean = False
     Private msInfoEstado As String = "" '   Informacion adicional de AbreBDA
     ''' <summary>
     ''' Captured again in New; Dispose restores it.

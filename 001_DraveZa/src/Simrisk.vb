@@ -9,7 +9,7 @@ Public Class Simrisk
 
     Dim mEscSimges As New simges
     Dim mCEsc As New clsFunciones
-    Dim mbInboEstado As Boolean = False
+    Dim mbInfoEstado As Boolean = False
     Dim msInfoEstado As String
 
     Public Function EscribeSimrisk(ByVal asBD As String, ByVal aiEscenario As Integer) As String
@@ -152,7 +152,7 @@ Public Class Simrisk
         If dt.Rows.Count < 2 Then rellenaRK_Isop(dt) : dt = mEscSimges.mCL.dtConsultaBD(tsql)
         ' With fewer than two rows even after seeding, only a status message is recorded, and an
         ' empty line is written in place of the block.
-        If dt.Rows.Count < 2 Then msInfoEstado += My.Resources.SRK_isoprioritarios & vbCrLf : mbInboEstado = True : Return ""
+        If dt.Rows.Count < 2 Then msInfoEstado += My.Resources.SRK_isoprioritarios & vbCrLf : mbInfoEstado = True : Return ""
         ' The group count excludes row 0, so two rows give a count of 1.
         Dim tsSal As String = dt.Rows.Count - 1 & vbCrLf
         For i = 1 To dt.Rows.Count - 1
