@@ -585,7 +585,7 @@ EstaMalColumnas:
                     ' Null cells are overwritten with 0 in aDT itself, so the caller's table
                     ' changes.
                     If IsDBNull(fila(i)) Then
-                        fila(i) = CType(0, Object)
+                        fila(i) = 0
                     End If
 
                     ' Text that looks numeric is written unquoted; everything else is quoted with

@@ -107,8 +107,7 @@ Public Class Layer
 
     Public Property Nombre() As String
         Get
-            Dim s As String = m_Nombre
-            Return s
+            Return m_Nombre
         End Get
         Set(ByVal value As String)
             m_Nombre = value
@@ -117,8 +116,7 @@ Public Class Layer
 
     Public Property Color() As UInteger
         Get
-            Dim s As UInteger = m_Color
-            Return s
+            Return m_Color
         End Get
         Set(ByVal value As UInteger)
             m_Color = value
