@@ -259,7 +259,7 @@ Public Class Topologia
             Dim i As Integer
             Dim ifeature As Integer
 
-            For i = 0 To 21
+            For i = 0 To NumCapas - 1
 
                 ' _miOrdenCapas gives the creation order, not an index map. Entries of -1 skip a
                 ' slot.
@@ -657,9 +657,9 @@ Public Class Topologia
 
         Dim i As Integer
 
-        ' 21 equals NumCapas - 1. Layers never created are skipped because their Feature is
+        ' Layers never created are skipped because their Feature is
         ' Nothing.
-        For i = 0 To 21
+        For i = 0 To NumCapas - 1
             If (_capas(i).Feature IsNot Nothing) Then
                 _capas(i).Feature.Save()
             End If
