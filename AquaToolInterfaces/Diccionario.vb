@@ -19,7 +19,7 @@ Public Class Diccionario(Of TKey, TValue)
         Get
             Dim valor As TValue = MyBase.Item(key)
             If Not Guardando Then
-                Dim elem As IElemento = TryCast(CObj(valor), IElemento)
+                Dim elem As IElemento = TryCast(valor, IElemento)
                 If elem IsNot Nothing AndAlso Not elem.EstaCargado Then
                     elem.CargaDatos()
                     elem.EstaCargado = True
@@ -38,7 +38,7 @@ Public Class Diccionario(Of TKey, TValue)
     Public Function EstaCargado(ByVal key As TKey) As Boolean
         Dim valor As TValue = Nothing
         If Not MyBase.TryGetValue(key, valor) Then Return False
-        Dim elem As IElemento = TryCast(CObj(valor), IElemento)
+        Dim elem As IElemento = TryCast(valor, IElemento)
         Return elem IsNot Nothing AndAlso elem.EstaCargado
     End Function
 
@@ -47,7 +47,7 @@ Public Class Diccionario(Of TKey, TValue)
     ''' </summary>
     Public ReadOnly Property ElementsAreDirty As Integer
         Get
-            Return (From v In MyBase.Values Let elem = TryCast(CObj(v), IElemento)
+            Return (From v In MyBase.Values Let elem = TryCast(v, IElemento)
                     Where elem IsNot Nothing AndAlso elem.IsDirty).Count
         End Get
     End Property
