@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 'Piezas de AqtEvalHidDataSet que no estaban en AqtEvalHidDataSet.Designer, .2 a .4 ni en
-'GarveLin/DalvolorEvalHidDataSet.Designer: la cabecera del DataSet (campos, New, InitClass, InitVars,
+'DalvolorEvalHidDataSet.Designer: la cabecera del DataSet (campos, New, InitClass, InitVars,
 'propiedades de las tablas), los constructores y las propiedades de columna que faltaban en
 'EHDCuenca, EHDVarEstado y EHDValores0, las filas EHDParametros, EHDUnidades, EHDValores0,
 'EHDVarEstado y Archivos, SetNombreNull de EHDModelosRow, y los delegados y argumentos de los eventos.
