@@ -468,39 +468,39 @@ Public Class EscrituraEvalHid
         Dim lasColumn() As String = {}
         Try
             Using srLect As StreamReader = File.OpenText(lsArchAport)
-            Dim lbFin As Boolean = False
-            While Not lbFin
-                Try
-                    ' At end of file ReadLine returns Nothing and Trim throws. The catch uses that
-                    ' to end the loop, so any other read error also stops it silently.
-                    Dim lsData As String = srLect.ReadLine.Trim(" "c).Trim(vbTab)
-                    Select Case lsData
-                        Case "<NUMEROSERIES>"
-                            liNumTotIndica = CInt(Val(srLect.ReadLine.Trim(" "c).Trim(vbTab)))
-                        Case "<CONFIGTABLA>"
-                            liNumTotColumnas = CInt(Val(srLect.ReadLine.Trim(" "c).Trim(vbTab)))
-                        Case "<SERIES>"
-                            lsData = srLect.ReadLine.Trim(" "c).Trim(vbTab)
-                            lasColumn = lsData.Split(vbTab)
-                            ' Rows are split on tabs first, and on single spaces when that gives
-                            ' fewer fields than CONFIGTABLA declares.
-                            If lasColumn.Length < liNumTotColumnas Then
-                                lasColumn = lsData.Split(" "c)
-                            End If
-                            lsData = srLect.ReadToEnd
-                            ' Trimming LF then CR drops a trailing line break so it is not counted
-                            ' as an extra date.
-                            Dim lasFechas As String() = lsData.Trim(vbLf).Trim(vbCr).Split(vbCr)
-                            ' The first data row was read before ReadToEnd, hence the +1. A first
-                            ' row followed by 11 more lines gives 12 dates.
-                            liNumFechas = lasFechas.Length + 1
+                Dim lbFin As Boolean = False
+                While Not lbFin
+                    Try
+                        ' At end of file ReadLine returns Nothing and Trim throws. The catch uses that
+                        ' to end the loop, so any other read error also stops it silently.
+                        Dim lsData As String = srLect.ReadLine.Trim(" "c).Trim(vbTab)
+                        Select Case lsData
+                            Case "<NUMEROSERIES>"
+                                liNumTotIndica = CInt(Val(srLect.ReadLine.Trim(" "c).Trim(vbTab)))
+                            Case "<CONFIGTABLA>"
+                                liNumTotColumnas = CInt(Val(srLect.ReadLine.Trim(" "c).Trim(vbTab)))
+                            Case "<SERIES>"
+                                lsData = srLect.ReadLine.Trim(" "c).Trim(vbTab)
+                                lasColumn = lsData.Split(vbTab)
+                                ' Rows are split on tabs first, and on single spaces when that gives
+                                ' fewer fields than CONFIGTABLA declares.
+                                If lasColumn.Length < liNumTotColumnas Then
+                                    lasColumn = lsData.Split(" "c)
+                                End If
+                                lsData = srLect.ReadToEnd
+                                ' Trimming LF then CR drops a trailing line break so it is not counted
+                                ' as an extra date.
+                                Dim lasFechas As String() = lsData.Trim(vbLf).Trim(vbCr).Split(vbCr)
+                                ' The first data row was read before ReadToEnd, hence the +1. A first
+                                ' row followed by 11 more lines gives 12 dates.
+                                liNumFechas = lasFechas.Length + 1
 
-                    End Select
-                Catch
-                    'Si llego al final
-                    lbFin = True
-                End Try
-            End While
+                        End Select
+                    Catch
+                        'Si llego al final
+                        lbFin = True
+                    End Try
+                End While
             End Using
 
             ' The leading columns not used by series hold the date. 5 columns with 2 series give

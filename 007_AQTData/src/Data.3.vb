@@ -403,33 +403,33 @@ Partial Public Class Data
                 Return {}
             End If
             Using sr As System.IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(FileName, System.Text.Encoding.UTF8)
-            Dim kk As Integer
-            Dim nn As Integer
-            Dim line1() As String
-            ' The first three lines are skipped. The fourth holds the column count, and the fifth
-            ' holds the headers.
-            sr.ReadLine()
-            sr.ReadLine()
-            sr.ReadLine()
-            nn = CInt(sr.ReadLine())
-            Dim Columnas(nn - 1) As String
-            Dim separators() = {Chr(34), Chr(9)}
-            Dim aa As String = sr.ReadLine
-            ' Headers may be quoted and separated by tabs. Splitting on both characters removes
-            ' the quotes and the separators.
-            line1 = aa.Split(separators, StringSplitOptions.RemoveEmptyEntries)
-            For kk = 0 To line1.Length - 1
-                line1(kk) = Trim(line1(kk))
-            Next
+                Dim kk As Integer
+                Dim nn As Integer
+                Dim line1() As String
+                ' The first three lines are skipped. The fourth holds the column count, and the fifth
+                ' holds the headers.
+                sr.ReadLine()
+                sr.ReadLine()
+                sr.ReadLine()
+                nn = CInt(sr.ReadLine())
+                Dim Columnas(nn - 1) As String
+                Dim separators() = {Chr(34), Chr(9)}
+                Dim aa As String = sr.ReadLine
+                ' Headers may be quoted and separated by tabs. Splitting on both characters removes
+                ' the quotes and the separators.
+                line1 = aa.Split(separators, StringSplitOptions.RemoveEmptyEntries)
+                For kk = 0 To line1.Length - 1
+                    line1(kk) = Trim(line1(kk))
+                Next
 
-            ' Joining and splitting again drops entries that became empty after trimming, such as
-            ' spaces between two quoted names.
-            line1 = String.Join(vbTab, line1).Split(separators, StringSplitOptions.RemoveEmptyEntries)
-            ' The first two fields are skipped and the next nn fields are taken. For example, with
-            ' nn = 2, the line "Year" "Month" "A" "B" gives {"A", "B"}. If there are fewer than nn
-            ' + 2 fields, ConstrainedCopy throws and the function returns Nothing.
-            Array.ConstrainedCopy(line1, 2, Columnas, 0, nn)
-            Return Columnas
+                ' Joining and splitting again drops entries that became empty after trimming, such as
+                ' spaces between two quoted names.
+                line1 = String.Join(vbTab, line1).Split(separators, StringSplitOptions.RemoveEmptyEntries)
+                ' The first two fields are skipped and the next nn fields are taken. For example, with
+                ' nn = 2, the line "Year" "Month" "A" "B" gives {"A", "B"}. If there are fewer than nn
+                ' + 2 fields, ConstrainedCopy throws and the function returns Nothing.
+                Array.ConstrainedCopy(line1, 2, Columnas, 0, nn)
+                Return Columnas
             End Using
         Catch ex As ArgumentNullException
             MsgBox(My.Resources.msgNoArchivoAport, MsgBoxStyle.Critical)

@@ -290,124 +290,124 @@ Public Class VisorDot
         modelarEvalHid = AqtData.praModelarEvalHid
         AqtData.praModelarEvalHid = True
         Try
-        ' Function code 4 marks the sub-basin layers. TS_Agregar_Click uses the same filter.
-        Dim idVisoresTipoSubcuenca = (From idLayer In _dictIdFuncion
-                    Where idLayer.Value = 4
-                     Select idLayer).ToList
+            ' Function code 4 marks the sub-basin layers. TS_Agregar_Click uses the same filter.
+            Dim idVisoresTipoSubcuenca = (From idLayer In _dictIdFuncion
+                        Where idLayer.Value = 4
+                         Select idLayer).ToList
 
-        'Proceso para las subcuencas seleccionas.
-        Dim layers = From idLayer In idVisoresTipoSubcuenca
-                    Select _dictIdLayers(idLayer.Key)
+            'Proceso para las subcuencas seleccionas.
+            Dim layers = From idLayer In idVisoresTipoSubcuenca
+                        Select _dictIdLayers(idLayer.Key)
 
-        'Cuantos total de items seleccioandos
-        Dim numSel As Integer = layers.Sum(Function(ly) CType(ly, DotSpatial.Symbology.FeatureLayer).Selection.Count)
+            'Cuantos total de items seleccioandos
+            Dim numSel As Integer = layers.Sum(Function(ly) CType(ly, DotSpatial.Symbology.FeatureLayer).Selection.Count)
 
-        ' If the count from ElementsAreDirty is below the number of selected features, the model
-        ' is saved first. Element loading then happens once at the end, and no NuevoElemento is
-        ' raised per element.
-        Dim insertandoGuardando As Integer = CType(Main.modelo.ElementosDelModelo.ElementsAreDirty, Integer)
-        InsertarGuardando = insertandoGuardando < numSel
+            ' If the count from ElementsAreDirty is below the number of selected features, the model
+            ' is saved first. Element loading then happens once at the end, and no NuevoElemento is
+            ' raised per element.
+            Dim insertandoGuardando As Integer = CType(Main.modelo.ElementosDelModelo.ElementsAreDirty, Integer)
+            InsertarGuardando = insertandoGuardando < numSel
 
-        If InsertarGuardando Then
-            Main.Modelo.Guardar()
-        End If
-
-        Dim aportacionesCargado As Integer
-        ' Progreso(0, total) opens the progress and Progreso(-1, 0) closes it.
-        RaiseEvent Progreso(0, numSel)
-
-        ' Stays True for the whole batch and is reset in RunWorkerCompleted.
-        CreacionMultiple = True
-
-        For Each idLayer In idVisoresTipoSubcuenca
-            Dim lyGis = CType(_dictIdLayers(idLayer.Key), DotSpatial.Symbology.FeatureLayer)
-
-            Dim NumFeatInLayer = lyGis.Selection.Count
-            Dim row = AqtData.DameGisCapa(idLayer.Key)
-
-            If row Is Nothing Then
-                MsgBox("La capa no se ha añadido correctamente en AQUATOOL.")
-                RaiseEvent Progreso(-1, 0)
-            Else
-                Dim campoEtiqueta = row.CampoEtiqueta
-                Dim campoID = row.CampoID
-                Dim codArea = row.CodArea
-
-
-                If NumFeatInLayer > 0 Then
-                    Dim dataAttributes As DataTable
-                    dataAttributes = CType(lyGis.Selection, DotSpatial.Data.IAttributeSource).GetAttributes(0, NumFeatInLayer)
-                    Dim gis2SimGes = AqtData.DameGis2SimGes(idLayer.Key)
-
-                    For Each iMapFeature As DataRow In dataAttributes.Rows
-                        ' Every selected feature is counted, skipped ones included, so the count
-                        ' can reach numSel even though progress is raised only for created
-                        ' elements.
-                        aportacionesCargado += 1
-                        ' A feature already linked to an element is not created again. Its label
-                        ' and ID go into _mensaje, which is shown on completion.
-                        If AqtData.DameCodElemDesdeGis(CType(iMapFeature.Item(campoID), String), idLayer.Key) IsNot Nothing Then
-                            _mensaje &= String.Format("{0}({1})" & VbCrLf, iMapFeature.Item(campoEtiqueta), iMapFeature.Item(campoID))
-                        Else
-
-                            Dim nombre = CType(iMapFeature.Item(campoEtiqueta), String)
-                            ' Names are cut to their first 50 characters.
-                            If nombre.Length > 50 Then
-                                nombre = nombre.Substring(0, 50)
-                            End If
-                            ' 25 is the same type code that is raised as TipoElemento in
-                            ' NuevoElemento below.
-                            AqtData.NewEscElemRow(maxIdElem, 25, nombre, maxIdElem, codAporta, maxIdElem)
-
-                            'Agregarlo
-                            AqtData.NewSubCuencaRow(maxIdElem)
-                            Dim subRow = AqtData.DameSubCuencaRow(maxIdElem)
-
-                            'Agregar Superficie
-                            subRow.Superficie = CType((iMapFeature.Item(codArea)), Single)
-
-                            AqtData.UpdateSubCuencaRow(subRow)
-                            If Not InsertarGuardando Then
-                                Main.Modelo.CargaListaElementos(maxIdElem)
-                            End If
-
-                            ' The element sits at its grid cell, offset 15 units per column and
-                            ' row from the inflow. For example, X=3 and Y=2 give (coordxR+45,
-                            ' coordyR+30).
-                            AqtData.NewGis_ElementosRow(maxIdElem, coordxR + 15 * X, coordyR + 15 * Y, 5, 4, -1, Nothing, 1, 1, True, -1, False, -1, -1, Nothing)
-                            ' Point 0 is at the new element and point 1 at the inflow's
-                            ' coordinates.
-                            AqtData.NewGis_PuntosRow(maxIdElem, coordxR + 15 * X, coordyR + 15 * Y, 0, 1)
-                            AqtData.NewGis_PuntosRow(maxIdElem, coordxR, coordyR, 1, 1)
-                            If Not InsertarGuardando Then
-                                RaiseEvent NuevoElemento(Me, CType(25, AqtData.Data.TipoElemento), maxIdElem, nombre, maxIdElem, codAporta, maxIdElem)
-                            End If
-
-
-                            X += 1
-                            If X > 5 Then
-                                X = 1
-                                Y += 1
-                            End If
-
-                            ' Records which shapefile ID produced which element code.
-                            ' Map1_MouseDoubleClick looks features up in this same table.
-                            gis2SimGes.AddGisToSimGesRow(AqtData.praCodEscenario, CType(iMapFeature.Item(campoID), String), idLayer.Key, maxIdElem, Nothing, Nothing, CType(iMapFeature.Item(campoEtiqueta), String))
-
-                            maxIdElem += 1
-
-                            RaiseEvent Progreso(aportacionesCargado, numSel)
-                        End If
-                    Next
-
-                    ' The mapping rows are written once per layer, after all its features are
-                    ' processed.
-                    AqtData.UpdateGis2SimGes(gis2SimGes)
-
-                End If
+            If InsertarGuardando Then
+                Main.Modelo.Guardar()
             End If
 
-        Next
+            Dim aportacionesCargado As Integer
+            ' Progreso(0, total) opens the progress and Progreso(-1, 0) closes it.
+            RaiseEvent Progreso(0, numSel)
+
+            ' Stays True for the whole batch and is reset in RunWorkerCompleted.
+            CreacionMultiple = True
+
+            For Each idLayer In idVisoresTipoSubcuenca
+                Dim lyGis = CType(_dictIdLayers(idLayer.Key), DotSpatial.Symbology.FeatureLayer)
+
+                Dim NumFeatInLayer = lyGis.Selection.Count
+                Dim row = AqtData.DameGisCapa(idLayer.Key)
+
+                If row Is Nothing Then
+                    MsgBox("La capa no se ha añadido correctamente en AQUATOOL.")
+                    RaiseEvent Progreso(-1, 0)
+                Else
+                    Dim campoEtiqueta = row.CampoEtiqueta
+                    Dim campoID = row.CampoID
+                    Dim codArea = row.CodArea
+
+
+                    If NumFeatInLayer > 0 Then
+                        Dim dataAttributes As DataTable
+                        dataAttributes = CType(lyGis.Selection, DotSpatial.Data.IAttributeSource).GetAttributes(0, NumFeatInLayer)
+                        Dim gis2SimGes = AqtData.DameGis2SimGes(idLayer.Key)
+
+                        For Each iMapFeature As DataRow In dataAttributes.Rows
+                            ' Every selected feature is counted, skipped ones included, so the count
+                            ' can reach numSel even though progress is raised only for created
+                            ' elements.
+                            aportacionesCargado += 1
+                            ' A feature already linked to an element is not created again. Its label
+                            ' and ID go into _mensaje, which is shown on completion.
+                            If AqtData.DameCodElemDesdeGis(CType(iMapFeature.Item(campoID), String), idLayer.Key) IsNot Nothing Then
+                                _mensaje &= String.Format("{0}({1})" & VbCrLf, iMapFeature.Item(campoEtiqueta), iMapFeature.Item(campoID))
+                            Else
+
+                                Dim nombre = CType(iMapFeature.Item(campoEtiqueta), String)
+                                ' Names are cut to their first 50 characters.
+                                If nombre.Length > 50 Then
+                                    nombre = nombre.Substring(0, 50)
+                                End If
+                                ' 25 is the same type code that is raised as TipoElemento in
+                                ' NuevoElemento below.
+                                AqtData.NewEscElemRow(maxIdElem, 25, nombre, maxIdElem, codAporta, maxIdElem)
+
+                                'Agregarlo
+                                AqtData.NewSubCuencaRow(maxIdElem)
+                                Dim subRow = AqtData.DameSubCuencaRow(maxIdElem)
+
+                                'Agregar Superficie
+                                subRow.Superficie = CType((iMapFeature.Item(codArea)), Single)
+
+                                AqtData.UpdateSubCuencaRow(subRow)
+                                If Not InsertarGuardando Then
+                                    Main.Modelo.CargaListaElementos(maxIdElem)
+                                End If
+
+                                ' The element sits at its grid cell, offset 15 units per column and
+                                ' row from the inflow. For example, X=3 and Y=2 give (coordxR+45,
+                                ' coordyR+30).
+                                AqtData.NewGis_ElementosRow(maxIdElem, coordxR + 15 * X, coordyR + 15 * Y, 5, 4, -1, Nothing, 1, 1, True, -1, False, -1, -1, Nothing)
+                                ' Point 0 is at the new element and point 1 at the inflow's
+                                ' coordinates.
+                                AqtData.NewGis_PuntosRow(maxIdElem, coordxR + 15 * X, coordyR + 15 * Y, 0, 1)
+                                AqtData.NewGis_PuntosRow(maxIdElem, coordxR, coordyR, 1, 1)
+                                If Not InsertarGuardando Then
+                                    RaiseEvent NuevoElemento(Me, CType(25, AqtData.Data.TipoElemento), maxIdElem, nombre, maxIdElem, codAporta, maxIdElem)
+                                End If
+
+
+                                X += 1
+                                If X > 5 Then
+                                    X = 1
+                                    Y += 1
+                                End If
+
+                                ' Records which shapefile ID produced which element code.
+                                ' Map1_MouseDoubleClick looks features up in this same table.
+                                gis2SimGes.AddGisToSimGesRow(AqtData.praCodEscenario, CType(iMapFeature.Item(campoID), String), idLayer.Key, maxIdElem, Nothing, Nothing, CType(iMapFeature.Item(campoEtiqueta), String))
+
+                                maxIdElem += 1
+
+                                RaiseEvent Progreso(aportacionesCargado, numSel)
+                            End If
+                        Next
+
+                        ' The mapping rows are written once per layer, after all its features are
+                        ' processed.
+                        AqtData.UpdateGis2SimGes(gis2SimGes)
+
+                    End If
+                End If
+
+            Next
 
         Finally
             AqtData.praModelarEvalHid = modelarEvalHid
