@@ -5,8 +5,6 @@ Public Class Capa
 
     Private _gisCapas As AQTData.AQTDataSet.GisCapasDataTable
 
-    Private ReadOnly _gisGrupos As ArrayList = New ArrayList
-
     Private _grupo As String = "Visualización"
 
     Private _gisCapa As AQTData.AQTDataSet.GisCapasRow
