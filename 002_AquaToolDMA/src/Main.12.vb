@@ -444,8 +444,6 @@ Partial Public Class Main
                     esc.Dispose()
                     If strError <> "" Then
                         MsgBox(strError, MsgBoxStyle.Critical)
-                        ' The working directory is restored before leaving on a write error.
-                        System.IO.Directory.SetCurrentDirectory(dirOriginal)
                         Exit Sub
                     End If
 
@@ -454,14 +452,12 @@ Partial Public Class Main
                     ' continues and the directory is restored while it runs.
                     Shell(System.IO.Path.Combine(My.Application.Info.DirectoryPath, "optiges.exe"), AppWinStyle.NormalFocus, True, 60000)
 
-                    System.IO.Directory.SetCurrentDirectory(dirOriginal)
-
-
                 Catch ex As Exception
-                    System.IO.Directory.SetCurrentDirectory(dirOriginal)
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
                     Exit Sub
-
+                Finally
+                    ' The working directory is restored on every way out, a write error included.
+                    System.IO.Directory.SetCurrentDirectory(dirOriginal)
                 End Try
             End If
         Else

@@ -376,7 +376,6 @@ Partial Public Class Main
                     End Try
                     If errorDatos <> "" Then
                         MsgBox(errorDatos, MsgBoxStyle.Critical)
-                        Directory.SetCurrentDirectory(PathInicial)
                         Exit Sub
 
                     End If
@@ -384,11 +383,11 @@ Partial Public Class Main
                     ' meanwhile. After the timeout it returns while the program may still be
                     ' running. It is started with the scenario folder as the current directory.
                     Shell(Chr(34) & My.Application.Info.DirectoryPath & "\simges.exe" & Chr(34), AppWinStyle.NormalFocus, True, 60000)
-                    Directory.SetCurrentDirectory(PathInicial)
 
                 Catch ex As Exception
-                    If PathInicial IsNot Nothing Then Directory.SetCurrentDirectory(PathInicial)
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Finally
+                    If PathInicial IsNot Nothing Then Directory.SetCurrentDirectory(PathInicial)
                 End Try
 
             End If
