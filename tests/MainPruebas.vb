@@ -129,6 +129,45 @@ Public Class MainPruebas
         Assert.True(_ventana.AqtData.SinCambios)
     End Sub
 
+    ''' <summary>Cerrar sin elegir la ventana de escenarios de un proyecto con varios no lo deja abierto.</summary>
+    <Fact>
+    Public Sub AbrirUnProyectoConVariosEscenariosSinElegirNoLoAbre()
+        Dim datos As Data = Proyecto.Abrir()
+        datos.CrearDesdeEscenario(datos.praBaseDatos, datos.DameEscenarioActual)
+        ' SeleccionarEscenario lee la instancia por defecto de Main, como al arrancar.
+        Dim formularios As Object = GetType(Main).Assembly.GetType("AquaToolDMA.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        formularios.GetType().GetField("m_Main").SetValue(formularios, _ventana)
+        Dim abierto As Boolean = True
+        Contestando(Sub() abierto = _ventana.AbrirProyecto(datos.praBaseDatos, -1), Nothing, Sub(f) f.Close())
+        formularios.GetType().GetField("m_Main").SetValue(formularios, Nothing)
+        Assert.False(abierto)
+        Assert.NotEqual(datos.praBaseDatos, _ventana.AqtData.SysFileName)
+    End Sub
+
+    ''' <summary>La lista de versiones se pide por https (TLS) aunque su dirección diga http.</summary>
+    <Fact>
+    Public Sub LaComprobacionDeVersionNoPideLaListaEnClaro()
+        Dim escucha As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        escucha.Start()
+        Dim direccion As Object = Ajuste("DireccionActualizaciones")
+        FijarAjuste("DireccionActualizaciones", "http://127.0.0.1:" & CType(escucha.LocalEndpoint, Net.IPEndPoint).Port & "/aqt.ini")
+        Dim primerByte As Integer = -1
+        Dim servidor = Threading.Tasks.Task.Run(Sub()
+                                                    Using cliente = escucha.AcceptTcpClient()
+                                                        primerByte = cliente.GetStream().ReadByte()
+                                                    End Using
+                                                End Sub)
+        Try
+            Llamar("CompruebaVersionAQT", "AquaTool+", False)
+        Finally
+            FijarAjuste("DireccionActualizaciones", direccion)
+            escucha.Stop()
+        End Try
+        Assert.True(servidor.Wait(10000))
+        ' 0x16: el primer registro de TLS (el saludo); en claro sería la «G» de GET.
+        Assert.Equal(&H16, primerByte)
+    End Sub
+
     <Fact>
     Public Sub AbrirOtroProyectoEnLaMismaSesionMuestraElNuevo()
         Abrir(NuevoProyecto())
@@ -255,9 +294,12 @@ Public Class MainPruebas
         _ventana.AqtData.BorrarVariablesEstado()
         _ventana.Modelo.ElementosDelModelo.Clear()
 
+        ' El segundo modela EvalHid y el primero no: cada uno lleva el suyo.
+        segundo.SimulaEvalHid = True
         Assert.True(_ventana.AbrirEscenario(archivo, segundo))
         Llamar("MostrarVentanas")
         Assert.Equal(segundo.CodEscenario, _ventana.AqtData.praCodEscenario)
+        Assert.True(_ventana.AqtData.praModelarEvalHid)
         Assert.Equal(6, _ventana.Modelo.ElementosDelModelo.Count)
         Assert.Contains("Nudo nº 2", ElementosDelVisor())
 
@@ -266,6 +308,7 @@ Public Class MainPruebas
         Assert.True(_ventana.AbrirEscenario(archivo, primero))
         Llamar("MostrarVentanas")
         Assert.Equal(primero.CodEscenario, _ventana.AqtData.praCodEscenario)
+        Assert.False(_ventana.AqtData.praModelarEvalHid)
         Assert.Equal(5, _ventana.Modelo.ElementosDelModelo.Count)
         Assert.DoesNotContain("Nudo nº 2", ElementosDelVisor())
     End Sub

@@ -160,6 +160,10 @@ Public Class ModelosPruebas
         Dim central As AQTDataSet.RK_IsopRow = datos.DameSimRiskGrupoIsoCentralRow()
         central.CoefRestr = 0.8
         Assert.True(datos.UpdateRKIsoP(CType(central.Table, AQTDataSet.RK_IsopDataTable)))
+        ' La demanda sin coeficiente de restricción (-1) lo escribe como 0.
+        Dim demanda As AQTDataSet.DemandaConsRow = datos.DameDemandaRow(30)
+        demanda.RKCoefRestr = -1
+        Assert.True(datos.UpdateDemandaRow(demanda))
         Dim resultado As String
         Using srk As New DraveZa.Simrisk
             resultado = srk.EscribeSimrisk(datos.praBaseDatos, datos.praCodEscenario)
@@ -167,6 +171,7 @@ Public Class ModelosPruebas
         Assert.DoesNotContain("UNIQUE", resultado)
         Dim lineas() As String = IO.File.ReadAllLines(IO.Path.Combine(EscrituraPruebas.CarpetaEscenario(datos), "simrisk.dat"), Text.Encoding.GetEncoding(28591))
         Assert.Contains("0.8", lineas.Select(Function(l) l.Trim))
+        Assert.Equal("0", lineas(Array.FindIndex(lineas, Function(l) l.Contains("Riego Vega")) + 1).Trim)
     End Sub
 
     <Fact>

@@ -623,6 +623,9 @@ Public Class VentanasPruebas
             ventana.ElementosCalculo = datos.DameIndicIAEmbalses
             ventana.Curvas = datos.DameIndicIACoef()
             ventana.Indicador = regla
+            ' Un texto que no es número en los meses deja los que tenía la regla.
+            Ctl(ventana, "txtMesesAportacion").Text = "doce"
+            Assert.Equal(12, ventana.Indicador.mesesAportacion)
             Dim elemento As DataRowView = Ctl(ventana, "TAuxIAEmbalsesBindingSource").AddNew()
             elemento("gtCodEmbalse") = 3
             elemento.EndEdit()

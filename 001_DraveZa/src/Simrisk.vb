@@ -266,7 +266,7 @@ Public Class Simrisk
             nD = rFila("CodElemento")
             tsSal &= cCom(rFila("NomElem").ToString) & vbCrLf
             dtC = mEscSimges.mCL.LeerTabla("DemandaCons", nD, "", "")
-            tsSal &= RevisaDato(dtC.Rows(0).Item("RKCoefRestr").ToString & vbCrLf)
+            tsSal &= RevisaDato(dtC.Rows(0).Item("RKCoefRestr").ToString) & vbCrLf
 
             Dim ndDatosA2 As Integer
             tSQL = "Select * from RK_Estadisticas where " & _

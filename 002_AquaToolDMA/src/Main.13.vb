@@ -218,7 +218,7 @@ Partial Public Class Main
             AqtData.bCargandoProyecto = False
             AqtData.praNumEscenarios = AqtData.dsEscenarios.Rows.Count
             ' One scenario is loaded directly, several go through the selection dialog, and zero
-            ' only shows an error.
+            ' only shows an error. With no scenario loaded the project is not marked open.
             If AqtData.praNumEscenarios = 1 Then
                 Try
                     AqtData.praPathEscenario = AqtData.dsEscenarios.Item(0).PathEscenario
@@ -259,6 +259,7 @@ Partial Public Class Main
 
                 Catch ex As Exception
                     MsgBox(ex.Message)
+                    Exit Function
                 End Try
             ElseIf AqtData.praNumEscenarios > 1 Then
                 ' The dialog is given 0 here, the current scenario code for deletion, and the
@@ -302,9 +303,12 @@ Partial Public Class Main
                     BackgroundWorker1_DoWork(Nothing, Nothing)
                     BackgroundWorker1_RunWorkerCompleted(Nothing, Nothing)
                     EstablecerTipoModelo()
+                Else
+                    Exit Function
                 End If
             Else
                 MsgBox(My.Resources.errArchivoSinEscenarios)
+                Exit Function
             End If
 
             ' Hacer copia de seguridad
@@ -323,7 +327,7 @@ Partial Public Class Main
 
     ''' <summary>
     ''' Unlike AbrirProyecto, this makes no database backup, runs no version check and leaves
-    ''' praModelarEvalHid and the MRU list unchanged.
+    ''' the MRU list unchanged.
     ''' </summary>
     Public Function AbrirEscenario(ByVal FileName As String, ByVal esc As EscenarioRow) As Boolean
 
@@ -346,6 +350,13 @@ Partial Public Class Main
             AqtData.praModelarGesCal = esc.SimulaGescal
             AqtData.praModelarSimRisk = esc.SimulaSimRisk
             AqtData.praModelarOptiGes = esc.SimulaOptiges
+            AqtData.praModelarEvalHid = esc.SimulaEvalHid
+            If AqtData.praModelarEvalHid = True Then
+                AqtData.EstablecerArchivosEvalHid(AqtData.DameListaEHDArchivos)
+                Me.Modelo.ListaColumnasEvalHidETP = AqtData.praColumnasEvalHidETP
+                Me.Modelo.ListaColumnasEvalHidPrecipitacion = AqtData.praColumnasEvalHidPrecipitacion
+                Me.Modelo.ListaColumnasEvalHidTemperatura = AqtData.praColumnasEvalHidTemperatura
+            End If
             ' Para la calidad
             If AqtData.DameDatosGeneralesCalidad.Rows.Count = 1 Then
                 AqtData.m_MCDatosGenerales = AqtData.DameDatosGeneralesCalidad.Rows(0)

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Text.RegularExpressions
 
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
@@ -18,7 +19,8 @@ Partial Public Class Main
 
         Dim client As New System.Net.WebClient()
         Try
-            Dim stream As System.IO.Stream = client.OpenRead(My.Settings.DireccionActualizaciones)
+            ' La lista y el instalador se piden siempre por https, que autentica el servidor.
+            Dim stream As System.IO.Stream = client.OpenRead(Regex.Replace(My.Settings.DireccionActualizaciones, "^http:", "https:", RegexOptions.IgnoreCase))
 
             Dim hash As New Hashtable
             Dim NewVersion As String
@@ -64,7 +66,7 @@ Partial Public Class Main
                             Url = CType(hash("url_en"), String)
                         End If
 
-                        Dim dialog As DownloadProgress = New DownloadProgress(Url, Location)
+                        Dim dialog As DownloadProgress = New DownloadProgress(Regex.Replace(Url, "^http:", "https:", RegexOptions.IgnoreCase), Location)
                         dialog.ShowDialog()
                         If dialog.DialogResult = DialogResult.OK Then
                             Try

@@ -9,7 +9,7 @@ Public Class ReglasOperacionEditar
 
     ''' <summary>
     ''' Reading this property writes the current control values back into the row every time, so
-    ''' each Get changes m_Indicador. Non-numeric text in txtMesesAportacion makes CInt throw.
+    ''' each Get changes m_Indicador. Non-numeric text in txtMesesAportacion keeps the stored months.
     ''' </summary>
     Public Property Indicador() As AQTData.AQTDataSet.IndicAlarmaRow
         Get
@@ -17,7 +17,7 @@ Public Class ReglasOperacionEditar
             ' An empty months box stores 12 rather than leaving mesesAportacion null.
             If txtMesesAportacion.Text = "" Then
                 m_Indicador.mesesAportacion = CInt("12") 'Grupo DMA
-            Else
+            ElseIf IsNumeric(txtMesesAportacion.Text) Then
                 m_Indicador.mesesAportacion = CInt(txtMesesAportacion.Text)
             End If
             'Tipo de acción

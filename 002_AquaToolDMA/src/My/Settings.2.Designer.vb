@@ -232,7 +232,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example/files/programas/aqt.ini")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://updates.example/files/programas/aqt.ini")>  _
         Public Property DireccionActualizaciones() As String
             Get
                 Return CType(Me("DireccionActualizaciones"),String)
