@@ -123,11 +123,8 @@ Public Class Acuifero7
         If e.Row.IsNewRow Then
             e.Row.Cells("codEscenario").Value = m_Elemento.CodEscenario
             e.Row.Cells("CodElemento").Value = m_Elemento.CodElemento
-            If IsDBNull(m_Autovalores.Compute("max(IndiceAutovalor)", "1=1")) Then
-                e.Row.Cells("IndiceAutovalor").Value = 1
-            Else
-                e.Row.Cells("IndiceAutovalor").Value = m_Autovalores.Compute("max(IndiceAutovalor)", "1=1") + 1
-            End If
+            Dim maximo As Object = m_Autovalores.Compute("max(IndiceAutovalor)", "1=1")
+            e.Row.Cells("IndiceAutovalor").Value = If(IsDBNull(maximo), 1, maximo + 1)
         End If
     End Sub
 

@@ -351,14 +351,13 @@ Partial Public Class Main
                 'Hay que actualizarlo porque nuevo proyecto solo lo actualiza si pulsan aceptar
 
 
-                Dim PathInicial As String = Nothing
+                Dim PathInicial As String = Directory.GetCurrentDirectory()
                 Try
                     'si pasamos por aqui es porque es un simges
                     My.Forms.NuevoProyecto.Escenario.TipoModelo = 1
                     AqtData.UpdateEscenario(My.Forms.NuevoProyecto.Escenario)
                     AqtData.ActualizaVersionSimGes(My.Forms.NuevoProyecto.VersionSimGes)
 
-                    PathInicial = Directory.GetCurrentDirectory()
                     ' The current directory is switched to the scenario folder for the run and
                     ' restored afterwards, including on the early exit when writing the data files
                     ' reports an error.
@@ -387,7 +386,7 @@ Partial Public Class Main
                 Catch ex As Exception
                     MsgBox(ex.Message, MsgBoxStyle.Critical)
                 Finally
-                    If PathInicial IsNot Nothing Then Directory.SetCurrentDirectory(PathInicial)
+                    Directory.SetCurrentDirectory(PathInicial)
                 End Try
 
             End If

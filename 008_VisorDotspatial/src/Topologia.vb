@@ -657,8 +657,7 @@ Public Class Topologia
 
         Dim i As Integer
 
-        ' Layers never created are skipped because their Feature is
-        ' Nothing.
+        ' Layers never created are skipped because their Feature is Nothing.
         For i = 0 To NumCapas - 1
             If (_capas(i).Feature IsNot Nothing) Then
                 _capas(i).Feature.Save()

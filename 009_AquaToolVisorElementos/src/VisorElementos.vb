@@ -126,8 +126,6 @@ Public Class VisorElementos
                   Next
                End If
             Next
-         Else
-            Me.Seleccionar = False
          End If
       End If
       Me.Seleccionar = False
