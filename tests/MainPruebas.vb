@@ -47,6 +47,12 @@ Public Class MainPruebas
         Ajustes.GetType.GetProperty(nombre).SetValue(Ajustes, valor)
     End Sub
 
+    ''' <summary>Pone la ventana dada (o Nothing) como instancia por defecto de Main, la que en el programa arranca.</summary>
+    Private Shared Sub MainPorDefecto(ByVal ventana As Main)
+        Dim formularios As Object = GetType(Main).Assembly.GetType("AquaToolDMA.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        formularios.GetType().GetField("m_Main").SetValue(formularios, ventana)
+    End Sub
+
     ''' <summary>Un manejador o método privado de la ventana principal, como lo llama su menú.</summary>
     Private Function Llamar(ByVal nombre As String, ParamArray argumentos() As Object) As Object
         Dim metodo As MethodInfo = GetType(Main).GetMethod(nombre, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
@@ -135,11 +141,10 @@ Public Class MainPruebas
         Dim datos As Data = Proyecto.Abrir()
         datos.CrearDesdeEscenario(datos.praBaseDatos, datos.DameEscenarioActual)
         ' SeleccionarEscenario lee la instancia por defecto de Main, como al arrancar.
-        Dim formularios As Object = GetType(Main).Assembly.GetType("AquaToolDMA.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        formularios.GetType().GetField("m_Main").SetValue(formularios, _ventana)
+        MainPorDefecto(_ventana)
         Dim abierto As Boolean = True
         Contestando(Sub() abierto = _ventana.AbrirProyecto(datos.praBaseDatos, -1), Nothing, Sub(f) f.Close())
-        formularios.GetType().GetField("m_Main").SetValue(formularios, Nothing)
+        MainPorDefecto(Nothing)
         Assert.False(abierto)
         Assert.NotEqual(datos.praBaseDatos, _ventana.AqtData.SysFileName)
     End Sub
@@ -215,8 +220,7 @@ Public Class MainPruebas
         Dim datos As Data = Proyecto.Abrir()
         ' Las ventanas de los elementos leen la ventana principal por su instancia por defecto, que
         ' en el programa es la que arranca.
-        Dim formularios As Object = GetType(Main).Assembly.GetType("AquaToolDMA.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        formularios.GetType().GetField("m_Main").SetValue(formularios, _ventana)
+        MainPorDefecto(_ventana)
         Abrir(datos.praBaseDatos)
         Dim barra = CType(CType(_ventana.chVisor, Control).Controls.Find("ToolStrip1", True)(0), ToolStrip)
         Dim pendiente As Integer() = Nothing
@@ -324,8 +328,7 @@ Public Class MainPruebas
         IO.Directory.CreateDirectory(carpeta)
         Dim copia As String = IO.Path.Combine(carpeta, "copia.bda")
         ' La ventana es la instancia por defecto de Main, como al arrancar: SeleccionarEscenario lee Main.AqtData.
-        Dim formularios As Object = GetType(Main).Assembly.GetType("AquaToolDMA.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        formularios.GetType().GetField("m_Main").SetValue(formularios, _ventana)
+        MainPorDefecto(_ventana)
 
         ' La carpeta del proyecto abierto ya tiene uno: se rechaza, como en Nuevo.
         Assert.Single(Contestando(Sub() Llamar("SaveAsToolStripMenuItem_Click", Nothing, EventArgs.Empty), IO.Path.Combine(IO.Path.GetDirectoryName(archivo), "otro.bda"), Nothing))
@@ -337,7 +340,7 @@ Public Class MainPruebas
                                            rejilla.CurrentCell = rejilla.Rows(0).Cells(0)
                                            CType(f.Controls.Find("btnAceptar", True)(0), Button).PerformClick()
                                        End Sub))
-        formularios.GetType().GetField("m_Main").SetValue(formularios, Nothing)
+        MainPorDefecto(Nothing)
 
         Assert.Equal(copia, _ventana.AqtData.praBaseDatos)
         Assert.Equal("AquaTool+ " & copia, _ventana.Text)
